@@ -1,0 +1,4 @@
+Partial Class GalvaTor
+    Inherits System.Windows.Forms.Form
+
+End Class
