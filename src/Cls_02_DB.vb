@@ -143,8 +143,8 @@ Class Cls_02_DB
         myReader.Close()
         dbl_Max = Zeile01
 
-        ' Expects at least one person row; with none this reads index -1.
-        dbl_Last_ID = lng_ID(Zeile01 - 1)
+        ' With no person row (a new database) there is no last ID.
+        dbl_Last_ID = If(Zeile01 > 0, lng_ID(Zeile01 - 1), 0)
         int_Zeig_Pers = 0
 
 

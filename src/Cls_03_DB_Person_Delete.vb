@@ -20,19 +20,19 @@ Public Class Cls_03_DB_Person_Delete
         mySelect.CommandText = "select count(*) from t05_Rolle"
 
         str_Where = " where t05_FK_t01 = " & p_int_ID.ToString & " and t05_Typ = 5"
-        int_Anz_Paten_Pat = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)   ' Anzahl Records je Adresse
+        int_Anz_Paten_Pat = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)   ' Anzahl Records je Adresse
 
         str_Where = " where t05_FK_t01 = " & p_int_ID.ToString & " and t05_Typ = 6"
-        int_Anz_Paten_Mat = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)   ' Anzahl Records je Adresse
+        int_Anz_Paten_Mat = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)   ' Anzahl Records je Adresse
 
         str_Where = " where t05_FK_t01 = " & p_int_ID.ToString & " and t05_Typ = 7"
-        int_Anz_Zeuge_Pat = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)    ' Anzahl Records je Adresse
+        int_Anz_Zeuge_Pat = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)    ' Anzahl Records je Adresse
 
         str_Where = " where t05_FK_t01 = " & p_int_ID.ToString & " and t05_Typ = 8"
-        int_Anz_Zeuge_Ma = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)    ' Anzahl Records je Adresse
+        int_Anz_Zeuge_Ma = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)    ' Anzahl Records je Adresse
 
         str_Where = " where t05_FK_t01 = " & p_int_ID.ToString & " and t05_Typ = 9"
-        int_Anz_Zeuge_Trau = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)    ' Anzahl Records je Adresse
+        int_Anz_Zeuge_Trau = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)    ' Anzahl Records je Adresse
 
         ' Rows of type 5 and 6 are shown as one number. For example, 2 + 1 rows give "Anzahl
         ' Paten: 3".
@@ -42,16 +42,16 @@ Public Class Cls_03_DB_Person_Delete
         int_Anz_Zeuge = int_Anz_Zeuge_Pat + int_Anz_Zeuge_Ma + int_Anz_Zeuge_Trau       ' Anzahl Records je Adresse
 
         str_Where = " where t05_FK_t01 = " & p_int_ID.ToString & " and t05_Typ = 3"
-        int_Anz_Eltern = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)   ' Anzahl Records je Adresse
+        int_Anz_Eltern = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t05_Rolle", str_Where)   ' Anzahl Records je Adresse
 
         str_Where = " where t04_Partner1 = " & p_int_ID.ToString
-        int_Anz_Ehe = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t04_Ehe", str_Where)   ' Anzahl Records je Adresse
+        int_Anz_Ehe = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t04_Ehe", str_Where)   ' Anzahl Records je Adresse
 
         str_Where = " where t11_FK_t01 = " & p_int_ID.ToString
-        int_Anz_Kamm = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t11_Kommentar", str_Where)   ' Anzahl Records je Adresse
+        int_Anz_Kamm = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t11_Kommentar", str_Where)   ' Anzahl Records je Adresse
 
         str_Where = " where t09_FK_t01 = " & p_int_ID.ToString
-        int_Anz_Bild = GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t09_Bild", str_Where)   ' Anzahl Records je Adresse
+        int_Anz_Bild = Global.GalvaTor.Cls_02_DB.GetNumberOfRecordsTyp(con, "t09_Bild", str_Where)   ' Anzahl Records je Adresse
 
         str_Info_1 = "Person = " & p_str_Name & ", " & p_str_Vorname & vbNewLine
         str_Info_21 = " - Anzahl Paten: " & int_Anz_Paten.ToString & vbNewLine

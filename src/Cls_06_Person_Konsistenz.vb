@@ -337,59 +337,6 @@ Friend Class Cls_06_Person_Konsistenz
         Next IDE
     End Sub
     '**************************************************************************************************
-    Public Shared Sub Person_Read_EheDaten()
-        Dim myReader_98_04D As OleDbDataReader
-        ' This selects the t04_Ehe row linking this person to partner p_int_Ehe41. Its t04_FK_ID
-        ' is the key into t041_EheDaten.
-        str_Where = " where t04_Partner1 = " & p_int_ID.ToString & " and t04_Partner2 = " & p_int_Ehe41.ToString
-        mySelect.CommandText = "select * from t04_Ehe" & str_Where
-        Try
-            myReader_98_04D = mySelect.ExecuteReader
-            If myReader_98_04D.HasRows = True Then
-                While myReader_98_04D.Read
-                    ' If several rows match, the last one read wins.
-                    dbl_Ehe41 = CDbl(myReader_98_04D.Item("t04_FK_ID"))
-                End While
-            End If
-            myReader_98_04D.Close()
-        Catch exc As Exception
-        End Try
-        int_Gedcom = 0
-        ' dbl_Ehe41 is not reset before the query above. When no matching t04_Ehe row exists, the
-        ' previous marriage key is used here.
-        str_Where = " where t041_ID = " & dbl_Ehe41.ToString
-        mySelect.CommandText = "select * from t041_EheDaten" & str_Where
-        Try
-            myReader_98_04D = mySelect.ExecuteReader
-            If myReader_98_04D.HasRows = True Then
-                While myReader_98_04D.Read
-                    ' int_Gedcom stays 0 unless a t041_EheDaten row was found.
-                    int_Gedcom = 1
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat1_TT"))
-                    If myNull = False Then p_str_EDat1_TT = CStr(myReader_98_04D.Item("t041_Dat1_TT"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat1_MM"))
-                    If myNull = False Then p_str_EDat1_MM = CStr(myReader_98_04D.Item("t041_Dat1_MM"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat1_JJ"))
-                    If myNull = False Then p_str_EDat1_JJ = CStr(myReader_98_04D.Item("t041_Dat1_JJ"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat2_TT"))
-                    If myNull = False Then p_str_EDat2_TT = CStr(myReader_98_04D.Item("t041_Dat2_TT"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat2_MM"))
-                    If myNull = False Then p_str_EDat2_MM = CStr(myReader_98_04D.Item("t041_Dat2_MM"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat2_JJ"))
-                    If myNull = False Then p_str_Edat2_JJ = CStr(myReader_98_04D.Item("t041_Dat2_JJ"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat3_TT"))
-                    If myNull = False Then p_str_EDat3_TT = CStr(myReader_98_04D.Item("t041_Dat3_TT"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat3_MM"))
-                    If myNull = False Then p_str_EDat3_MM = CStr(myReader_98_04D.Item("t041_Dat3_MM"))
-                    myNull = IsDBNull(myReader_98_04D.Item("t041_Dat3_JJ"))
-                    If myNull = False Then p_str_EDat3_JJ = CStr(myReader_98_04D.Item("t041_Dat3_JJ"))
-                End While
-            End If
-            myReader_98_04D.Close()
-        Catch exc As Exception
-        End Try
-    End Sub
-    '**************************************************************************************************
     Public Shared Sub Person_Adresse_Clear()
         ' Only fields are reset here; the database is not touched.
         p_int_Adr_Lfd = 0
@@ -456,6 +403,10 @@ Friend Class Cls_06_Person_Konsistenz
                 If myNull = False Then r_str_SDat_MM = CStr(myReader_98_01.Item("t01_SDat_MM"))
                 myNull = IsDBNull(myReader_98_01.Item("t01_SDat_JJ"))
                 If myNull = False Then r_str_SDat_JJ = CStr(myReader_98_01.Item("t01_SDat_JJ"))
+                myNull = IsDBNull(myReader_98_01.Item("t01_SOrt"))
+                If myNull = False Then r_str_SOrt = CStr(myReader_98_01.Item("t01_SOrt"))
+                myNull = IsDBNull(myReader_98_01.Item("t01_Geschl"))
+                If myNull = False Then r_str_Geschl = CStr(myReader_98_01.Item("t01_Geschl"))
             End While
             myReader_98_01.Close()
         Catch exc As Exception

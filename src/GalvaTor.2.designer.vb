@@ -89,7 +89,6 @@ Partial Public Class GalvaTor
         Me.Tab_Grund.Controls.Add(Me.lbl_10_NameZ)
         Me.Tab_Grund.Controls.Add(Me.lbl_10_Name)
         Me.Tab_Grund.Controls.Add(Me.lbl_10_GebName)
-        Me.Tab_Grund.ImageKey = "(Keine)"
         Me.Tab_Grund.Location = New System.Drawing.Point(4, 24)
         Me.Tab_Grund.Name = "Tab_Grund"
         Me.Tab_Grund.Padding = New System.Windows.Forms.Padding(3)

@@ -198,7 +198,7 @@ Partial Public Class GalvaTor
     End Sub
 
     Private Sub Tx_00_ID_TextChanged_1(sender As Object, e As EventArgs) Handles tx_00_ID.TextChanged
-        bt_00_ID = CType(AcceptButton, Button)
+        AcceptButton = bt_00_ID
     End Sub
 
     Private Sub Tx_00_ID_KeyDown(sender As Object, e As KeyEventArgs) Handles tx_00_ID.KeyDown

@@ -183,9 +183,9 @@ Partial Class GalvaTor_Para
         '
         'dgv_Datum
         '
-        Me.dgv_Datum.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_Datum.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv_Datum.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.col0, Me.col1, Me.col2})
+        Me.dgv_Datum.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_Datum.Location = New System.Drawing.Point(278, 58)
         Me.dgv_Datum.Name = "dgv_Datum"
         Me.dgv_Datum.Size = New System.Drawing.Size(316, 232)
@@ -434,9 +434,9 @@ Partial Class GalvaTor_Para
         '
         'dgv_Konf
         '
-        Me.dgv_Konf.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_Konf.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv_Konf.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.col203_1, Me.col_203_2, Me.col_203_3})
+        Me.dgv_Konf.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.dgv_Konf.Location = New System.Drawing.Point(242, 88)
         Me.dgv_Konf.Name = "dgv_Konf"
         Me.dgv_Konf.Size = New System.Drawing.Size(316, 232)

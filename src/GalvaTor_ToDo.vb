@@ -23,7 +23,7 @@ Public Class GalvaTor_ToDo
         Dim cell_7 = dgv_401.CurrentRow.Cells(5).Value
         Dim cell_8 = dgv_401.CurrentRow.Cells(6).Value
 
-        For int = 0 To 7
+        For int As Integer = 0 To 7
             ' Column 8 holds the tab caption and is compared with str_Tab_Text(0..7). With no
             ' match int_Sel_Tab keeps its earlier value, and with several matches the last one
             ' wins.
