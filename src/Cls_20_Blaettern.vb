@@ -1,7 +1,7 @@
 Public Class Cls_20_Blaettern
     Public Shared Sub Blaettern_First() ' FIRST
         ' Set before Tab_Reiter_Change so the switch uses this direction.
-        Cls_00_Def.int_Sel_TabY = Cls_00_Def.int_Sel_TabX * (-1)
+        Cls_00_Def.int_Sel_TabY = (Cls_00_Def.int_Sel_TabX + 1) * (-1)
         Cls_04_Util.Tab_Reiter_Change()
         Cls_00_Def.int_Zeig_Pers = 0
         Cls_00_Def.dbl_ID = Cls_00_Def.lng_ID(CInt(Cls_00_Def.int_Zeig_Pers))
@@ -15,7 +15,7 @@ Public Class Cls_20_Blaettern
         Cls_02_DB_Person_Read.Person_Read_01()
     End Sub
     Public Shared Sub Blaettern_Before() ' BEFORE 
-        Cls_00_Def.int_Sel_TabY = Cls_00_Def.int_Sel_TabX * (-1)
+        Cls_00_Def.int_Sel_TabY = (Cls_00_Def.int_Sel_TabX + 1) * (-1)
         Cls_04_Util.Tab_Reiter_Change()
         ' At index 0 the same person is read again.
         If Cls_00_Def.int_Zeig_Pers > 0 Then
@@ -25,7 +25,7 @@ Public Class Cls_20_Blaettern
         Cls_02_DB_Person_Read.Person_Read_01()
     End Sub
     Public Shared Sub Blaettern_Next() ' NEXT
-        Cls_00_Def.int_Sel_TabY = Cls_00_Def.int_Sel_TabX + (-1)
+        Cls_00_Def.int_Sel_TabY = (Cls_00_Def.int_Sel_TabX + 1) * (-1)
         Cls_04_Util.Tab_Reiter_Change()
         ' Stops at the last index; with dbl_Max = 5 the index never passes 4.
         If Cls_00_Def.int_Zeig_Pers < Cls_00_Def.dbl_Max - 1 Then
@@ -35,7 +35,7 @@ Public Class Cls_20_Blaettern
         Cls_02_DB_Person_Read.Person_Read_01()
     End Sub
     Public Shared Sub Blaettern_Last() ' LAST
-        Cls_00_Def.int_Sel_TabY = Cls_00_Def.int_Sel_TabX + (-1)
+        Cls_00_Def.int_Sel_TabY = (Cls_00_Def.int_Sel_TabX + 1) * (-1)
         Cls_04_Util.Tab_Reiter_Change()
         Cls_00_Def.int_Zeig_Pers = Cls_00_Def.dbl_Max - 1
         Cls_00_Def.dbl_ID = Cls_00_Def.lng_ID(CInt(Cls_00_Def.int_Zeig_Pers))

@@ -37,10 +37,16 @@ Public Module TestDb
         Tab_Neu_t31() : Tab_Basis_t31() : Tab_Neu_t32() : Tab_Neu_t33()
         Tab_Neu_t88() : Tab_Neu_t91() : Tab_Neu_t92() : Tab_Neu_t99()
         con.Close()
-        Load_INI()
-        Open_DB()
-        Open_Para()
-        Grundwerte()
+        ' The start: the first time the main window is shown (GalvaTor_Load), later its steps.
+        If Haupt.Visible Then
+            Load_INI()
+            Open_DB()
+            Open_Para()
+            Grundwerte()
+            Global.GalvaTor.Cls_20_Blaettern.Blaettern_First()
+        Else
+            Haupt.Show()
+        End If
         Return str_Dir
     End Function
 
