@@ -155,7 +155,7 @@ Friend Class Cls_02_DB_Neu
     ' FileMode.Create empties the file, which is why every line was read into str_IN1 first.
     Dim fs5 As New FileStream(str_ini, FileMode.Create)
     Dim sw5 As New StreamWriter(fs5)
-    For z1 = 1 To zaehler1
+    For z1 = 1 To zaehler1 - 1
       Line = str_IN1(z1)
 
       sw5.WriteLine(Line)

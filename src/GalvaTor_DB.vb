@@ -20,7 +20,7 @@ Public Class GalvaTor_DB
 
     End Sub
 
-    Private Sub Bt_DBC_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_DBC_OK.Click, bt_DBC_OK.Click
+    Private Sub Bt_DBC_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_DBC_OK.Click
 
         ' Change_Ini must rewrite the ini before Load_INI rereads it, so the new name takes
         ' effect.
@@ -44,7 +44,7 @@ Public Class GalvaTor_DB
 
     End Sub
 
-    Private Sub Bt_DBC_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_DBC_Cancel.Click, bt_DBC_Cancel.Click
+    Private Sub Bt_DBC_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_DBC_Cancel.Click
         Me.Close()
     End Sub
 

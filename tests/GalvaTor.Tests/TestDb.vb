@@ -12,11 +12,18 @@ Public Module TestDb
         End Get
     End Property
 
-    Public Function NeueDB(Optional str_Name As String = "TestDB") As String
-        Dim str_Dir As String = Path.Combine(Path.GetTempPath(), "GalvaTorTest", Guid.NewGuid().ToString("N"))
+    ''' <param name="str_Dir">the folder of an earlier NeueDB, to add a second database beside it</param>
+    Public Function NeueDB(Optional str_Name As String = "TestDB", Optional str_Dir As String = Nothing) As String
+        If str_Dir Is Nothing Then str_Dir = Path.Combine(Path.GetTempPath(), "GalvaTorTest", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(str_Dir)
         Directory.SetCurrentDirectory(str_Dir)
-        File.WriteAllText("GalvaTor.ini", "[NM01]=" & str_Dir & vbLf & "[NM02]=" & str_Name & vbLf & "[N200]=" & vbLf & "[N201]=" & str_Name & vbLf)
+        Dim str_Ini As String = "[NM01]=" & str_Dir & vbLf & "[NM02]=" & str_Name & vbLf & "[N200]=" & vbLf
+        Dim n As Integer = 1
+        For Each d As String In Directory.GetDirectories(str_Dir).Select(AddressOf Path.GetFileName).Concat({str_Name}).Distinct()
+            str_Ini &= "[N2" & n.ToString("00") & "]=" & d & vbLf
+            n += 1
+        Next
+        File.WriteAllText("GalvaTor.ini", str_Ini)
         If con.State = ConnectionState.Open Then con.Close()
         str_DBPfad1 = str_Dir
         str_DBName = str_Name
