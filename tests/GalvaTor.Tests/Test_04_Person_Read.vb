@@ -65,6 +65,46 @@ Public Class Test_04_Person_Read
         Assert.That(Haupt.tx_10_Vorname.Text, [Is].EqualTo("Otto"))
     End Sub
 
+    ' A click on a grid row, as the user makes it: current row, then the grid's CellClick event.
+    Private Sub Zeile_Klicken(dgv As DataGridView, zeile As Integer)
+        dgv.CurrentCell = dgv.Rows(zeile).Cells(1)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(1, zeile)})
+    End Sub
+
+    <Test>
+    Public Sub GridKlick_OeffnetKindGeschwisterPartnerPateUndZeuge()
+        Familie()
+        Person(8, "Zeuge", "Zacharias", "M")
+        Sql("insert into t05_Rolle values (3, 3, 8, 8)")
+        Sql("insert into t05_Rolle values (4, 8, 7, 3)")
+        For Each f As String() In {({"dgv_Kinder", "Paul"}), ({"dgv_Geschwister", "Eva"}), ({"dgv_Ehen", "Maria"}), ({"dgv_11_Paten", "Otto"}), ({"dgv_13_TZ1", "Zacharias"})}
+            dbl_ID = 3
+            Cls_02_DB_Person_Read.Person_Read_01()
+            Zeile_Klicken(CType(Haupt.Controls.Find(f(0), True)(0), DataGridView), 0)
+            Assert.That(Haupt.tx_10_Vorname.Text, [Is].EqualTo(f(1)), f(0))
+        Next
+        ' the witness's page 17 lists the married person
+        Zeile_Klicken(Haupt.dgv_17_Zeugen, 0)
+        Assert.That(Haupt.tx_10_Vorname.Text, [Is].EqualTo("Hans"))
+    End Sub
+
+    <Test>
+    Public Sub ZweiteEhe_WaehltIhreEhedaten()
+        Familie()
+        Person(9, "Zweit", "Frieda", "F")
+        Sql("insert into t041_EheDaten (t041_ID, t041_Dat1_JJ, t041_Ort1) values (2, '1920', 'Köln')")
+        Sql("insert into t04_Ehe values (3, 3, 9, 2)")
+        Sql("insert into t04_Ehe values (4, 9, 3, 2)")
+        dbl_ID = 3
+        Cls_02_DB_Person_Read.Person_Read_01()
+        Assert.That(Haupt.lby_13_Partner.Items.Count, [Is].EqualTo(2))
+        Haupt.lby_13_Partner.SelectedIndex = 1
+        Assert.That(Haupt.tx_13_Ort1.Text & " " & Haupt.tx_13_Dat1_JJ.Text, [Is].EqualTo("Köln 1920"))
+        Assert.That(dbl_T41_ID, [Is].EqualTo(2))
+        Haupt.lby_13_Partner.SelectedIndex = 0
+        Assert.That(Haupt.tx_13_Ort1.Text, [Is].EqualTo("Bonn"))
+    End Sub
+
     <Test>
     Public Sub SprungZurID_UndZuVaterUndMutter()
         Familie()
