@@ -115,8 +115,8 @@ Public Class Cls_04_Util
         str_Tab_Event(2) = "Taufe"
         str_Tab_Event(3) = "Tod"
         str_Tab_Event(4) = "Beerdigung"
-        str_Tab_Event(5) = "Ehe Kirche"
-        str_Tab_Event(6) = "Ehe Standesamt"
+        str_Tab_Event(5) = "Ehe Standesamt"
+        str_Tab_Event(6) = "Ehe Kirche"
         str_Tab_Event(7) = "Alle"
 
     End Sub

@@ -324,7 +324,7 @@ Public Class Cls_05_Strukturen
         't08 Ehrentexte
         Cls_00_Def.str_DBS_t08 = " ("
         Cls_00_Def.str_DBS_t08 = Cls_00_Def.str_DBS_t08 & "t08_ID, "
-        Cls_00_Def.str_DBS_t08 = Cls_00_Def.str_DBS_t08 & "t08_a04_ID, "
+        Cls_00_Def.str_DBS_t08 = Cls_00_Def.str_DBS_t08 & "t08_a04_t01, "
         Cls_00_Def.str_DBS_t08 = Cls_00_Def.str_DBS_t08 & "t08_Event, "
         ' The person column is named t08_t01_ID here and t13_ID_t01 in t13, not FK_t01 as in t05,
         ' t06, t07, t09, t11, t88, t92 and t99. A search for "FK_t01" misses these two tables.

@@ -5,7 +5,8 @@ Public Class GalvaTor_Orte
         cbx_t08_Event.DropDownStyle = ComboBoxStyle.DropDownList
         cbx_t08_Ort.DropDownStyle = ComboBoxStyle.DropDownList
         cbx_t08_Event.DataSource = str_Tab_Event
-        cbx_t08_Ort.DataSource = str_Para_Ort1_Bez
+        ' Leere Plätze (Nothing) als "", sonst lehnt die Combo die Liste ab; der Index bleibt die Ortsnummer
+        cbx_t08_Ort.DataSource = Array.ConvertAll(str_Para_Ort1_Bez, Function(s) If(s, ""))
     End Sub
 
     Private Sub Bt_t08_Neu_Click(sender As Object, e As EventArgs) Handles bt_t08_Neu.Click
@@ -22,6 +23,8 @@ Public Class GalvaTor_Orte
         int_Info_Type = 2
         GalvaTor_Info.Show()
         Cursor = Cursors.WaitCursor
+        ' Die angezeigte Person merken: das Lesen unten überschreibt dbl_ID und die p_-Felder
+        Dim dbl_Merk_ID As Double = dbl_ID
 
         mySelect.Connection = con
         mySelect.CommandText = "delete * from t08_Orte"
@@ -29,7 +32,8 @@ Public Class GalvaTor_Orte
 
         ID_Tab_Fuell()
 
-        For i = 0 To int_Ged_Anz
+        ' lng_ID hat int_Ged_Anz Personen ab Index 0; der letzte Platz bleibt 0
+        For i = 0 To int_Ged_Anz - 1
             ' Reset for every person so a place from the previous person is not inserted when this
             ' person's field is empty.
             int_GOrt = 0
@@ -38,6 +42,9 @@ Public Class GalvaTor_Orte
             int_BOrt = 0
             int_EOrt1 = 0
             int_EOrt2 = 0
+            ' Person_Read_EheDaten setzt die Eheorte nur, wenn es eine Ehe gibt
+            p_str_EOrt1 = ""
+            p_str_EOrt2 = ""
             dbl_ID = lng_ID(i)
             Person_Read_t01_Basis()
 
@@ -106,6 +113,8 @@ Public Class GalvaTor_Orte
         Next i
         GalvaTor_Info.Close()
         Cursor = Cursors.Default
+        dbl_ID = dbl_Merk_ID
+        Person_Read_01()
     End Sub
 
     Sub Ort_Search(str_VOrt As String)
@@ -147,8 +156,9 @@ Public Class GalvaTor_Orte
     Sub Ort_t08_Select()
 
         Dim str_SWhere As String
+        Dim dbl_Merk_ID As Double = dbl_ID
 
-        str_SWhere = " where t08_a04_ID = " & int_Sel_Ort.ToString
+        str_SWhere = " where t08_a04_t01 = " & int_Sel_Ort.ToString
         If int_Sel_Event < 7 Then str_SWhere += " and t08_Event = " & int_Sel_Event.ToString
 
         Dim int_Anz As Integer = GetNumberOfRecordsTyp(con, "t08_Orte", str_SWhere)
@@ -206,21 +216,23 @@ Public Class GalvaTor_Orte
             End With
 
         Next i1
+        ' Die angezeigte Person wieder lesen, damit ein Speichern nicht die zuletzt gelistete trifft
+        dbl_ID = dbl_Merk_ID
+        Person_Read_01()
 
     End Sub
 
     Private Sub Cbx_t08_Ort_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbx_t08_Ort.SelectedIndexChanged
         ' The combo lists str_Para_Ort1_Bez, so its index is the same place number that Ort_Search
-        ' writes into t08_a04_ID.
+        ' writes into t08_a04_t01.
         int_Sel_Ort = cbx_t08_Ort.SelectedIndex
     End Sub
 
     Private Sub Cbx_t08_Event_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbx_t08_Event.SelectedIndexChanged
         int_Sel_Event = cbx_t08_Event.SelectedIndex
         str_Sel_Event = cbx_t08_Event.SelectedItem
-        ' Combo indexes start at 0 and the stored event codes start at 1, so index 0 becomes code
-        ' 1; a value of 7 or more skips the event filter in Ort_t08_Select.
-        int_Sel_Event += 1
+        ' str_Tab_Event starts with an empty entry, so the combo index is the stored event code
+        ' (1 to 6); 7 ("Alle") skips the event filter in Ort_t08_Select.
     End Sub
 
     Private Sub Dgv_Orte_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_Orte.CellClick
