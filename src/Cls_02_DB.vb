@@ -777,14 +777,18 @@ Class Cls_02_DB
         str_Tab = "t13_Event = '" & int_t13_Event.ToString & "', "
         str_Tab = str_Tab & "t13_Ort = '" & int_t13_Ort.ToString & "', "
         str_Tab = str_Tab & "t13_KB = '" & int_t13_Kb.ToString & "', "
-        ' The ? placeholders are bound by position; @Quelle must be added before @Datum, as in the
-        ' two AddWithValue calls below.
+        ' The ? placeholders are bound by position; the AddWithValue calls below follow the order
+        ' Detail, Quelle, Datum, Bemerkung, as in Quellen_Insert.
+        str_Tab = str_Tab & "t13_Detail = ?, "
         str_Tab = str_Tab & "t13_Quelle = ?, "
-        str_Tab = str_Tab & "t13_Datum = ?"
+        str_Tab = str_Tab & "t13_Datum = ?, "
+        str_Tab = str_Tab & "t13_Bemerkung = ?"
         mySelect.CommandText = "update t13_Quelle set " & str_Tab & " where t13_ID = " & t13_Tab_ID(int_QuellenTyp).ToString
         mySelect.Parameters.Clear()
+        mySelect.Parameters.AddWithValue("@Detail", If(str_QX4, ""))
         mySelect.Parameters.AddWithValue("@Quelle", If(str_QXNeu, ""))
-        mySelect.Parameters.AddWithValue("@Datum", If(str_AktDatP, ""))
+        mySelect.Parameters.AddWithValue("@Datum", GalvaTor_Quelle.tx_3x_Datum.Text)
+        mySelect.Parameters.AddWithValue("@Bemerkung", If(str_Q_Bemerk, ""))
         DB_Execute()
         mySelect.Parameters.Clear()
         GalvaTor_Quelle.Close()

@@ -106,8 +106,8 @@ Public Class Cls_04_Util
         str_QuellenTyp(6) = "Komm. Kirche"
         str_QuellenTyp(7) = "Beerd. Kirche"
         str_QuellenTyp(8) = "Beerd. Standesamt"
-        str_QuellenTyp(9) = "Ehe Kirche"
-        str_QuellenTyp(10) = "Ehe Standesamt"
+        str_QuellenTyp(9) = "Ehe Standesamt"
+        str_QuellenTyp(10) = "Ehe Kirche"
         str_QuellenTyp(11) = "Scheidung Standesamt"
 
         str_Tab_Event(0) = ""

@@ -458,12 +458,14 @@ Public Class Cls_05_Strukturen
         't32 Orte
         Cls_00_Def.str_DBS_t32 = " ("
         Cls_00_Def.str_DBS_t32 = Cls_00_Def.str_DBS_t32 & "t32_ID, "
+        Cls_00_Def.str_DBS_t32 = Cls_00_Def.str_DBS_t32 & "t32_Typ, "
         Cls_00_Def.str_DBS_t32 = Cls_00_Def.str_DBS_t32 & "t32_Ort, "
         Cls_00_Def.str_DBS_t32 = Cls_00_Def.str_DBS_t32 & "t32_Bemerkung) "
         '=====================================================================================================================
         't33 Details (Kirchen usw ...)
         Cls_00_Def.str_DBS_t33 = " ("
         Cls_00_Def.str_DBS_t33 = Cls_00_Def.str_DBS_t33 & "t33_ID, "
+        Cls_00_Def.str_DBS_t33 = Cls_00_Def.str_DBS_t33 & "t33_Ort, "
         Cls_00_Def.str_DBS_t33 = Cls_00_Def.str_DBS_t33 & "t33_Detail, "
         Cls_00_Def.str_DBS_t33 = Cls_00_Def.str_DBS_t33 & "t33_Bemerkung) "
 

@@ -1109,8 +1109,8 @@ Public Class Cls_09_Mask_Person
             .tx_13_Ort1.Text = p_str_EOrt1
             .tx_13_Ort2.Text = p_str_EOrt2
             ' Marriage sources come from p_str_Quelle slots 9 to 11.
-            .lbl_13_IUrk1.Text = p_str_Quelle(10)
-            .lbl_13_IUrk2.Text = p_str_Quelle(9)
+            .lbl_13_IUrk1.Text = p_str_Quelle(9)
+            .lbl_13_IUrk2.Text = p_str_Quelle(10)
             .lbl_13_IUrk3.Text = p_str_Quelle(11)
 
             .tx_13_Beamter.Text = p_str_EBeamter

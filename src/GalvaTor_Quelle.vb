@@ -42,6 +42,8 @@ Public Class GalvaTor_Quelle
         If int_QuellenTyp = 8 Then lbl_3x_Event.Text = (p_str_BUrk2)
         lbl_3x_Event.Text = (p_str_Quelle(int_QuellenTyp))
 
+        ' Teile, Detail und Bemerkung eines früheren Aufrufs nicht in diese Quelle übernehmen
+        str_QX1 = "" : str_QX2 = "" : str_QX3 = "" : str_QX4 = "" : str_Q_Bemerk = ""
         ' A flag of 0 means the event has no stored source yet: the date is prefilled and OK will
         ' insert. Otherwise the stored values are loaded, Delete is shown, and OK will update.
         If int_Event_OK(int_QuellenTyp) = 0 Then
@@ -89,6 +91,7 @@ Public Class GalvaTor_Quelle
     End Sub
 
     Private Sub Cbx_t32_Ort_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_t32_Ort.SelectedIndexChanged
+        str_Sel32_Bez = cbx_t32_Ort.SelectedItem
         Pos_Tab_Ermitteln32()
     End Sub
 
@@ -162,8 +165,12 @@ Public Class GalvaTor_Quelle
     Private Sub Listbox1_Fuellen()
         Dim int_Help As Integer = 0
         cbx_t31_Bez.Items.Clear()
+        lbx_E31.Items.Clear()
+        dgv_Q1.Rows.Clear()
 
         For int_Help = 1 To int_AnzQ1
+            ' str_Q1 is indexed by t31_ID; an ID that is not in use leaves an empty slot
+            If str_Q1(int_Help) Is Nothing Then Continue For
             cbx_t31_Bez.Items.Add(str_Q1(int_Help))
             lbx_E31.Items.Add(str_Q1(int_Help))
 
@@ -385,8 +392,8 @@ Public Class GalvaTor_Quelle
             DB_Tab_High("t32_ID", "t32_Q2")
             dbl_Max_ID = dbl_Max_ID + 1
             Dim int_VG As Integer
-            ' The stored parent is the selection plus one, e.g. selection 4 is written as 5.
-            int_VG = int_Sel_t31 + 1
+            ' The stored parent is the selected level 1 ID (the index into str_Q1).
+            int_VG = int_Sel_t31
             str_DBD_t32 = " values ('" + dbl_Max_ID.ToString + "',"
             str_DBD_t32 = str_DBD_t32 + "'" + int_VG.ToString + "',"
             str_DBD_t32 = str_DBD_t32 + "'" + Replace(tx_QN2_Bez.Text, "'", "''") + "',"
@@ -435,8 +442,8 @@ Public Class GalvaTor_Quelle
             DB_Tab_High("t33_ID", "t33_Q3")
             dbl_Max_ID = dbl_Max_ID + 1
             Dim int_VG As Integer
-            ' Parent stored as selection plus one, as for level 2.
-            int_VG = int_Sel_t32 + 1
+            ' Parent stored as the selected level 2 ID, as for level 2.
+            int_VG = int_Sel_t32
             str_DBD_t33 = " values ('" + dbl_Max_ID.ToString + "',"
             str_DBD_t33 = str_DBD_t33 + "'" + int_VG.ToString + "',"
             str_DBD_t33 = str_DBD_t33 + "'" + Replace(tx_QN3_Bez.Text, "'", "''") + "',"
@@ -586,6 +593,9 @@ Public Class GalvaTor_Quelle
             myReader.Close()
 
             Dim int_Help2 As Integer
+            ' Die angezeigte Person merken: Person_Read_t01_Basis überschreibt dbl_ID und die p_-Felder
+            Dim dbl_Merk_ID As Double = dbl_ID
+            dgv_OrtName.Rows.Clear()
             For int_Help2 = 0 To int_Help - 1
                 dbl_ID = int_EVI(int_Help2)
                 Person_Read_t01_Basis()
@@ -595,6 +605,8 @@ Public Class GalvaTor_Quelle
                     .Rows.Add(dbl_ID.ToString("####0"), p_str_Name, p_str_Vorname, str_QuellenTyp(int_EV(int_Help2)), str_EV(int_Help2), str_ED(int_Help2))
                 End With
             Next
+            dbl_ID = dbl_Merk_ID
+            Person_Read_01()
         End If
     End Sub
 
