@@ -367,6 +367,7 @@ Public Class GalvaTor_Quelle
         mySelect.CommandText = "update t31_Q1 set " + str_Tab +
              " where t31_ID = " + int_Sel_t31.ToString
         DB_Execute()
+        Fuellen_Quellen_Q1()
 
     End Sub
 
@@ -419,6 +420,7 @@ Public Class GalvaTor_Quelle
         mySelect.CommandText = "update t32_Q2 set " + str_Tab +
              " where t32_ID = " + int_Sel_t32.ToString
         DB_Execute()
+        Fuellen_Quellen_Q2()
 
 
     End Sub
@@ -469,6 +471,7 @@ Public Class GalvaTor_Quelle
         mySelect.CommandText = "update t33_Q3 set " + str_Tab +
              " where t33_ID = " + int_Sel_t33.ToString
         DB_Execute()
+        Fuellen_Quellen_Q3()
 
 
     End Sub

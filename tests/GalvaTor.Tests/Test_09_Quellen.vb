@@ -69,6 +69,12 @@ Public Class Test_09_Quellen
         Assert.That(Wert("select t32_Typ || '|' || t32_Ort from t32_Q2 where t32_ID = 1"), [Is].EqualTo("1|St. Peter Köln"))
         Assert.That(Wert("select t33_Ort || '|' || t33_Detail from t33_Q3 where t33_ID = 1"), [Is].EqualTo("1|Taufen 1"))
         Q.Close()
+        ' the window opened again offers the changed names
+        Haupt.bt_00_Quelle.PerformClick()
+        Q.lbx_E31.SelectedItem = "Kirchenbuch"
+        Q.lbx_t32.SelectedItem = "St. Peter Köln"
+        Assert.That(Q.lbx_t33.Items.Cast(Of String).ToArray(), [Is].EqualTo({"Taufen 1"}))
+        Q.Close()
     End Sub
 
     <Test>
