@@ -966,7 +966,7 @@ Class Cls_02_DB
         Dim str_Gtt As String = ""
         Dim str_Gmm As String = ""
         Dim str_Gjj As String = ""
-        GalvaTor_Search.dgv_91_Tab.ClearSelection()
+        GalvaTor_Search.dgv_91_Tab.Rows.Clear()
         ' Aktuelle (selektire) Anzahl
         mySelect.Connection = con
         mySelect.CommandText = "select count(*) from t01_Person " & str_Where
@@ -976,8 +976,8 @@ Class Cls_02_DB
         str_Sel_Anz = " / Selektiert: " & int_Anz.ToString
         GalvaTor_Search.Text = CStr(str_Search_Header + str_Sel_Anz)
 
-        ' With no hits this sets int_Total_Error = 1 and returns before any array is resized or
-        ' the grid is touched.
+        ' With no hits this sets int_Total_Error = 1 and returns before any array is resized; the
+        ' grid stays empty.
         If int_Anz = 0 Then
             MsgBox("Keine Treffer!")
             int_Total_Error = 1

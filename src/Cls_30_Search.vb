@@ -305,9 +305,9 @@ Public Class Cls_30_Search
         End If
 
         ' Any non-empty von text is greater than an empty one, so an empty von field always passes
-        ' this check.
+        ' this check. Letter case does not count, as in the database's own comparison.
         If Frm.tx_91_Name_bis.Text > "" Then
-            If Frm.tx_91_Name_bis.Text < Frm.tx_91_Name_von.Text Then
+            If StrComp(Frm.tx_91_Name_bis.Text, Frm.tx_91_Name_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Name-bis  ist kleiner als   Name-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -315,7 +315,7 @@ Public Class Cls_30_Search
         End If
 
         If Frm.tx_91_Vorname_bis.Text > "" Then
-            If Frm.tx_91_Vorname_bis.Text < Frm.tx_91_Vorname_von.Text Then
+            If StrComp(Frm.tx_91_Vorname_bis.Text, Frm.tx_91_Vorname_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Vorname-bis  ist kleiner als   Vorname-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -323,7 +323,7 @@ Public Class Cls_30_Search
         End If
 
         If Frm.tx_91_GOrt_bis.Text > "" Then
-            If Frm.tx_91_GOrt_bis.Text < Frm.tx_91_GOrt_von.Text Then
+            If StrComp(Frm.tx_91_GOrt_bis.Text, Frm.tx_91_GOrt_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Geburtsort-bis  ist kleiner als   Geburtsort-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -331,7 +331,7 @@ Public Class Cls_30_Search
         End If
 
         If Frm.tx_91_SOrt_bis.Text > "" Then
-            If Frm.tx_91_SOrt_bis.Text < Frm.tx_91_SOrt_von.Text Then
+            If StrComp(Frm.tx_91_SOrt_bis.Text, Frm.tx_91_SOrt_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Sterbeort-bis  ist kleiner als   Sterbeort-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -539,6 +539,8 @@ Public Class Cls_30_Search
             str_Where &= "(t01_Geschl = '" & Sql_Str(Frm.tx_91_Geschlecht.Text) & "')"
             int_Where += 1
         End If
+        ' No condition (only bis values): no filter, all persons.
+        If int_Where = 0 Then str_Where = ""
 
         Frm = Nothing
 
