@@ -53,7 +53,7 @@ Public Class Cls_03_DB_Person_Update
     Public Shared Sub Person_Vater_Update()
         str_Where = " where t01_ID = " & dbl_ID.ToString
         str_Tab = "t01_Vater = " & dbl_Sel_ID.ToString
-        str_Tab &= " and t01_AendDat = " & str_AktDat
+        str_Tab &= ", t01_AendDat = '" & str_AktDat & "'"
         mySelect.CommandText = "update t01_Person set " & str_Tab & str_Where
         Call DB_Execute()
     End Sub
@@ -61,7 +61,7 @@ Public Class Cls_03_DB_Person_Update
     Public Shared Sub Person_Mutter_Update()
         str_Where = " where t01_ID = " & dbl_ID.ToString
         str_Tab = "t01_Mutter = " & dbl_Sel_ID.ToString
-        str_Tab &= " and t01_AendDat = " & str_AktDat
+        str_Tab &= ", t01_AendDat = '" & str_AktDat & "'"
         mySelect.CommandText = "update t01_Person set " & str_Tab & str_Where
         Call DB_Execute()
     End Sub
@@ -91,7 +91,6 @@ Public Class Cls_03_DB_Person_Update
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "'0',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
@@ -100,22 +99,7 @@ Public Class Cls_03_DB_Person_Update
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "'0',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ')"
         mySelect.CommandText = "insert into t041_EheDaten " & str_DBS_t041 & str_DBD_t041
         int_Merk_Tab_Ehe = 1

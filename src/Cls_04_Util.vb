@@ -653,8 +653,8 @@ Public Class Cls_04_Util
         int_Merk_Plausi_Search = 0
         Person_Read_Search()
         ' Same rules as Plausi_Vater but with the int_Delta_Mutter limits; the mother must be
-        ' marked "W".
-        If s_str_Geschl <> "W" Then
+        ' marked "F", the letter the program stores for a woman.
+        If s_str_Geschl <> "F" Then
             MsgBox("Geschlechtsangabe Mutter falsch")
             int_Merk_Plausi_Search = 1
         Else
