@@ -37,6 +37,9 @@ Public Class Cls_30_Search
         Frm.tx_91_SDat_P2_bis.Text = "."
         ' Tab order and read-only state are applied again after each clear.
         TabPos_91()
+        ' The form is only hidden after a pick, so Load (Mask_Pos_91) does not run again: quick
+        ' entry is offered here on each opening, for the search types above 1.
+        Frm.bt_91_Neu.Visible = int_Merk_STyp > 1
         ' This clears only the local reference. The form itself stays open and keeps its entries.
         Frm = Nothing
     End Sub

@@ -21,7 +21,11 @@ Public Class GalvaTor_PersK
 
         '==== Aufruf zum Ändern des Ansicht-Status 
         '(Aktivitäts-Status) für den absendenden Bildschirm 
+        ' The task belongs to the person shown in the main window, as in the GenMaster import.
+        dbl_Pers_ID = dbl_ID
         Cls_03_DB_Person_Update.Person_Aufgabe_Insert()
+        ' The task insert has put the task ID into dbl_Max_ID; the person takes the ID shown here.
+        dbl_Max_ID = Val(tx_301_ID.Text)
         Cls_03_DB_Person_Update.Person_T01_Aufgabe_Insert()
 
         ' This is set before the link calls and the read below, so any of them that reads
