@@ -975,6 +975,11 @@ Class Cls_02_DB
         int_Anz = Cls_02_DB.GetNumberOfRecordsTyp(con, "t01_Person", str_Where)
         str_Sel_Anz = " / Selektiert: " & int_Anz.ToString
         GalvaTor_Search.Text = CStr(str_Search_Header + str_Sel_Anz)
+        ' t91_Person holds the selection for GalvaTor_Sort.
+        mySelect.CommandText = "delete * from t91_Person"
+        DB_Execute()
+        mySelect.CommandText = "insert into t91_Person" & str_DBS_t01 & "select" & Replace(Replace(str_DBS_t01, "(", ""), ")", "") & "from t01_Person " & str_Where
+        DB_Execute()
 
         ' With no hits this sets int_Total_Error = 1 and returns before any array is resized; the
         ' grid stays empty.

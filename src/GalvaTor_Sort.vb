@@ -107,6 +107,11 @@ Public Class GalvaTor_Sort
         myAdapter.Fill(myDataSet, "t91_Person")
 
         myDataView = New DataView(myDataSet.Tables("t91_Person"))
+        ' The search list is shown again in this order, with the columns of DB_Tab_First.
+        GalvaTor_Search.dgv_91_Tab.Rows.Clear()
+        For Each r As DataRowView In myDataView
+            GalvaTor_Search.dgv_91_Tab.Rows.Add(r("t01_ID").ToString, r("t01_Name"), r("t01_GebName"), r("t01_Vorname"), r("t01_GDat"), r("t01_GOrt"), r("t01_SDat"), r("t01_SOrt"), r("t01_GDat_Sort"), r("t01_SDat_Sort"))
+        Next
 
         Me.Close()
     End Sub
@@ -117,6 +122,10 @@ Public Class GalvaTor_Sort
 
     Private Sub Bt_Clear_Click(sender As Object, e As EventArgs) Handles Bt_Sort_Clear.Click
         Sort_Clear()
+        ' Löschen also drops the stored ranks, which emptying the boxes leaves.
+        For i As Integer = 0 To 9
+            int_Sort_Wert(i) = 0
+        Next
     End Sub
 
     Private Sub Sort_Clear()
@@ -169,6 +178,8 @@ Public Class GalvaTor_Sort
                 int_Count_Feld = int_Count_Feld + 1
             End If
         Next
+        ' No rank given: the list keeps the order of the search.
+        If int_Count_Feld = 0 Then str_Order = ""
 
     End Sub
     Private Sub Sort_Plausi()
