@@ -49,6 +49,8 @@ Public Class GalvaTor_Search
         ' Drucke die DataGridView
         '
 
+        ' An empty list (no search yet, no hits) has no rows to print.
+        If dgv_91_Tab.Rows.Count = 0 Then Exit Sub
         PrintDialogS.ShowDialog()
         ' This must run before Print(), because PrintPage divides every column width by
         ' int_GBreite.
@@ -222,8 +224,8 @@ Public Class GalvaTor_Search
     End Sub
 
     ''' <summary>
-    ''' Sums int_Druck_Spalte over indexes 0 to int_SPZ inclusive. SpaltenBreiten is emptied here so
-    ''' that PrintPage can refill it.
+    ''' Sums int_Druck_Spalte over indexes 0 to int_SPZ inclusive into int_GBreite, afresh for each
+    ''' print. SpaltenBreiten is emptied here so that PrintPage can refill it.
     ''' </summary>
     Private Sub SpaltenBreitenErmitteln()
         '
@@ -232,6 +234,7 @@ Public Class GalvaTor_Search
         Dim G As Graphics
         G = dgv_91_Tab.CreateGraphics         ' als Referenz das GDI - Graphics- Objekt
         SpaltenBreiten.Clear()
+        int_GBreite = 0
         Dim Index As Integer
         For Index = 0 To int_SPZ
             int_GBreite = int_GBreite + int_Druck_Spalte(Index)
