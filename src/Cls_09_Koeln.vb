@@ -71,7 +71,9 @@ Public Class Cls_09_Koeln
                         str_UP = str_UP & "8"
                     End If
                 Else
-                    If (str_Behind = "A" Or str_Behind = "H" Or str_Behind = "O" Or
+                    ' Inside the name C is 4 before A, H, K, O, Q, U or X, otherwise 8: "MARCEL"
+                    ' gives 607805, then 6785.
+                    If (str_Behind = "A" Or str_Behind = "H" Or str_Behind = "K" Or str_Behind = "O" Or
                         str_Behind = "Q" Or str_Behind = "U" Or str_Behind = "X") Then
                         ' After S or Z this C is 8. With the following H adding nothing, "SCH"
                         ' gives 88, which collapses to 8.
@@ -80,6 +82,8 @@ Public Class Cls_09_Koeln
                         Else
                             str_UP = str_UP & "4"
                         End If
+                    Else
+                        str_UP = str_UP & "8"
                     End If
 
                 End If
@@ -488,6 +492,8 @@ Public Class Cls_09_Koeln
 
 
         Next
+        ' dbl_ID served the loop; the person shown in the main window is the current one again.
+        dbl_ID = p_int_ID
         GalvaTor_Info.Close()
         GalvaTor.Cursor = Cursors.Default
 

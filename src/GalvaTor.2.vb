@@ -902,7 +902,7 @@ Partial Public Class GalvaTor
         '
     End Sub
     '   1) Parameter
-    Private Sub Mn6_Para_Click(sender As Object, e As EventArgs) Handles mn61_Para.Click
+    Private Sub Mn6_Para_Click(sender As Object, e As EventArgs) Handles mn61_Para.Click, mn_Parameter.Click
         Maskenwechsel_Para()
     End Sub
     '   2) Search

@@ -1054,7 +1054,7 @@ Partial Class GalvaTor
         'MenuStrip
         '
         Me.MenuStrip.BackColor = System.Drawing.Color.White
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mn1_Datei, Me.mn2_Bearbeiten, Me.mn3_Listen, Me.mn4_Grafik, Me.mn5_Aufgaben, Me.mn6_Util, Me.mn9_Hilfe})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mn1_Datei, Me.mn2_Bearbeiten, Me.mn3_Listen, Me.mn4_Grafik, Me.mn5_Aufgaben, Me.mn6_Util, Me.mn_Util, Me.mn9_Hilfe})
         Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip.Name = "MenuStrip"
         Me.MenuStrip.Size = New System.Drawing.Size(1427, 24)
@@ -1063,7 +1063,7 @@ Partial Class GalvaTor
         '
         'mn1_Datei
         '
-        Me.mn1_Datei.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mn11_DB_Auswahl1, Me.mn12_DB_Neu1, Me.mn13_Import1, Me.mn14_Export1, Me.mn15_Monitor1, Me.mn19_Progende1})
+        Me.mn1_Datei.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mn11_DB_Auswahl1, Me.mn12_DB_Neu1, Me.mn13_Import1, Me.mn14_Export1, Me.mn1_Drucker, Me.mn15_Monitor1, Me.mn19_Progende1})
         Me.mn1_Datei.Name = "mn1_Datei"
         Me.mn1_Datei.Size = New System.Drawing.Size(46, 20)
         Me.mn1_Datei.Text = "Datei"

@@ -758,7 +758,7 @@ Partial Class GalvaTor
         '
         'mn_Datei
         '
-        Me.mn_Datei.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mn1_DB_Auswahl, Me.mn1_DB_Neu, Me.mn1_Import, Me.mn1_Export, Me.mn1_Drucker, Me.mn1_Monitor, Me.mn1_ProgEnde})
+        Me.mn_Datei.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mn1_DB_Auswahl, Me.mn1_DB_Neu, Me.mn1_Import, Me.mn1_Export, Me.mn1_Monitor, Me.mn1_ProgEnde})
         Me.mn_Datei.Name = "mn_Datei"
         Me.mn_Datei.Size = New System.Drawing.Size(46, 20)
         Me.mn_Datei.Text = "Datei"
