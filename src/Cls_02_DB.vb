@@ -970,7 +970,7 @@ Class Cls_02_DB
         Dim str_Gtt As String = ""
         Dim str_Gmm As String = ""
         Dim str_Gjj As String = ""
-        GalvaTor_Search.dgv_91_Tab.ClearSelection()
+        GalvaTor_Search.dgv_91_Tab.Rows.Clear()
         ' Aktuelle (selektire) Anzahl
         mySelect.Connection = con
         mySelect.CommandText = "select count(*) from t01_Person " & str_Where
@@ -979,9 +979,14 @@ Class Cls_02_DB
         int_Anz = Cls_02_DB.GetNumberOfRecordsTyp(con, "t01_Person", str_Where)
         str_Sel_Anz = " / Selektiert: " & int_Anz.ToString
         GalvaTor_Search.Text = CStr(str_Search_Header + str_Sel_Anz)
+        ' t91_Person holds the selection for GalvaTor_Sort.
+        mySelect.CommandText = "delete * from t91_Person"
+        DB_Execute()
+        mySelect.CommandText = "insert into t91_Person" & str_DBS_t01 & "select" & Replace(Replace(str_DBS_t01, "(", ""), ")", "") & "from t01_Person " & str_Where
+        DB_Execute()
 
-        ' With no hits this sets int_Total_Error = 1 and returns before any array is resized or
-        ' the grid is touched.
+        ' With no hits this sets int_Total_Error = 1 and returns before any array is resized; the
+        ' grid stays empty.
         If int_Anz = 0 Then
             MsgBox("Keine Treffer!")
             int_Total_Error = 1

@@ -53,7 +53,7 @@ Public Class Cls_03_DB_Person_Update
     Public Shared Sub Person_Vater_Update()
         str_Where = " where t01_ID = " & dbl_ID.ToString
         str_Tab = "t01_Vater = " & dbl_Sel_ID.ToString
-        str_Tab &= " and t01_AendDat = " & str_AktDat
+        str_Tab &= ", t01_AendDat = '" & str_AktDat & "'"
         mySelect.CommandText = "update t01_Person set " & str_Tab & str_Where
         Call DB_Execute()
     End Sub
@@ -61,7 +61,7 @@ Public Class Cls_03_DB_Person_Update
     Public Shared Sub Person_Mutter_Update()
         str_Where = " where t01_ID = " & dbl_ID.ToString
         str_Tab = "t01_Mutter = " & dbl_Sel_ID.ToString
-        str_Tab &= " and t01_AendDat = " & str_AktDat
+        str_Tab &= ", t01_AendDat = '" & str_AktDat & "'"
         mySelect.CommandText = "update t01_Person set " & str_Tab & str_Where
         Call DB_Execute()
     End Sub
@@ -91,7 +91,6 @@ Public Class Cls_03_DB_Person_Update
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "'0',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
@@ -100,22 +99,7 @@ Public Class Cls_03_DB_Person_Update
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "'0',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
-        str_DBD_t041 = str_DBD_t041 & "' ',"
         str_DBD_t041 = str_DBD_t041 & "' ')"
         mySelect.CommandText = "insert into t041_EheDaten " & str_DBS_t041 & str_DBD_t041
         int_Merk_Tab_Ehe = 1
@@ -273,38 +257,38 @@ Public Class Cls_03_DB_Person_Update
         str_DBD_t01 = " values (" & dbl_Max_ID.ToString & ", "               ' t01_ID --> LFD.100.000.000 für Personen der AHNEN-Aufgabe
         str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_Name.Text) & "', " ' t01_Name
         str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GebName.Text) & "', "    ' t01_GebName
-        str_DBD_t01 = str_DBD_t01 & "'', "     ' t01_Verh_Art
+        str_DBD_t01 = str_DBD_t01 & "'', "     ' t01_NameZ
 
         str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_Vorname.Text) & "', "    ' t01_Vorname
-        str_DBD_t01 = str_DBD_t01 & "'', "      ' t01_Titel
-        str_DBD_t01 = str_DBD_t01 & "'', "   ' t01_TitelEinstDat: noch leer
-        str_DBD_t01 = str_DBD_t01 & "'', "        ' t01_TitelButton
+        str_DBD_t01 = str_DBD_t01 & "'', "      ' t01_Rufname
+        str_DBD_t01 = str_DBD_t01 & "'', "   ' t01_SpitzN
+        str_DBD_t01 = str_DBD_t01 & "'', "        ' t01_Titel
         str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_Geschl.Text) & "', " ' t01_Geschl
-        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "      ' t01_SterbFall
-        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "         ' t01_Vater
-        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_TT.Text) & "', " ' t01_GebTT
-        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_MM.Text) & "', "    ' t01_GebMM
-        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_JJ.Text) & "', "    ' t01_GebYYYY
+        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "      ' t01_Vater
+        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "         ' t01_Mutter
+        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_TT.Text) & "', " ' t01_GDat_TT
+        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_MM.Text) & "', "    ' t01_GDat_MM
+        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_JJ.Text) & "', "    ' t01_GDat_JJ
         ' Birth date is joined from the three fields as TT.MM.JJ.
         str_Dat_H = f.tx_301_GDat_TT.Text & "." & f.tx_301_GDat_MM.Text & "." & f.tx_301_GDat_JJ.Text
-        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(str_Dat_H) & "', "           ' t01_GebDat
-        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "          ' t01_Status_VorNa
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_VorNa_Ort
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_VorNa_Haus
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_VorNa_Strasse
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_VorNa_Plz
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_VorNa_PostOrt
-        str_Dat_H = "31.12.9999"
-        str_DBD_t01 = str_DBD_t01 & "'" & str_Dat_H & "', "           ' t01_TodDat
-        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "          ' t01_Status_NaNa
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_NaNa_Ort
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_NaNa_Haus
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_NaNa_Strasse
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_NaNa_Plz
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_NaNa_PostOrt
-        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_NaNa_Telefon
-        str_DBD_t01 = str_DBD_t01 & "'" & str_AktDat & "', "                ' t01_AendDat
-        str_DBD_t01 = str_DBD_t01 & "'')"                                   ' t01_EndDat : noch leer
+        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(str_Dat_H) & "', "           ' t01_GDat
+        str_DBD_t01 = str_DBD_t01 & "'" & Sql_Text(f.tx_301_GDat_JJ.Text & f.tx_301_GDat_MM.Text & f.tx_301_GDat_TT.Text) & "', "          ' t01_GDat_Sort
+        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "          ' t01_GDat_Art
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_GOrt
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_SDat_TT
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_SDat_MM
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_SDat_JJ
+        str_Dat_H = ".."
+        str_DBD_t01 = str_DBD_t01 & "'" & str_Dat_H & "', "           ' t01_SDat: no death date
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_SDat_Sort
+        str_DBD_t01 = str_DBD_t01 & int_Leer.ToString & ", "          ' t01_SDat_Art
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_SOrt
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_Search_Name
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_Search_GebName
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_Search_SpitzN
+        str_DBD_t01 = str_DBD_t01 & "'', "          ' t01_Search_NameZ
+        str_DBD_t01 = str_DBD_t01 & "'" & str_AktDat & "', "                ' t01_NeuDat
+        str_DBD_t01 = str_DBD_t01 & "'')"                                   ' t01_AendDat : noch leer
 
         f = Nothing
 

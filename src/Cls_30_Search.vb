@@ -37,6 +37,9 @@ Public Class Cls_30_Search
         Frm.tx_91_SDat_P2_bis.Text = "."
         ' Tab order and read-only state are applied again after each clear.
         TabPos_91()
+        ' The form is only hidden after a pick, so Load (Mask_Pos_91) does not run again: quick
+        ' entry is offered here on each opening, for the search types above 1.
+        Frm.bt_91_Neu.Visible = int_Merk_STyp > 1
         ' This clears only the local reference. The form itself stays open and keeps its entries.
         Frm = Nothing
     End Sub
@@ -305,9 +308,9 @@ Public Class Cls_30_Search
         End If
 
         ' Any non-empty von text is greater than an empty one, so an empty von field always passes
-        ' this check.
+        ' this check. Letter case does not count, as in the database's own comparison.
         If Frm.tx_91_Name_bis.Text > "" Then
-            If Frm.tx_91_Name_bis.Text < Frm.tx_91_Name_von.Text Then
+            If StrComp(Frm.tx_91_Name_bis.Text, Frm.tx_91_Name_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Name-bis  ist kleiner als   Name-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -315,7 +318,7 @@ Public Class Cls_30_Search
         End If
 
         If Frm.tx_91_Vorname_bis.Text > "" Then
-            If Frm.tx_91_Vorname_bis.Text < Frm.tx_91_Vorname_von.Text Then
+            If StrComp(Frm.tx_91_Vorname_bis.Text, Frm.tx_91_Vorname_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Vorname-bis  ist kleiner als   Vorname-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -323,7 +326,7 @@ Public Class Cls_30_Search
         End If
 
         If Frm.tx_91_GOrt_bis.Text > "" Then
-            If Frm.tx_91_GOrt_bis.Text < Frm.tx_91_GOrt_von.Text Then
+            If StrComp(Frm.tx_91_GOrt_bis.Text, Frm.tx_91_GOrt_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Geburtsort-bis  ist kleiner als   Geburtsort-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -331,7 +334,7 @@ Public Class Cls_30_Search
         End If
 
         If Frm.tx_91_SOrt_bis.Text > "" Then
-            If Frm.tx_91_SOrt_bis.Text < Frm.tx_91_SOrt_von.Text Then
+            If StrComp(Frm.tx_91_SOrt_bis.Text, Frm.tx_91_SOrt_von.Text, CompareMethod.Text) < 0 Then
                 MsgBox("Sterbeort-bis  ist kleiner als   Sterbeort-von", MsgBoxStyle.OkOnly)
                 int_Merk_Plausi = 1
                 Exit Sub
@@ -539,6 +542,8 @@ Public Class Cls_30_Search
             str_Where &= "(t01_Geschl = '" & Sql_Str(Frm.tx_91_Geschlecht.Text) & "')"
             int_Where += 1
         End If
+        ' No condition (only bis values): no filter, all persons.
+        If int_Where = 0 Then str_Where = ""
 
         Frm = Nothing
 
