@@ -50,6 +50,8 @@ Class Cls_02_DB_Import_GM
                 .ofd_Pic.Dispose()
 
             Else
+                ' Cancel leaves no path, so Open_GM3 and Transfer_Tabellen do nothing.
+                str_PfadGM = ""
                 Exit Sub
             End If
 
@@ -62,6 +64,7 @@ Class Cls_02_DB_Import_GM
     ''' </summary>
     Public Shared Sub Open_GM3()
 
+        If str_PfadGM = "" Then Exit Sub
         dbGM = "Provider=Microsoft.ACE.OLEDB.16.0; Data Source=" & str_PfadGM & "; Jet OLEDB:Database Password="
         conGM.ConnectionString = dbGM
 
@@ -75,6 +78,7 @@ Class Cls_02_DB_Import_GM
     ''' Trans_Personen runs all person passes itself and closes both connections at its end.
     ''' </summary>
     Public Shared Sub Transfer_Tabellen()
+        If str_PfadGM = "" Then Exit Sub
         TransferPersNr()
         Trans_Personen()
         Trans_Ehe()
