@@ -606,7 +606,6 @@ Class Cls_02_DB_Import_GM
 
             .tx_10_Geschl.Text = GM1_Geschlecht
 
-            .tx_10_GDat_TT.Text = GM1_GebTag
             .tx_10_GDat_MM.Text = GM1_GebMonat
             .tx_10_GDat_JJ.Text = GM1_GebJahr
             int_GDat_Art = 1
@@ -626,9 +625,9 @@ Class Cls_02_DB_Import_GM
             If GM1_GebTag = "<" Or GM1_GebTag = ">" Or GM1_GebTag = "<>" Then
                 GM1_GebTag = ""
             End If
+            .tx_10_GDat_TT.Text = GM1_GebTag
 
             .tx_10_GOrt.Text = GM1_GebOrt
-            .tx_10_SDat_TT.Text = GM1_StTag
             .tx_10_SDat_MM.Text = GM1_StMonat
             .tx_10_SDat_JJ.Text = GM1_StJahr
             int_SDat_Art = 1
@@ -644,8 +643,9 @@ Class Cls_02_DB_Import_GM
                 int_SDat_Art = 4
             End If
             If GM1_StTag = "<" Or GM1_StTag = ">" Or GM1_StTag = "<>" Then
-                GM1_GebTag = ""
+                GM1_StTag = ""
             End If
+            .tx_10_SDat_TT.Text = GM1_StTag
 
             .tx_10_SOrt.Text = GM1_StOrt
 
