@@ -693,8 +693,10 @@ Class Cls_02_DB_Import_GM
             .tx_11_TDat_MM.Text = Mid(GM1_TaufDat, 3, 2)
             .tx_11_TDat_JJ.Text = Mid(GM1_TaufDat, 5, 4)
 
+            ' GM1_TaufKirche is set only by Tauf_Ort, which splits the place into place and church.
+            GM1_TaufKirche = ""
+            Tauf_Ort()
             .tx_11_Tauf_Ort.Text = GM1_TaufIn
-            ' GM1_TaufKirche is set only by Tauf_Ort.
             .tx_11_Tauf_Kirche.Text = GM1_TaufKirche
 
             .tx_11_FDat_TT.Text = Mid(GM1_KonfDat, 1, 2)
