@@ -1096,7 +1096,8 @@ Class Cls_02_DB_Import_GM
 
                 ' t04_FK_ID of the matching marriage row chooses the record whose t041_Bemerkung
                 ' gets the witness text.
-                dbl_ID = dbl_Partner1
+                dbl_T41_ID = dbl_Partner1
+                dbl_ID = dbl_Max_ID
                 str_UString = "t041_Bemerkung = '" & Replace(GM5_Text, "'", "''") & "'"
 
                 Person_Update_T041()
