@@ -866,8 +866,8 @@ Class Cls_02_DB_Import_GM
         ' Person_Eltern_Neu is called for every person, even without parents. Only the counter
         ' depends on the values.
         p_int_ID = GM_Nr
-        dbl_Vater = GM1_Vater
-        dbl_Mutter = GM1_Mutter
+        dbl_Vater = Val(GM1_Vater)
+        dbl_Mutter = Val(GM1_Mutter)
         Person_Eltern_Neu()
         ' This is a string comparison, not a numeric one. "7" and "12" sort after "0" and count,
         ' while "" and "0" do not.
