@@ -465,17 +465,6 @@ Class Cls_02_DB_Import_GM
                     GM1_StMonat = RTrim(GM1_StMonat)
                     GM1_StTag = RTrim(GM1_StTag)
 
-                    ' Only these free-text fields pass through DB_ZeichenString before they go
-                    ' into the form fields used by the insert routines.
-                    GM1_Name = DB_ZeichenString(GM1_Name)
-                    GM1_GebName = DB_ZeichenString(GM1_GebName)
-                    GM1_Vorname = DB_ZeichenString(GM1_Vorname)
-                    GM1_Name2 = DB_ZeichenString(GM1_Name2)
-                    GM1_GebOrt = DB_ZeichenString(GM1_GebOrt)
-                    GM1_StOrt = DB_ZeichenString(GM1_StOrt)
-                    GM1_Text = DB_ZeichenString(GM1_Text)
-                    GM1_Todesursache = DB_ZeichenString(GM1_Todesursache)
-                    GM1_Titel = DB_ZeichenString(GM1_Titel)
 
                     Trans_Neu()
 
@@ -1602,18 +1591,6 @@ Class Cls_02_DB_Import_GM
                 GM6_Text = LTrim(GM6_Text)
                 GM6_SEnde_Urk = LTrim(GM6_SEnde_Urk)
                 GM6_VOrt = LTrim(GM6_VOrt)
-
-                GM6_K_Ort = DB_ZeichenString(GM6_K_Ort)
-                GM6_K_Priester = DB_ZeichenString(GM6_K_Priester)
-                GM6_K_Urk = DB_ZeichenString(GM6_K_Urk)
-                GM6_KEnde_Urk = DB_ZeichenString(GM6_KEnde_Urk)
-                GM6_Kirche = DB_ZeichenString(GM6_Kirche)
-
-                GM6_S_Beamter = DB_ZeichenString(GM6_S_Beamter)
-                GM6_S_Ort = DB_ZeichenString(GM6_S_Ort)
-                GM6_S_Urk = DB_ZeichenString(GM6_S_Urk)
-                GM6_Text = DB_ZeichenString(GM6_Text)
-                GM6_SEnde_Urk = DB_ZeichenString(GM6_SEnde_Urk)
 
                 Trans_Neu_t041()
 
