@@ -1725,7 +1725,8 @@ Class Cls_02_DB_Import_GM
     End Sub
 
     ''' <summary>
-    ''' The picture is tied to the person number from column 0 and copied under its bare file name.
+    ''' The picture is tied to the person number from column 0 and copied under its bare file name
+    ''' into that person's picture folder.
     ''' </summary>
     Public Shared Sub Trans_Neu_t09()
 
@@ -1735,9 +1736,11 @@ Class Cls_02_DB_Import_GM
         int_Imp09 = int_Imp09 + 1
 
         With GalvaTor
-            ' str_PicDirectory is joined to the file name with no separator, so it has to end with
-            ' one. If the copy fails, the exception leaves the loop in GM_fabild and the remaining
-            ' pictures are skipped.
+            ' The person's folder of the picture path, where Tab_Bilder looks, e.g. Pic\#000042\. If
+            ' the copy fails, the exception leaves the loop in GM_fabild and the remaining pictures
+            ' are skipped.
+            str_PicDirectory = str_Pfad_Pic & "\#" & dbl_ID.ToString("000000") & "\"
+            My.Computer.FileSystem.CreateDirectory(str_PicDirectory)
             FileCopy(GM6_K_Priester, str_PicDirectory + str_FileName)
         End With
 
