@@ -548,9 +548,17 @@ Class Cls_02_DB_Import_GM
 
         NM_Info.Visible = False
         GalvaTor.Enabled = True
+        ' Database errors are shown again instead of only logged.
+        int_Merk_Import = 0
 
         GalvaTor.Visible = True
         GalvaTor.Show()
+
+        ' The boxes held the imported rows: the shown person's values and date kinds go back in,
+        ' so Blaettern_First finds no change to save.
+        Mask_Out_Person()
+        int_GDat_Art = p_int_GArt
+        int_SDat_Art = p_int_SArt
 
         ' The settings and the database are reloaded and the first record is shown, so the main
         ' form displays the imported data.
