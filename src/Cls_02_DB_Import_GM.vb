@@ -860,12 +860,11 @@ Class Cls_02_DB_Import_GM
     End Sub
 
     Public Shared Sub Trans_Neu_t05_Eltern()
-        ' Person_Eltern_Neu is called for every person, even without parents. Only the counter
-        ' depends on the values.
+        ' Person_Insert (Trans_Neu_t01) has written the parents' role rows already; a second
+        ' Person_Eltern_Neu would write each of them twice. Only the counter is kept here.
         p_int_ID = GM_Nr
         dbl_Vater = Val(GM1_Vater)
         dbl_Mutter = Val(GM1_Mutter)
-        Person_Eltern_Neu()
         ' This is a string comparison, not a numeric one. "7" and "12" sort after "0" and count,
         ' while "" and "0" do not.
         If GM1_Vater > "0" Then
