@@ -29,6 +29,8 @@ Public Class Cls_91_DB_Para
             If int_N = 2 Then
                 .lbl_201_Z1.Text = "Kürzel"
                 .lbl_201_Z2.Text = "Bezeichnung"
+                .lbl_201_Z2.Visible = True
+                .tx_201_Z2.Visible = True
             End If
 
             .grp_Ort_Neu.Visible = True

@@ -80,6 +80,7 @@ Public Class GalvaTor_Para
     End Sub
     Private Sub Tab_2_Alter()
         int_SelPara = 2
+        bt_201_OK.Visible = True
         Para_Zeigen()
     End Sub
     Private Sub Tab_3_Konf()
@@ -90,29 +91,34 @@ Public Class GalvaTor_Para
     Private Sub Tab_4_Namen()
         int_SelPara = 4
         Para_Namen_Load()
+        bt_201_Neu.Visible = True
         bt_201_kpl.Visible = True
         Para_Zeigen()
     End Sub
     Private Sub Tab_5_Vornamen()
         int_SelPara = 5
         Para_Vornamen_Load()
+        bt_201_Neu.Visible = True
         bt_201_kpl.Visible = True
         Para_Zeigen()
     End Sub
     Private Sub Tab_6_Beruf()
         int_SelPara = 6
         Para_Beruf_Load()
+        bt_201_Neu.Visible = True
         bt_201_kpl.Visible = True
         Para_Zeigen()
     End Sub
     Private Sub Tab_7_Ort()
         int_SelPara = 7
+        bt_201_Neu.Visible = True
         bt_201_kpl.Visible = True
         Para_Zeigen()
     End Sub
     Private Sub Tab_8_Tod()
         int_SelPara = 8
         Para_Tod_Load()
+        bt_201_Neu.Visible = True
         bt_201_kpl.Visible = True
         Para_Zeigen()
     End Sub
@@ -160,8 +166,8 @@ Public Class GalvaTor_Para
         End If
         If int_SelPara = 7 Then
             ' Start Auswahl ORTE
-            If int_Para_DB = 1 Then Para_Orte_Insert()
-            If int_Para_DB = 2 Then Para_Orte_Update()
+            If int_Para_DB = 1 Then Para_Orte_DB_Insert()
+            If int_Para_DB = 2 Then Para_Orte_Update2()
         End If
         If int_SelPara = 8 Then
             ' Start Auswahl TOD
@@ -186,7 +192,7 @@ Public Class GalvaTor_Para
         tb_Para.Show()
         Me.Close()
     End Sub
-    Private Sub Bt_205_Aend_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_205_Aend_Click(sender As Object, e As EventArgs) Handles dgv_Ort.CellClick
         int_Para_DB = 2
         ButtonSicht(True)
         Para_Orte_Update()
@@ -249,6 +255,7 @@ Public Class GalvaTor_Para
     End Sub
     Private Sub Dgv_204_Click(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_Name.CellClick
         int_Para_DB = 2
+        ButtonSicht(True)
         Para_Namen_Update()
     End Sub
     Private Sub Dgv_206_Click(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_Vorname.CellClick
@@ -267,13 +274,18 @@ Public Class GalvaTor_Para
         Para_Beruf_Update()
     End Sub
     ''' <summary>
-    ''' Toggles only the entry labels, not the text boxes or buttons.
+    ''' Toggles the entry group with its labels and the second and third text box, and the OK
+    ''' button.
     ''' </summary>
     Private Sub ButtonSicht(b_Vis As Boolean)
         lbl_201_LfdNr.Visible = b_Vis
         lbl_201_Z1.Visible = b_Vis
         lbl_201_Z2.Visible = b_Vis
         lbl_201_Z3.Visible = b_Vis
+        tx_201_Z2.Visible = b_Vis
+        tx_201_Z3.Visible = b_Vis
+        grp_Ort_Neu.Visible = b_Vis
+        bt_201_OK.Visible = b_Vis
     End Sub
     Private Sub MenueButtonSicht(b_Menue As Boolean)
         bt_201_Cancel.Visible = b_Menue
