@@ -277,9 +277,9 @@ Friend Class Cls_02_DB_Neu
     ' means moving the start of every later block, or the insert fails on a duplicate key.
     dbl_x = 9
     int_Para_Typ = 2
-    ' SubTyp starts at 2 here, so this block uses 2 to 6. Each row keeps the lower bound in
+    ' SubTyp starts at 1 here, so this block uses 1 to 5. Each row keeps the lower bound in
     ' a00_int1 and the upper bound in a00_int2; for example, ID 9 holds 15 and 85.
-    int_SubTyp = 2
+    int_SubTyp = 1
     int_Para_i1 = int_Delta_Vater_Min
     int_Para_i2 = int_Delta_Vater_Max
     Para00_Insert()

@@ -149,6 +149,7 @@ Public Class Cls_91_DB_Para
             Cls_02_DB.DB_Execute()
 
         End With
+        Cls_02_DB.Tab_Altersgrenzen()
 
     End Sub
 
@@ -197,8 +198,8 @@ Public Class Cls_91_DB_Para
     Public Shared Sub Para_Altersgrenzen_Load()
 
         With GalvaTor_Para
-            ' The boxes show the int_Delta globals, not the table, and saving above does not
-            ' change those globals.
+            ' The boxes show the int_Delta globals, not the table; saving above reloads those
+            ' globals from the table.
             .tx_202_Vater_Min.Text = Cls_00_Def.int_Delta_Vater_Min.ToString
             .tx_202_Vater_Max.Text = Cls_00_Def.int_Delta_Vater_Max.ToString
             .tx_202_Mutter_Min.Text = Cls_00_Def.int_Delta_Mutter_Min.ToString
