@@ -411,6 +411,7 @@ Class Cls_02_DB
         ReDim str_Para_Konf_Bez(int_AnzKonf) '5 - 0,1,2,3,4
         ReDim str_Para_Konf_Text(int_AnzKonf)
         ReDim int_Para_Konf(int_AnzKonf)
+        GalvaTor.cbx_11_Konf.Items.Clear()
         mySelect.Connection = con
         mySelect.CommandText = "Select * from a00_Para where a00_Typ = 3"
         Dim myReader07 As OleDb.OleDbDataReader = mySelect.ExecuteReader

@@ -51,10 +51,12 @@ Public Class Cls_91_DB_Para
     End Sub
     Public Shared Sub Para_Datum_DB_Insert()
 
+        Cls_02_DB.Norm_Help()
         Cls_00_Def.int_Para_Typ = 5
         ' The sub type of the new date kind is the number Para_Neu prepared, so Para_Neu has to
         ' run before this insert.
         Cls_00_Def.int_SubTyp = Cls_00_Def.int_High_Para
+        Cls_00_Def.str_t1 = GalvaTor_Para.tx_201_Z1.Text
         Para00_Insert()
 
         ' The table globals are reloaded first because the grid is filled from them.
@@ -88,7 +90,11 @@ Public Class Cls_91_DB_Para
     End Sub
     Public Shared Sub Para_Konf_DB_Insert()
 
+        Cls_02_DB.Norm_Help()
         Cls_00_Def.int_Para_Typ = 3
+        Cls_00_Def.int_SubTyp = Cls_00_Def.int_High_Para
+        Cls_00_Def.str_t1 = GalvaTor_Para.tx_201_Z1.Text
+        Cls_00_Def.str_t2 = GalvaTor_Para.tx_201_Z2.Text
         Para00_Insert()
 
         Cls_02_DB.Tab_Konfessionen()
@@ -99,8 +105,9 @@ Public Class Cls_91_DB_Para
         Cls_00_Def.str_t1 = GalvaTor_Para.tx_201_Z1.Text
         Cls_00_Def.str_t2 = GalvaTor_Para.tx_201_Z2.Text
         Cls_02_DB.Para00_Update(4)
-        Cls_02_DB.Tab_Datumsart()
-        Para_Datum_Load()
+        Cls_02_DB.Para00_Update(5)
+        Cls_02_DB.Tab_Konfessionen()
+        Para_Konf_Load()
     End Sub
 
     '----------------------------------------------------------------------------------------------------------------------
@@ -232,6 +239,7 @@ Public Class Cls_91_DB_Para
         ' The path is passed in str_t1 because Para00_Update takes only the field number.
         Cls_00_Def.str_t1 = GalvaTor_Para.tx_DokPfad.Text
         Cls_02_DB.Para00_Update(4)
+        Cls_00_Def.str_Pfad_Pic = Cls_00_Def.str_t1
 
     End Sub
 
