@@ -469,6 +469,7 @@ Class Cls_02_DB
         ReDim str_Para_Ort_Anz5(int_AnzOrte)
         ReDim str_Para_Ort_Anz6(int_AnzOrte)
         ReDim str_Para_Ort_Anz7(int_AnzOrte)
+        ReDim int_Para_Ort_Nr(int_AnzOrte)
 
         mySelect.Connection = con
         mySelect.CommandText = "Select * from a04_Orte where a04_Typ = 1"
@@ -479,8 +480,10 @@ Class Cls_02_DB
             ' a04_lfd indexes the arrays directly and must lie between 0 and the number of Typ 1
             ' rows.
             Akt_lfd = CInt(myReader05.Item("a04_lfd"))
+            int_Para_Ort_Nr(Akt_lfd) = CInt(myReader05.Item("a04_ID"))
             myNull = IsDBNull(myReader05.Item("a04_Ort1"))
             If myNull = False Then str_Para_Ort1_Bez(Akt_lfd) = CStr(myReader05.Item("a04_Ort1"))
+            scA_Orte.Add(str_Para_Ort1_Bez(Akt_lfd))
             myNull = IsDBNull(myReader05.Item("a04_Ort2"))
             If myNull = False Then str_Para_Ort2_Bez(Akt_lfd) = CStr(myReader05.Item("a04_Ort2"))
             myNull = IsDBNull(myReader05.Item("a04_Ort3"))

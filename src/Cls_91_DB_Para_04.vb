@@ -78,7 +78,7 @@ Public Class Cls_91_DB_Para_04
 			.tx_201_Z2.Text = .dgv_Ort.CurrentRow.Cells(2).Value
 			.tx_201_Z3.Text = .dgv_Ort.CurrentRow.Cells(3).Value
 		End With
-		For i1 = 0 To int_Anz_Ort
+		For i1 = 0 To int_AnzOrte
 			If GalvaTor_Para.tx_201_Z1.Text = str_Para_Ort1_Bez(i1) Then
 				dbl_x = int_Para_Ort_Nr(i1)
 				Exit For
@@ -216,7 +216,6 @@ Public Class Cls_91_DB_Para_04
 		Call Para_Orte_Insert()
 		int_AnzOrte = 0
 		dbl_a04_ID = 0
-		Call Para_Orte_DB_Insert()
 		Call Tab_Orte()
 		Call Para_Orte_Load()
 	End Sub

@@ -22,7 +22,7 @@ Public Class Cls_91_DB_Para_06
     Public Shared Sub Para_Beruf_Neu()
 
         With GalvaTor_Para
-            ' The New button stays off after this call. Nothing here turns it back on.
+            ' The New button stays off after this call until Para_Beruf_Insert turns it back on.
             .bt_201_Neu.Enabled = False
             ' Only the counter goes up here. Nothing is written until Para_Beruf_Insert.
             int_AnzBeruf += 1
@@ -36,10 +36,9 @@ Public Class Cls_91_DB_Para_06
         DB_Tab_High("a06_ID", "a06_Beruf")
         dbl_Max_ID += 1
 
-        ' int_AnzTod bounds the lookup loop in Para_Beruf_Update.
-        int_AnzTod += 1
+        int_AnzBeruf += 1
 
-        str_DBD_a06 = " values (?, ?)"
+        str_DBD_a06 = " values (?, ?, ?)"
 
         str_Tab = str_DBS_a06 & str_DBD_a06
         mySelect.CommandText = "insert into a06_Beruf " & str_Tab
@@ -47,6 +46,7 @@ Public Class Cls_91_DB_Para_06
         ' The "?" markers bind by position, so this order must match str_DBS_a06.
         mySelect.Parameters.AddWithValue("@p1", dbl_Max_ID.ToString)
         mySelect.Parameters.AddWithValue("@p2", GalvaTor_Para.tx_201_Z1.Text)
+        mySelect.Parameters.AddWithValue("@p3", 0)
         Try
             DB_Execute()
         Finally
@@ -54,7 +54,9 @@ Public Class Cls_91_DB_Para_06
         End Try
 
         Tab_Beruf()
+        ID_TabBeruf_Fuell()
         Para_Beruf_Load()
+        GalvaTor_Para.bt_201_Neu.Enabled = True
 
     End Sub
 
@@ -63,16 +65,16 @@ Public Class Cls_91_DB_Para_06
         With GalvaTor_Para
             .tx_201_Z1.Text = .dgv_Beruf.CurrentRow.Cells(1).Value
             ' The first entry with equal text wins. With no match, dbl_x keeps its earlier value.
-            For int_i = 0 To int_AnzTod
-                If .tx_201_Z1.Text = str_Para_Tod_Text(int_i) Then
-                    dbl_x = int_Para_Tod_Nr(int_i)
+            For int_i = 0 To dbl_Beruf_Max
+                If .tx_201_Z1.Text = tab_Beruf_Bez(int_i) Then
+                    dbl_x = tab_Beruf_ID(int_i)
                     Exit For
                 End If
             Next int_i
         End With
 
         str_Where = "a06_ID = " & dbl_x.ToString
-        mySelect.CommandText = "select * from a06 " & str_Where
+        mySelect.CommandText = "select * from a06_Beruf where " & str_Where
 
         Try
             Dim myReader As System.Data.OleDb.OleDbDataReader = mySelect.ExecuteReader
@@ -87,7 +89,7 @@ Public Class Cls_91_DB_Para_06
     End Sub
 
     Public Shared Sub Para_Beruf_Update2()
-        str_Tab = "a06_Text = ?"
+        str_Tab = "a06_Beruf = ?"
         ' This depends on dbl_x from Para_Beruf_Update.
         mySelect.CommandText = "update a06_Beruf set " & str_Tab & " where a06_ID = " & dbl_x.ToString
         mySelect.Parameters.Clear()
@@ -98,6 +100,7 @@ Public Class Cls_91_DB_Para_06
             mySelect.Parameters.Clear()
         End Try
         Tab_Beruf()
+        ID_TabBeruf_Fuell()
         Para_Beruf_Load()
     End Sub
 

@@ -60,7 +60,7 @@ Public Class Cls_91_DB_Para_08
             Next i
         End With
 
-        mySelect.CommandText = "select * from a08_Tod"
+        mySelect.CommandText = "select * from a08_Tod where a08_ID = " & dbl_x.ToString
 
         Try
             myreader = mySelect.ExecuteReader()
@@ -79,7 +79,7 @@ Public Class Cls_91_DB_Para_08
 
         GalvaTor_Para.tx_201_Z1.Text = DB_ZeichenString(GalvaTor_Para.tx_201_Z1.Text)
         str_Tab = "a08_Text = '" & GalvaTor_Para.tx_201_Z1.Text & "'"
-        mySelect.CommandText = "update a08_Namen set " & str_Tab & " where a08_ID = " & dbl_x.ToString
+        mySelect.CommandText = "update a08_Tod set " & str_Tab & " where a08_ID = " & dbl_x.ToString
         DB_Execute()
         Tab_Tod()
 

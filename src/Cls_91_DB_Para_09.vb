@@ -100,12 +100,11 @@ Public Class Cls_91_DB_Para_09
         dbl_Max_ID += 1
         GalvaTor_Para.tx_201_Z1.Text = DB_ZeichenString(GalvaTor_Para.tx_201_Z1.Text)
 
-        str_DBD_a09 = " values ('" & dbl_Max_ID.ToString & "'"
-        str_DBD_a09 = str_DBD_a09 & "'" & int_Ident.ToString & "',"
-        str_DBD_a09 = str_DBD_a09 & "'" & int_AnzNam1.ToString & "',"
-        str_DBD_a09 = str_DBD_a09 & "'" & GalvaTor_Para.tx_201_Z1.Text & "')"
+        str_DBD_a09 = " values ('" & dbl_Max_ID.ToString & "',"
+        str_DBD_a09 = str_DBD_a09 & "'" & GalvaTor_Para.tx_201_Z1.Text & "',"
+        str_DBD_a09 = str_DBD_a09 & "'0')"
 
-        str_Tab = str_DBS_a07 & str_DBD_a07
+        str_Tab = str_DBS_a09 & str_DBD_a09
         mySelect.CommandText = "insert into a09_Vornamen " & str_Tab
         DB_Execute()
         Tab_Vornamen()
@@ -120,7 +119,7 @@ Public Class Cls_91_DB_Para_09
         Dim i As Integer
         With GalvaTor_Para
             .tx_201_Z1.Text = .dgv_Vorname.CurrentRow.Cells(1).Value
-            For i = 0 To int_AnzNam1
+            For i = 0 To int_AnzNam2
                 If .tx_201_Z1.Text = str_Para_Nam2_Text(i) Then
                     dbl_x = int_Para_Nam2_Nr(i)
                     Exit For
