@@ -23,7 +23,7 @@ Public Class Cls_03_DB_Bilder
         If int_PDFZeigen = 1 Then int_PDFZeigen = 0
         ' The folder name is "#" and the ID in six digits, e.g. ID 42 gives "#000042".
         str_PersPic = "#" & dbl_ID.ToString("000000")
-        str_PicDirectory = str_PicDirectory & "\" & str_PersPic & "\"
+        str_PicDirectory = str_PicDirectory & IO.Path.DirectorySeparatorChar & str_PersPic & IO.Path.DirectorySeparatorChar
         GalvaTor.dgv_Pictures.Rows.Clear()
 
         ' Without a folder, a placeholder from the "#000000" folder is loaded and the grid stays
@@ -208,13 +208,20 @@ Public Class Cls_03_DB_Bilder
             End If
         End If
 
-        If int_Pic_OK = 1 Then Bild_Typ01()
+        ' An image is read by a stream, as the placeholder in Tab_Bilder, so the file stays free.
+        If int_Pic_OK = 1 Then
+            Dim f As New IO.FileStream(Filepdf, IO.FileMode.Open, IO.FileAccess.Read)
+            Img_Pers = AutoSizeImage(Image.FromStream(f), GalvaTor.pbx_01_01.Width, GalvaTor.pbx_01_01.Height)
+            f.Close()
+            Bild_Typ01()
+        End If
         If int_Pic_OK = 2 Then Bild_Typ02()
 
     End Sub
 
     Public Shared Sub Bild_Typ01()
         With GalvaTor
+            .pbx_01_01.Image = Img_Pers
             .bt_Pic_Rotation.Visible = True
             .web_Brs1.Visible = False
             .pbx_01_01.Visible = True
