@@ -13,9 +13,8 @@ Public Class Cls_40_Print_Nachfahren
         Gen_NF_High = iNrStepIDs + 1
         '  ---------------------------------------------------
         GenZ12 = iNrStepIDs
-        ' Levels 5 to 11 get half the person count as their bound. CInt rounds to even on .5, e.g.
-        ' 5 persons gives 2 and 7 gives 4.
-        GenZ11 = CInt(GenZ12 / 2)
+        ' Every level gets the person count as its bound: one generation may hold nearly all persons.
+        GenZ11 = GenZ12
         GenZ10 = GenZ11
         GenZ09 = GenZ10
         GenZ08 = GenZ09
@@ -27,6 +26,7 @@ Public Class Cls_40_Print_Nachfahren
         Gen_Lg = 5
         ReDim Gen_15(GenZ12, 2)
         ReDim Gen_14(GenZ12, 2)
+        ReDim Gen_13(GenZ12, 2)
         ReDim Gen_12(GenZ12, 2)
         ReDim Gen_11(GenZ11, 2)
         ReDim Gen_10(GenZ10, 2)
@@ -83,6 +83,9 @@ Public Class Cls_40_Print_Nachfahren
         Read_Kinder()
         Nachfahren_Tab_Read()
         Tab_Nachfahren_Aufbau()
+        ' Back to the person shown in the main window, so a later save goes to it.
+        dbl_ID = lng_ID(int_Zeig_Pers)
+        Person_Read_t01_Basis()
     End Sub '  --- Sub öffnen Nachfahren-DB
 
     ''' <summary>
@@ -585,7 +588,7 @@ LoM10:
     End Sub
 
     Public Shared Sub Nachfahren_Tab_Insert(i23 As Integer)
-        NM_Print.ClearGenZeilen(i23)
+        NM_Print.ClearGenZeilen(i23 - 1)
         For iT1 = 0 To i23 - 1
             ' The offsets 46 and 51 are fixed by the key layout, so IDs must stay below 100000 and
             ' level row indices below 1000, or the wider numbers shift the digits read here.
@@ -612,7 +615,8 @@ LoM10:
             Gen_Zeil8(iT1) = "+" & p_str_SDat_TT & "." & p_str_SDat_MM & "." & p_str_SDat_JJ
         Next
         int_Anz_Seit = CInt(Gen_Zeilen / int_NF_Seit_Max)
-        dbl_Anz_Seit = int_Anz_Seit + int_NF_Seit_Max
+        dbl_Anz_Seit = int_Anz_Seit * int_NF_Seit_Max
+        If dbl_Anz_Seit < Gen_Zeilen Then int_Anz_Seit = int_Anz_Seit + 1
         int_Anz_Sub = 0
         Gen_Merk_Zeile = 0
     End Sub

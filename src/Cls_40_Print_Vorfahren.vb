@@ -52,12 +52,17 @@ Public Class Cls_40_Print_Vorfahren
         Vorfahren_Tab_Insert()
         Vorfahren_Tab_Read()
         Vorfahren_Tab92()
+        ' Back to the person shown in the main window, so a later save goes to it.
+        dbl_ID = lng_ID(int_Zeig_Pers)
+        Person_Read_t01_Basis()
 
     End Sub
 
 
     Public Shared Sub Vorfahren_Tab_Insert()
         ' Aufruf der Variablen in den Tabelle 
+        ' An ancestor reached on two lines takes two entries, so the entries can outgrow the persons.
+        If Gen_Tab_Ins > UBound(Gen_ID) Then ReDim Preserve Gen_ID(Gen_Tab_Ins), Gen_Kekule(Gen_Tab_Ins), Gen_Vater(Gen_Tab_Ins), Gen_Mutter(Gen_Tab_Ins), Gen_Stufe(Gen_Tab_Ins)
         Gen_ID(Gen_Tab_Ins) = dbl_ID
         Gen_Kekule(Gen_Tab_Ins) = Gen_Kek
         Gen_Vater(Gen_Tab_Ins) = p_int_Vater

@@ -41,6 +41,9 @@ Public Class NM_Print
         dbl_ID = tx_P_ID.Text
         Person_Read_t01_Basis()
         lbl_P_Name.Text = p_str_Name + ", " + p_str_Vorname
+        ' Back to the person shown in the main window, so a later save goes to it.
+        dbl_ID = lng_ID(int_Zeig_Pers)
+        Person_Read_t01_Basis()
     End Sub
 
     Private Sub Bt_P_Search_Click(sender As Object, e As EventArgs) Handles bt_P_Search.Click
@@ -64,8 +67,8 @@ Public Class NM_Print
         If int_Merk_Liste = 2 Then
             Liste_Nachfahren()
         End If
-        PrintDialogS.ShowDialog()
-        PrintDoc.Print()
+        PrintDialogS.Document = PrintDoc
+        If PrintDialogS.ShowDialog() = DialogResult.OK Then PrintDoc.Print()
         Me.Close()
         ' The main form is shown again after this dialog closes.
         My.Forms.GalvaTor.Visible = True
@@ -117,6 +120,11 @@ Public Class NM_Print
         ReDim Gen_Zeil7(i23)
         ReDim Gen_Zeil8(i23)
         Gen_Zeilen = i23
+    End Sub
+    ' Each print (the preview's, its toolbar's, Drucken's) starts at the first row and page.
+    Private Sub PrintDoc_BeginPrint(sender As Object, e As PrintEventArgs) Handles PrintDoc.BeginPrint
+        int_Anz_Sub = 0
+        Gen_Merk_Zeile = 0
     End Sub
     ''' <summary>
     ''' Runs once per page. Gen_Merk_Zeile (next row) and int_Anz_Sub (pages done) are not reset
