@@ -647,7 +647,7 @@ Partial Public Class GalvaTor
     '        === Buttons ===
     '        ===============
 
-    Private Sub Bt_xx_OK_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_xx_OK_Click(sender As Object, e As EventArgs) Handles bt_xx_OK.Click
         ' Person_Neu runs only while int_Merk_Neu is 0.
         If int_Merk_Neu = 0 Then
             'Verhindert Doppelspeicherung
