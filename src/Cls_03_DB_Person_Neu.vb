@@ -26,6 +26,8 @@ Public Class Cls_03_DB_Person_Neu
         int_Ges = -1
         int_Ehe = -1
         int_Kind = -1
+        int_Adr = -1
+        int_Beruf = -1
 
         ' Eltern der neuen Person 
         p_int_Vater = 0.0
@@ -99,6 +101,7 @@ Public Class Cls_03_DB_Person_Neu
         Mask_Out_Header()                       ' Personen ID lesen
 
         Change_Button(myJa)                     ' ModusChange() 
+        GalvaTor.pan_OK.Visible = True
         GalvaTor.AcceptButton = GalvaTor.bt_xx_OK  ' setze OK als DefaultButton
     End Sub
 
@@ -186,8 +189,6 @@ Public Class Cls_03_DB_Person_Neu
             ' the parameter order.
             str_DBD_t01 = str_DBD_t01 + "'" + int_GDat_Art.ToString + "', "
             str_DBD_t01 = str_DBD_t01 + DB_Wert(.tx_10_GOrt.Text) + ", "   ' Geburt-Ort
-            str_DBD_t01 = str_DBD_t01 + "' ', "  ' t01_GPLZ_ID
-            str_DBD_t01 = str_DBD_t01 + "' ', "  ' t01_GPLZ
             str_DBD_t01 = str_DBD_t01 + DB_Wert(.tx_10_SDat_TT.Text) + ", "
             str_DBD_t01 = str_DBD_t01 + DB_Wert(.tx_10_SDat_MM.Text) + ", "
             str_DBD_t01 = str_DBD_t01 + DB_Wert(.tx_10_SDat_JJ.Text) + ", "
@@ -195,9 +196,7 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t01 = str_DBD_t01 + DB_Wert(.tx_10_SDat_JJ.Text + .tx_10_SDat_MM.Text + .tx_10_SDat_TT.Text) + ", "
 
             str_DBD_t01 = str_DBD_t01 + "'" + int_SDat_Art.ToString + "', "             ' Sterbedatum Art
-            str_DBD_t01 = str_DBD_t01 + "' ', "  ' t01_SOrt
-            str_DBD_t01 = str_DBD_t01 + "' ', "  ' t01_SPLZ_ID
-            str_DBD_t01 = str_DBD_t01 + "' ', "  ' t01_SPLZ
+            str_DBD_t01 = str_DBD_t01 + DB_Wert(.tx_10_SOrt.Text) + ", "  ' t01_SOrt
 
             str_SearchX = ""
             ' An empty name gives an empty sound-alike key without calling KoelnKonvert.
@@ -214,7 +213,7 @@ Public Class Cls_03_DB_Person_Neu
             If .tx_10_NameZ.Text <> "" Then str_SearchX = KoelnKonvert(.tx_10_NameZ.Text)
             str_DBD_t01 = str_DBD_t01 + DB_Wert(str_SearchX) + ", "
             str_DBD_t01 = str_DBD_t01 + "'" + str_AktDat + "', "
-            str_DBD_t01 = str_DBD_t01 + "'')"   ' Lizenz
+            str_DBD_t01 = str_DBD_t01 + "'')"   ' t01_AendDat
         End With
 
         ' dbl_ID is used later as partner A when a marriage is stored.
@@ -252,7 +251,6 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_Tauf_Ort.Text) + ", "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_Tauf_Kirche.Text) + ", "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_Priester.Text) + ", "
-            str_DBD_t02 = str_DBD_t02 + "' ', "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_FDat_TT.Text) + ", "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_FDat_MM.Text) + ", "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_FDat_JJ.Text) + ", "
@@ -262,7 +260,6 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_FOrt.Text) + ", "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_FKirche.Text) + ", "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.tx_11_FPriester.Text) + ", "
-            str_DBD_t02 = str_DBD_t02 + "' ', "
             str_DBD_t02 = str_DBD_t02 + DB_Wert(.rtx_11_Bemerk.Text) + ")"
         End With
         mySelect.CommandText = "insert into t02_Taufe " + str_DBS_t02 + str_DBD_t02
@@ -276,9 +273,8 @@ Public Class Cls_03_DB_Person_Neu
         Dim str_KommNr As String = "0"
         ' t10_KommNr
         str_DBD_t10 = " values (" + p_int_ID.ToString + ", "
-        ' 65 zeros plus the closing '0' give 66 value columns after the ID, so str_DBS_t10 has to
-        ' list 67 columns.
-        For lauf = 1 To 65
+        ' 64 zeros plus the closing '0' give the 65 columns t10_Komm01 to t10_Komm65 after the ID.
+        For lauf = 1 To 64
             str_DBD_t10 = str_DBD_t10 + "'" + str_KommNr + "', "
         Next
         str_DBD_t10 = str_DBD_t10 + "'0')"
@@ -303,8 +299,6 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t03 = str_DBD_t03 + DB_Wert(.tx_12_Friedhof.Text) + ", "
             str_DBD_t03 = str_DBD_t03 + DB_Wert(.tx_12_Grablage.Text) + ", "
             str_DBD_t03 = str_DBD_t03 + DB_Wert(.tx_12_Tod_Ursache.Text) + ", "
-            str_DBD_t03 = str_DBD_t03 + "' ', "
-            str_DBD_t03 = str_DBD_t03 + "'   ', "
             str_DBD_t03 = str_DBD_t03 + DB_Wert(.rtx_12_Bemerk.Text) + ")"
         End With
         mySelect.CommandText = "insert into t03_Beerd " + str_DBS_t03 + str_DBD_t03
@@ -356,7 +350,6 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Ort1.Text) + ", "
             ' ersetzt Trauzeuge 1.00.07
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Beamter.Text) + ", "  ' Zeuge Beamter bzw. Witwe
-            str_DBD_t041 = str_DBD_t041 + "' ', "
 
             '  Dat2
             '
@@ -369,7 +362,6 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Ort2.Text) + ", "
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Kirche.Text) + ", "
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Priester.Text) + ", "
-            str_DBD_t041 = str_DBD_t041 + "' ', "
             '  Dat3
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Dat3_TT.Text) + ", "
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.tx_13_Dat3_MM.Text) + ", "
@@ -377,7 +369,6 @@ Public Class Cls_03_DB_Person_Neu
             str_Dat_H = .tx_13_Dat3_TT.Text + "." + .tx_13_Dat3_MM.Text + "." + .tx_13_Dat3_JJ.Text
             str_DBD_t041 = str_DBD_t041 + DB_Wert(str_Dat_H) + ", "
             str_DBD_t041 = str_DBD_t041 + int_EDat3_Art.ToString + ", "
-            str_DBD_t041 = str_DBD_t041 + "' ', "
             str_DBD_t041 = str_DBD_t041 + DB_Wert(.rtx_13_Bemerk.Text) + ")"
         End With
         mySelect.CommandText = "insert into t041_EheDaten " + str_DBS_t041 + str_DBD_t041
@@ -455,12 +446,11 @@ Public Class Cls_03_DB_Person_Neu
             str_DBD_t06 = str_DBD_t06 + DB_Wert(str_Dat_H) + ", "
             str_Dat_H = .tx_14_Dat2_TT.Text + "." + .tx_14_Dat2_MM.Text + "." + .tx_14_Dat2_JJ.Text
             str_DBD_t06 = str_DBD_t06 + DB_Wert(str_Dat_H) + ", "
-            ' Validity 0 and priority 0 mark the address as the current one.
-            str_DBD_t06 = str_DBD_t06 + "'0', "                    ' Gültigkeit = 0 = aktuell
-            str_DBD_t06 = str_DBD_t06 + "'0', "                    ' Priorität = 0 = derzeit 
-            str_DBD_t06 = str_DBD_t06 + "'0', "                    ' Sonstig6 = 0
-            str_DBD_t06 = str_DBD_t06 + "'0', "
-            str_DBD_t06 = str_DBD_t06 + "'0', "
+            str_DBD_t06 = str_DBD_t06 + DB_Wert(.tx_14_Tel1.Text) + ", "
+            str_DBD_t06 = str_DBD_t06 + DB_Wert(.tx_14_Tel2.Text) + ", "
+            str_DBD_t06 = str_DBD_t06 + DB_Wert(.tx_14_Fax.Text) + ", "
+            str_DBD_t06 = str_DBD_t06 + DB_Wert(.tx_14_Mail.Text) + ", "
+            str_DBD_t06 = str_DBD_t06 + DB_Wert(.tx_14_www.Text) + ", "
             str_DBD_t06 = str_DBD_t06 + DB_Wert(.rtx_12_Bemerk.Text) + ")"
         End With
         mySelect.CommandText = "insert into t06_Adr " + str_DBS_t06 + str_DBD_t06
@@ -545,25 +535,25 @@ Public Class Cls_03_DB_Person_Neu
                                          MessageBoxIcon.Question,
                                          MessageBoxDefaultButton.Button1))
             End If
-            Beruf_Insert()                            ' insert in Tab t77_Beruf 
+            Beruf_Insert()                            ' insert in Tab a06_Beruf 
         Else
-            Beruf_Insert()                            ' insert in Tab t77_Beruf 
+            Beruf_Insert()                            ' insert in Tab a06_Beruf 
         End If
 
 
     End Sub
     Public Shared Sub Beruf_Insert()                 ' Kann Beruf-Bezeichnung neu sein => hinzufügen
-        DB_Tab_High("t77_ID", "t77_Beruf")            ' max db id
+        DB_Tab_High("a06_ID", "a06_Beruf")            ' max db id
         dbl_Max_ID = dbl_Max_ID + 1           ' neue nummer
 
         mySelect.Parameters.Clear()
         With GalvaTor
             str_DBD_t77 = " values (" + dbl_Max_ID.ToString + ", "
-            str_DBD_t77 = str_DBD_t77 + DB_Wert(.tx_15_Beruf.Text) + ")"
+            str_DBD_t77 = str_DBD_t77 + DB_Wert(.tx_15_Beruf.Text) + ", 1)"   ' a06_Anzahl
         End With
-        ' The new t77 ID becomes the occupation reference for the t07 row written afterwards.
+        ' The new a06 ID becomes the occupation reference for the t07 row written afterwards.
         int_BerufN = dbl_Max_ID
-        mySelect.CommandText = "insert into t77_Beruf " + str_DBS_t77 + str_DBD_t77
+        mySelect.CommandText = "insert into a06_Beruf " + str_DBS_a06 + str_DBD_t77
         DB_Execute()
         mySelect.Parameters.Clear()
         ' The occupation lookup table is refilled so that the next Find_Beruf finds the new name.
