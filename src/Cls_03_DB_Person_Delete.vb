@@ -320,10 +320,10 @@ Public Class Cls_03_DB_Person_Delete
         Dim ReadOK                 ' mySelect: String DataReader
         Dim DBReader As OleDb.OleDbDataReader
 
-        ' Runs from 0 to int_Ehe inclusive, so it visits int_Ehe + 1 entries of lng_Ehe_ID.
+        ' Runs from 0 to int_Ehe inclusive, so it visits int_Ehe + 1 entries of te_lng_ID.
         For int_Ehe_Nr As Integer = 0 To int_Ehe      ' Anzahl Eheverweise
 
-            p_int_Ehe = lng_Ehe_ID(int_Ehe_Nr)
+            p_int_Ehe = te_lng_ID(int_Ehe_Nr)
             str_Where = " where t04_Partner1 = " & p_int_ID.ToString & " and t04_Partner2 = " & p_int_Ehe.ToString
             mySelect.CommandText = "select * from t04_Ehe" & str_Where
 
@@ -365,7 +365,7 @@ Public Class Cls_03_DB_Person_Delete
 
 
         mySelect.Connection = con
-        mySelect.CommandText = "delete * from t04_Ehe where t04_Partner2 = " & p_int_Ehe.ToString
+        mySelect.CommandText = "delete * from t04_Ehe where t04_Partner2 = " & p_int_ID.ToString
         Try
             DB_Anz = mySelect.ExecuteNonQuery
         Catch exc As Exception
@@ -376,8 +376,8 @@ Public Class Cls_03_DB_Person_Delete
     End Sub
 
     ''' <summary>
-    ''' Besides the t01_Person row, removes the person's rows in t10_KomNr, t21_Search, t88_Historie
-    ''' and t99_Aufgabe.
+    ''' Besides the t01_Person row, removes the person's rows in t10_KommNr, t13_Quelle, t21_Search,
+    ''' t88_Historie and t99_Aufgabe.
     ''' </summary>
     Public Shared Sub Person_Del_Basis()                        ' Personen - Hauptdaten, Kommentare und Reverenzen
 
@@ -391,13 +391,25 @@ Public Class Cls_03_DB_Person_Delete
         End Try
 
         mySelect.Connection = con
-        mySelect.CommandText = "delete * from t10_KomNr where t10_ID = " & p_int_ID.ToString
+        mySelect.CommandText = "delete * from t10_KommNr where t10_ID = " & p_int_ID.ToString
         Try
             DB_Anz = mySelect.ExecuteNonQuery
         Catch exc As Exception
             Dim msg2 = exc.Message
             MsgBox(msg2)
         End Try
+
+        mySelect.Connection = con
+        mySelect.CommandText = "delete * from t13_Quelle where t13_ID_t01 = ?"
+        mySelect.Parameters.Clear()
+        mySelect.Parameters.AddWithValue("?", p_int_ID)
+        Try
+            DB_Anz = mySelect.ExecuteNonQuery
+        Catch exc As Exception
+            Dim msg2 = exc.Message
+            MsgBox(msg2)
+        End Try
+        mySelect.Parameters.Clear()
 
         mySelect.Connection = con
         mySelect.CommandText = "delete * from t21_Search where t21_FK_t01 = " & p_int_ID.ToString
