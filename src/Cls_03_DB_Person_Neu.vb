@@ -42,6 +42,8 @@ Public Class Cls_03_DB_Person_Neu
         If int_Sel_Tab > 0 Then int_PicZaehl = p_int_ID  ' 1.00.00 nach clear() stehen 
 
         Mask_Clear()                       ' alles löschen
+        Mask14_Clear()
+        Mask15_Clear()
         If int_Sel_Tab > 0 Then p_int_ID = int_PicZaehl  ' 1.00.00 
         int_Sel_Tab = 0                    ' Person-Neu ist in Tab10 
         int_Sel_TabX = 6                   ' Tabs starten mit Tab10 
