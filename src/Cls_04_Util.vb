@@ -150,7 +150,8 @@ Public Class Cls_04_Util
         If int_Sel_Tab = 2 Then TabPos_Mask12()
         If int_Sel_Tab = 3 Then TabPos_Mask13()
         If int_Sel_Tab = 4 Then
-            Mask_14_Aktiv(False)
+            ' Locked until an address of the grid is picked; open when there is none to pick.
+            Mask_14_Aktiv(int_Adr < 0)
             TabPos_Mask14()
         End If
         If int_Sel_Tab = 5 Then TabPos_Mask15()

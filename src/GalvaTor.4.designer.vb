@@ -302,7 +302,7 @@ Partial Class GalvaTor
         '
         Me.tx_15_Beruf.Location = New System.Drawing.Point(107, 50)
         Me.tx_15_Beruf.Name = "tx_15_Beruf"
-        Me.tx_15_Beruf.ReadOnly = True
+        Me.tx_15_Beruf.ReadOnly = False
         Me.tx_15_Beruf.Size = New System.Drawing.Size(89, 21)
         Me.tx_15_Beruf.TabIndex = 21
         '
