@@ -19,11 +19,14 @@ Public Class Test_07_Person_Neu
         Vorgaben()
         dbl_ID = 1
         Cls_02_DB_Person_Read.Person_Read_01()
+        int_Adr_Akt = 0 : Cls_02_DB_Person_Read.Person_Adresse_Zeigen()     ' as picking them in the grids
+        int_Adr_Akt = 1 : Cls_02_DB_Person_Read.Person_Beruf_Zeigen()
         With Haupt
             .bt_00_Neu.PerformClick()
             Assert.That(p_int_ID, [Is].EqualTo(3))
             ' the previous person's addresses and occupations are gone from the mask
             Assert.That(.dgv_14_Adr.Rows.Count + .dgv_15_Beruf.Rows.Count, [Is].EqualTo(0))
+            Assert.That(.tx_14_Ort.Text & .tx_15_Beruf.Text, [Is].Empty)
             .tx_10_Name.Text = "Muster" : .tx_10_Vorname.Text = "Hans" : .tx_10_Geschl.Text = "M"
             .tx_10_Mutter.Text = "1"
             .tx_10_GDat_TT.Text = "24" : .tx_10_GDat_MM.Text = "12" : .tx_10_GDat_JJ.Text = "1880"
@@ -39,7 +42,9 @@ Public Class Test_07_Person_Neu
             dbl_Sel_ID = 2          ' the partner, as leaving the partner field sets it
             .tx_13_Dat1_JJ.Text = "1905" : .tx_13_Kirche.Text = "Münster"
             .bt_xx_OK.PerformClick()
-            int_Sel_Tab = 4
+            int_Sel_Tab = 4 : Tab_Reiter_Neu()
+            ' the address and occupation boxes take input for a person without any
+            Assert.That(.tx_14_Ort.Enabled And Not .tx_15_Beruf.ReadOnly, [Is].True)
             .tx_14_Ort.Text = "Köln" : .tx_14_Tel1.Text = "0221 1"
             .bt_xx_OK.PerformClick()
             int_Sel_Tab = 5
