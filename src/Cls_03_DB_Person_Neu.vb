@@ -47,6 +47,7 @@ Public Class Cls_03_DB_Person_Neu
         If int_Sel_Tab > 0 Then p_int_ID = int_PicZaehl  ' 1.00.00 
         int_Sel_Tab = 0                    ' Person-Neu ist in Tab10 
         int_Sel_TabX = 6                   ' Tabs starten mit Tab10 
+        int_Sel_TabY = 0                   ' no paging: the cleared mask is not checked for changes
         GalvaTor.tb1.SelectTab(int_Sel_Tab)
         GalvaTor.tb1.Show()
         Tab_Reiter_Change()                ' Reiter-Header setzen

@@ -22,6 +22,7 @@ Public Class Test_07_Person_Neu
         int_Adr_Akt = 0 : Cls_02_DB_Person_Read.Person_Adresse_Zeigen()     ' as picking them in the grids
         int_Adr_Akt = 1 : Cls_02_DB_Person_Read.Person_Beruf_Zeigen()
         With Haupt
+            .tb1.SelectTab(5)       ' Neu pressed on another tab than Basis asks nothing
             .bt_00_Neu.PerformClick()
             Assert.That(p_int_ID, [Is].EqualTo(3))
             ' the previous person's addresses and occupations are gone from the mask
