@@ -647,7 +647,7 @@ Partial Public Class GalvaTor
     '        === Buttons ===
     '        ===============
 
-    Private Sub Bt_xx_OK_Click(sender As Object, e As EventArgs)
+    Private Sub Bt_xx_OK_Click(sender As Object, e As EventArgs) Handles bt_xx_OK.Click
         ' Person_Neu runs only while int_Merk_Neu is 0.
         If int_Merk_Neu = 0 Then
             'Verhindert Doppelspeicherung
@@ -839,7 +839,7 @@ Partial Public Class GalvaTor
 
     '      ==== Person_Neu
     Private Sub Mn2_Person_Neu_Click(sender As Object, e As EventArgs) Handles mn21_Person_Neu.Click
-        Person_Neu()
+        Person_Neu_Init()
     End Sub
 
     '      ==== Person_Change (14.04.20)
