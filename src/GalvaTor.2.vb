@@ -839,7 +839,7 @@ Partial Public Class GalvaTor
 
     '      ==== Person_Neu
     Private Sub Mn2_Person_Neu_Click(sender As Object, e As EventArgs) Handles mn21_Person_Neu.Click
-        Person_Neu_Init()
+        Person_Neu()
     End Sub
 
     '      ==== Person_Change (14.04.20)

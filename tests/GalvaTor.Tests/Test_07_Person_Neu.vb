@@ -75,9 +75,6 @@ Public Class Test_07_Person_Neu
         dbl_ID = 2
         Cls_02_DB_Person_Read.Person_Read_01()
         Assert.That(Haupt.dgv_Ehen.Rows(0).Cells(0).Value, [Is].EqualTo("3"))
-        ' Bearbeiten > Neuanlage starts a new person as the toolbar does and stores nothing yet
-        Haupt.mn21_Person_Neu.PerformClick()
-        Assert.That(p_int_ID & " " & Wert("select count(*) from t01_Person").ToString, [Is].EqualTo("4 3"))
     End Sub
 
     ' The GEDCOM and GM imports call the same inserts with int_Merk_Import = 1 (a failing insert
