@@ -57,7 +57,7 @@ Public Class Cls_50_Daten_11
             str_DatV1 = p_str_TDat_TT & "." & p_str_TDat_MM & "." & p_str_TDat_JJ
             str_DatV2 = .tx_11_TDat_TT.Text & "." & .tx_11_TDat_MM.Text & "." & .tx_11_TDat_JJ.Text
             If str_DatV1 <> str_DatV2 Then
-                Datum_Date(str_DatV1, True)
+                Datum_Date(str_DatV2, True)
                 int_Merk_vgl += 1
                 str_UString &= "t02_TDat = '" & Sql_Text(str_Dat_H) & "', "
                 ' HisTab always receives the previous value, never the edited one, so the history
@@ -106,9 +106,9 @@ Public Class Cls_50_Daten_11
             str_DatV1 = p_str_FDat_TT & "." & p_str_FDat_MM & "." & p_str_FDat_JJ
             str_DatV2 = .tx_11_FDat_TT.Text & "." & .tx_11_FDat_MM.Text & "." & .tx_11_FDat_JJ.Text
             If str_DatV1 <> str_DatV2 Then
-                Datum_Date(str_DatV1, True)
+                Datum_Date(str_DatV2, True)
                 int_Merk_vgl += 1
-                str_UString &= "t01_FDat = '" & Sql_Text(str_Dat_H) & "', "
+                str_UString &= "t02_FDat = '" & Sql_Text(str_Dat_H) & "', "
                 HisTab(15, str_DatV1)
             End If
             If p_int_FDat_Art <> int_FDat_Art Then

@@ -53,15 +53,15 @@ Public Class Cls_50_Daten_12
                 ' Only day, month and year pass through DB_ZeichenString while the fragment is
                 ' built. The text fields below go in as they stand, and Plausi_DB_Zeichen_Tab12
                 ' converts them in the text boxes themselves.
-                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat_TT1 = '" & CStr(Cls_04_Util.DB_ZeichenString(.tx_12_BDat_TT.Text)) & "', "
+                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat_TT = '" & CStr(Cls_04_Util.DB_ZeichenString(.tx_12_BDat_TT.Text)) & "', "
             End If
             If Cls_00_Def.p_str_BDat_MM <> .tx_12_BDat_MM.Text Then
                 Cls_00_Def.int_Merk_vgl = Cls_00_Def.int_Merk_vgl + 1
-                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat_MM1 = '" & CStr(Cls_04_Util.DB_ZeichenString(.tx_12_BDat_MM.Text)) & "', "
+                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat_MM = '" & CStr(Cls_04_Util.DB_ZeichenString(.tx_12_BDat_MM.Text)) & "', "
             End If
             If Cls_00_Def.p_str_BDat_JJ <> .tx_12_BDat_JJ.Text Then
                 Cls_00_Def.int_Merk_vgl = Cls_00_Def.int_Merk_vgl + 1
-                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat_JJ1 = '" & CStr(Cls_04_Util.DB_ZeichenString(.tx_12_BDat_JJ.Text)) & "', "
+                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat_JJ = '" & CStr(Cls_04_Util.DB_ZeichenString(.tx_12_BDat_JJ.Text)) & "', "
             End If
 
             ' Datum in str_UString als Date hereinfügen
@@ -69,7 +69,7 @@ Public Class Cls_50_Daten_12
             Cls_00_Def.str_DatV1 = Cls_00_Def.p_str_BDat_TT & "." & Cls_00_Def.p_str_BDat_MM & "." & Cls_00_Def.p_str_BDat_JJ
             Cls_00_Def.str_DatV2 = .tx_12_BDat_TT.Text & "." & .tx_12_BDat_MM.Text & "." & .tx_12_BDat_JJ.Text
             If Cls_00_Def.str_DatV1 <> Cls_00_Def.str_DatV2 Then
-                Cls_04_Util.Datum_Date(Cls_00_Def.str_DatV1, True)
+                Cls_04_Util.Datum_Date(Cls_00_Def.str_DatV2, True)
                 Cls_00_Def.int_Merk_vgl = Cls_00_Def.int_Merk_vgl + 1
                 Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_BDat = '" & Cls_00_Def.str_Dat_H & "', "
                 ' HisTab receives the stored p_ value, not the edited one. The numbers 1 to 8 give
@@ -114,7 +114,7 @@ Public Class Cls_50_Daten_12
 
             If Cls_00_Def.p_str_TodUrsache <> .tx_12_Tod_Ursache.Text Then
                 Cls_00_Def.int_Merk_vgl = Cls_00_Def.int_Merk_vgl + 1
-                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_TodUrsache = '" & .tx_12_Tod_Ursache.Text & "', "
+                Cls_00_Def.str_UString = Cls_00_Def.str_UString & "t03_Tod_Ursache = '" & .tx_12_Tod_Ursache.Text & "', "
                 Cls_04_Util.HisTab(8, Cls_00_Def.p_str_TodUrsache)
             End If
 

@@ -188,7 +188,7 @@ Public Class Cls_50_Daten_13
             'rtx_13_Bemerk
             If p_str_E_Bemerk <> .rtx_13_Bemerk.Text Then
                 int_Merk_vgl = int_Merk_vgl + 1
-                str_UString = str_UString & "t041_Bemerk = '" & .rtx_13_Bemerk.Text & "', "
+                str_UString = str_UString & "t041_Bemerkung = '" & .rtx_13_Bemerk.Text & "', "
                 HisTab(14, p_str_E_Bemerk)
             End If
 
