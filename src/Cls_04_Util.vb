@@ -173,14 +173,13 @@ Public Class Cls_04_Util
                 ' 1 means the base record exists and is updated. Otherwise a new person is
                 ' inserted and Blaettern_Last moves to the last record.
                 If int_Merk_Tab_Grund = 1 Then
-                    ' On the update path, Plausi_DB_Zeichen_Tab10 only runs when int_Merk_vgl is
-                    ' above 1.
-                    If int_Merk_vgl > 1 Then Plausi_DB_Zeichen_Tab10()
+                    Plausi_DB_Zeichen_Tab10()
                     Check_Daten_Tab10()
                     Person_Update_T01()
                     ' History rows are written only when HisTab has collected at least one entry.
                     If int_His_Count > 0 Then Tab_His_Insert()
-
+                    ' Reread, so the p_ fields compared on the next change hold the saved values.
+                    Person_Read_01()
                 Else
                     Plausi_DB_Zeichen_Tab10()
                     Person_Insert()
@@ -204,7 +203,7 @@ Public Class Cls_04_Util
             End If
             If response = MsgBoxResult.Yes Then
                 If int_Merk_Tab_Taufe = 1 Then
-                    Plausi_DB_Zeichen_Tab11()
+                    ' Check_Daten_Tab11 doubles the apostrophes itself (Sql_Text).
                     Check_Daten_Tab11()
                     Person_Update_T02()
                     Person_Update_T01_ADat()
@@ -285,6 +284,8 @@ Public Class Cls_04_Util
                 If int_His_Count > 0 Then Tab_His_Insert()
                 Person_Read_01()
             End If
+            ' The address shown is read again: its stored values after No, the saved ones after Yes.
+            Person_Adresse_Zeigen()
         End If
     End Sub
     '---------------------------------------------------------------------------
@@ -333,11 +334,11 @@ Public Class Cls_04_Util
         Dim str_FV As String
         Dim str_FZ As String
         ' Scans from the end so each inserted character lands behind the scan position. Every
-        ' apostrophe or comma is doubled, e.g. "O'Hara, K" becomes "O''Hara,, K". Empty input
-        ' comes back unchanged.
+        ' apostrophe is doubled, e.g. "O'Hara, K" becomes "O''Hara, K". Empty input comes back
+        ' unchanged.
         For j = int_i To 1 Step -1
             str_FZ = Mid(str_File, j, 1)
-            If str_FZ = "'" Or str_FZ = "," Then
+            If str_FZ = "'" Then
                 str_FV = Mid(str_File, 1, j - 1)
                 str_FI = Mid(str_File, j, int_i - j + 1)
                 str_File = str_FV + str_FZ + str_FI
@@ -876,6 +877,8 @@ Public Class Cls_04_Util
             DB_Execute()
             mySelect.Parameters.Clear()
         Next
+        ' The next save on any tab starts with an empty list.
+        int_His_Count = 0
     End Sub
     '---------------------------------------------------------------------------
     Public Shared Sub Datum_Date(str_DD As String, min As Boolean)
