@@ -104,7 +104,7 @@ Public Class Cls_60_Info
                 Else
                     str_DBD_t10 = str_DBD_t10 & "'0'"
                 End If
-                If i < 50 Then
+                If i < 65 Then
                     str_DBD_t10 = str_DBD_t10 & ", "
                 Else
                     str_DBD_t10 = str_DBD_t10 & ") "

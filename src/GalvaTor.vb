@@ -220,7 +220,7 @@ Partial Public Class GalvaTor
     Private Sub Bt_10_03_NameZ_Click(sender As Object, e As EventArgs) Handles bt_10_03_NameZ.Click
         str_Info01 = "Grunddaten / Namenszusatz"
         str_InfoTyp = "A"
-        If p_str_Komm_Name = 0 Then
+        If p_str_Komm_NameZ = 0 Then
             str_InfoTyp = "N"
         End If
         Call Read_Info_01(10, 3)
@@ -228,7 +228,7 @@ Partial Public Class GalvaTor
     Private Sub Bt_10_04_Vorname_Click(sender As Object, e As EventArgs) Handles bt_10_04_Vorname.Click
         str_Info01 = "Grunddaten / Vorname"
         str_InfoTyp = "A"
-        If p_str_Komm_Vorname = 1 Then
+        If p_str_Komm_Vorname = 0 Then
             str_InfoTyp = "N"
         End If
         Call Read_Info_01(10, 4)
