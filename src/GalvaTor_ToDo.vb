@@ -13,9 +13,8 @@ Public Class GalvaTor_ToDo
         Dim myBox As DialogResult
 
         ' The selection is set before the column check, so even a cancelled delete changes
-        ' dbl_Sel_ID and dbl_ID.
+        ' dbl_Sel_ID. dbl_ID, the person on the main window, changes only when a row opens.
         Cls_00_Def.dbl_Sel_ID = dgv_401.CurrentRow.Cells(0).Value
-        Cls_00_Def.dbl_ID = Cls_00_Def.dbl_Sel_ID
         Dim cell_2 = dgv_401.CurrentRow.Cells(1).Value
         Dim cell_3 = dgv_401.CurrentRow.Cells(2).Value
         Dim cell_5 = dgv_401.CurrentRow.Cells(3).Value
@@ -54,8 +53,8 @@ Public Class GalvaTor_ToDo
 
             ' löschen 
             Cls_00_Def.mySelect.Connection = Cls_00_Def.con
-            ' Removes every t99_Aufgabe row of this person, not only the clicked row.
-            Cls_00_Def.mySelect.CommandText = "delete * from t99_Aufgabe where t99_FK_t01 = " + Cls_00_Def.dbl_ID.ToString()
+            ' Removes the clicked task: the person and its running number (column 1).
+            Cls_00_Def.mySelect.CommandText = "delete * from t99_Aufgabe where t99_FK_t01 = " + Cls_00_Def.dbl_Sel_ID.ToString() + " and t99_Lfd = " + cell_2.ToString()
 
             Try
                 Cls_00_Def.DB_Anz = Cls_00_Def.mySelect.ExecuteNonQuery()
@@ -72,6 +71,8 @@ Public Class GalvaTor_ToDo
         Else
             Me.Close()
             Call Cls_04_Util.Tab_Reiter_Change()    'change tabReiter
+            Cls_00_Def.dbl_ID = Cls_00_Def.dbl_Sel_ID
+            GalvaTor.tb1.SelectTab(Cls_00_Def.int_Sel_Tab)
 
             Call Cls_02_DB_Person_Read.Person_Read_01()
 
