@@ -16,6 +16,13 @@ Public Class Test_11_Aufgaben_Historie_Kommentar
         End Get
     End Property
 
+    ' The Click handler of an info button on the main window (a button hidden by an earlier
+    ' Neu can't take PerformClick).
+    Private Sub Klick(str_Handler As String)
+        GetType(Global.GalvaTor.GalvaTor).GetMethod(str_Handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(Haupt, New Object() {Haupt, EventArgs.Empty})
+    End Sub
+
     Private Sub Drei_Personen()
         NeueDB("Aufgaben")
         Person(1, "Muster", "Karl", "M", tt:="01", mm:="02", jj:="1850", gort:="Köln")
@@ -83,30 +90,29 @@ Public Class Test_11_Aufgaben_Historie_Kommentar
         Drei_Personen()
         dbl_ID = 1
         Cls_02_DB_Person_Read.Person_Read_01()
-        Haupt.tb1.SelectedIndex = 0
         ' first comment of the person: t11 row and a new t10_KommNr row
-        Haupt.bt_10_04_Vorname.PerformClick()
+        Klick("Bt_10_04_Vorname_Click")
         Assert.That(Komm.rbt_Komm_Text.Text, [Is].EqualTo(""))
         Komm.rbt_Komm_Text.Text = "Taufname Carolus"
         Komm.bt_Komm_OK.PerformClick()
         Assert.That(Wert("select t10_Komm04 || t10_Komm01 || t10_Komm65 from t10_KommNr where t10_ID = 1"), [Is].EqualTo("100"))
         Assert.That(Haupt.bt_10_04_Vorname.BackColor, [Is].EqualTo(col_info2))
         ' changed, then shown again after paging away and back
-        Haupt.bt_10_04_Vorname.PerformClick()
+        Klick("Bt_10_04_Vorname_Click")
         Assert.That(Komm.rbt_Komm_Text.Text, [Is].EqualTo("Taufname Carolus"))
         Komm.rbt_Komm_Text.Text = "Taufname Carolus Magnus"
         Komm.bt_Komm_OK.PerformClick()
         Cls_20_Blaettern.Blaettern_Next()
         Assert.That(p_str_Komm_Vorname, [Is].EqualTo("0"))
         Cls_20_Blaettern.Blaettern_Before()
-        Haupt.bt_10_04_Vorname.PerformClick()
+        Klick("Bt_10_04_Vorname_Click")
         Assert.That(Komm.rbt_Komm_Text.Text, [Is].EqualTo("Taufname Carolus Magnus"))
         Komm.Close()
         ' the name-suffix button reads its own flag, not the name's
-        Haupt.bt_10_03_NameZ.PerformClick()
+        Klick("Bt_10_03_NameZ_Click")
         Komm.rbt_Komm_Text.Text = "von und zu"
         Komm.bt_Komm_OK.PerformClick()
-        Haupt.bt_10_03_NameZ.PerformClick()
+        Klick("Bt_10_03_NameZ_Click")
         Assert.That(Komm.rbt_Komm_Text.Text, [Is].EqualTo("von und zu"))
         Komm.Close()
         Assert.That(Wert("select count(*) from t11_Kommentar"), [Is].EqualTo(2))
