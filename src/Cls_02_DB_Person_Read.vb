@@ -56,6 +56,8 @@ Public Class Cls_02_DB_Person_Read
         int_Merk_Tab_Anschr = If(int_Adr >= 0, 1, 0)
         int_Merk_Tab_Beruf = If(int_Beruf >= 0, 1, 0)
         int_Merk_Tab_Paten = If(int_Pate >= 0 Or int_Zeuge >= 0, 1, 0)
+        ' A stored person has comments: the info buttons that a new person's mask hides come back.
+        Change_Info_10(True)
 
         Cls_09_Mask_Person.Mask_Out_Person()
     End Sub

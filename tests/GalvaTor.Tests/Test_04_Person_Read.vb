@@ -106,6 +106,16 @@ Public Class Test_04_Person_Read
     End Sub
 
     <Test>
+    Public Sub NachNeu_ZeigtEineGespeichertePersonIhreInfoKnoepfe()
+        Familie()
+        Global.GalvaTor.Cls_03_DB_Person_Neu.Person_Neu_Init()
+        Assert.That(Haupt.bt_10_04_Vorname.Visible, [Is].False)
+        dbl_ID = 3
+        Cls_02_DB_Person_Read.Person_Read_01()
+        Assert.That(Haupt.bt_10_04_Vorname.Visible, [Is].True)
+    End Sub
+
+    <Test>
     Public Sub SprungZurID_UndZuVaterUndMutter()
         Familie()
         Haupt.tx_00_ID.Text = "3"
