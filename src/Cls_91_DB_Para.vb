@@ -29,6 +29,8 @@ Public Class Cls_91_DB_Para
             If int_N = 2 Then
                 .lbl_201_Z1.Text = "Kürzel"
                 .lbl_201_Z2.Text = "Bezeichnung"
+                .lbl_201_Z2.Visible = True
+                .tx_201_Z2.Visible = True
             End If
 
             .grp_Ort_Neu.Visible = True
@@ -49,10 +51,12 @@ Public Class Cls_91_DB_Para
     End Sub
     Public Shared Sub Para_Datum_DB_Insert()
 
+        Cls_02_DB.Norm_Help()
         Cls_00_Def.int_Para_Typ = 5
         ' The sub type of the new date kind is the number Para_Neu prepared, so Para_Neu has to
         ' run before this insert.
         Cls_00_Def.int_SubTyp = Cls_00_Def.int_High_Para
+        Cls_00_Def.str_t1 = GalvaTor_Para.tx_201_Z1.Text
         Para00_Insert()
 
         ' The table globals are reloaded first because the grid is filled from them.
@@ -86,7 +90,11 @@ Public Class Cls_91_DB_Para
     End Sub
     Public Shared Sub Para_Konf_DB_Insert()
 
+        Cls_02_DB.Norm_Help()
         Cls_00_Def.int_Para_Typ = 3
+        Cls_00_Def.int_SubTyp = Cls_00_Def.int_High_Para
+        Cls_00_Def.str_t1 = GalvaTor_Para.tx_201_Z1.Text
+        Cls_00_Def.str_t2 = GalvaTor_Para.tx_201_Z2.Text
         Para00_Insert()
 
         Cls_02_DB.Tab_Konfessionen()
@@ -97,8 +105,9 @@ Public Class Cls_91_DB_Para
         Cls_00_Def.str_t1 = GalvaTor_Para.tx_201_Z1.Text
         Cls_00_Def.str_t2 = GalvaTor_Para.tx_201_Z2.Text
         Cls_02_DB.Para00_Update(4)
-        Cls_02_DB.Tab_Datumsart()
-        Para_Datum_Load()
+        Cls_02_DB.Para00_Update(5)
+        Cls_02_DB.Tab_Konfessionen()
+        Para_Konf_Load()
     End Sub
 
     '----------------------------------------------------------------------------------------------------------------------
@@ -147,6 +156,7 @@ Public Class Cls_91_DB_Para
             Cls_02_DB.DB_Execute()
 
         End With
+        Cls_02_DB.Tab_Altersgrenzen()
 
     End Sub
 
@@ -195,8 +205,8 @@ Public Class Cls_91_DB_Para
     Public Shared Sub Para_Altersgrenzen_Load()
 
         With GalvaTor_Para
-            ' The boxes show the int_Delta globals, not the table, and saving above does not
-            ' change those globals.
+            ' The boxes show the int_Delta globals, not the table; saving above reloads those
+            ' globals from the table.
             .tx_202_Vater_Min.Text = Cls_00_Def.int_Delta_Vater_Min.ToString
             .tx_202_Vater_Max.Text = Cls_00_Def.int_Delta_Vater_Max.ToString
             .tx_202_Mutter_Min.Text = Cls_00_Def.int_Delta_Mutter_Min.ToString
@@ -229,6 +239,7 @@ Public Class Cls_91_DB_Para
         ' The path is passed in str_t1 because Para00_Update takes only the field number.
         Cls_00_Def.str_t1 = GalvaTor_Para.tx_DokPfad.Text
         Cls_02_DB.Para00_Update(4)
+        Cls_00_Def.str_Pfad_Pic = Cls_00_Def.str_t1
 
     End Sub
 
