@@ -1297,6 +1297,10 @@ Class Cls_02_DB_Import_GM
             .tx_14_PLZ.Text = GM4_PLZ
             .tx_14_Strasse.Text = GM4_Strasse
             .tx_14_Ort.Text = GM4_Ort
+            .tx_14_Tel1.Text = GM4_Tel1
+            .tx_14_Tel2.Text = GM4_Tel2
+            .tx_14_Fax.Text = GM4_Fax
+            .tx_14_Mail.Text = GM4_Mail
 
             .tx_14_Dat1_TT.Text = Mid(GM4_von, 1, 2)
             .tx_14_Dat1_MM.Text = Mid(GM4_von, 3, 2)
