@@ -57,8 +57,8 @@ Public Class Test_15_Import_GM
     End Function
 
     ' The steps of Imp_GenMaster below the dialog, then the menu's read of the shown person. A
-    ' window that opens meanwhile (a message, its text kept) is closed, so a fault fails the test instead of
-    ' hanging it; none may open.
+    ' window that opens meanwhile (a message, its text kept) is closed, so a fault fails the
+    ' test instead of hanging it; none may open.
     Private Sub Import()
         Dim gesehen As New List(Of String)
         Dim t As New Timer With {.Interval = 300}
