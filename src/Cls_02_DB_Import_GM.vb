@@ -555,8 +555,12 @@ Class Cls_02_DB_Import_GM
         GalvaTor.Show()
 
         ' The boxes held the imported rows: the shown person's values and date kinds go back in,
-        ' so Blaettern_First finds no change to save.
+        ' the address and occupation boxes are emptied with the shown address, so Blaettern_First
+        ' and the tabs find no change to save.
         Mask_Out_Person()
+        Mask14_Clear()
+        Mask15_Clear()
+        Person_Adresse_Clear()
         int_GDat_Art = p_int_GArt
         int_SDat_Art = p_int_SArt
 

@@ -56,10 +56,9 @@ Public Class Test_15_Import_GM
         Return str_Dir
     End Function
 
-    ' The steps of Imp_GenMaster below the dialog, then the menu's read of the shown person. A
-    ' window that opens meanwhile (a message, its text kept) is closed, so a fault fails the
-    ' test instead of hanging it; none may open.
-    Private Sub Import()
+    ' Runs a step; a window that opens meanwhile (a message, its text kept) is closed, so a fault
+    ' fails the test instead of hanging it. Returns the messages.
+    Private Function Dialoge(schritt As Action) As List(Of String)
         Dim gesehen As New List(Of String)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
@@ -69,14 +68,22 @@ Public Class Test_15_Import_GM
                            End Sub
         t.Start()
         Try
-            Cls_02_DB_Import_GM.Transfer_Tabellen()
-            conGM.Close()
-            Cls_02_DB_Person_Read.Person_Read_t01_Basis()
+            schritt()
         Finally
             t.Stop()
             t.Dispose()
         End Try
-        Assert.That(gesehen, [Is].Empty)
+        Return gesehen
+    End Function
+
+    ' The steps of Imp_GenMaster below the dialog, then the menu's read of the shown person; no
+    ' message may come.
+    Private Sub Import()
+        Assert.That(Dialoge(Sub()
+                                Cls_02_DB_Import_GM.Transfer_Tabellen()
+                                conGM.Close()
+                                Cls_02_DB_Person_Read.Person_Read_t01_Basis()
+                            End Sub), [Is].Empty)
     End Sub
 
     <Test>
@@ -106,6 +113,15 @@ Public Class Test_15_Import_GM
             Assert.That(Wert("select t06_Telefon1 || '|' || t06_Mail from t06_Adr"), [Is].EqualTo("02382 1234|hans@example.org"))
             Assert.That(.dgv_15_Beruf.Rows(0).Cells(3).Value, [Is].EqualTo("Bäcker"))
         End With
+        ' 1 has no address and occupation: their boxes hold no imported row, and leaving the
+        ' address tab finds nothing to save
+        dbl_ID = 1
+        Cls_02_DB_Person_Read.Person_Read_01()
+        Assert.That(Haupt.tx_14_Strasse.Text & Haupt.tx_15_Beruf.Text, [Is].Empty)
+        Assert.That(Dialoge(Sub()
+                                Haupt.tb1.SelectTab(4)
+                                Haupt.tb1.SelectTab(0)
+                            End Sub), [Is].Empty)
     End Sub
 
     <Test>
