@@ -465,7 +465,6 @@ Class Cls_02_DB_Import_GM
                     GM1_StMonat = RTrim(GM1_StMonat)
                     GM1_StTag = RTrim(GM1_StTag)
 
-
                     Trans_Neu()
 
                     NM_Info.Lbl_Info01.Text = "Anzahl Datensätze Person"
