@@ -616,6 +616,16 @@ Public Class Cls_00_Def
     Public Shared Ged_Ehe() As Double
     Public Shared Ged_P1() As Double
     Public Shared Ged_P2() As Double
+    ' Import: Eltern je Person (Index wie Ged_ID), Heirat je Familie (Index wie Ged_P1), CHIL-Zeilen
+    Public Shared Ged_Vater() As Double
+    Public Shared Ged_Mutter() As Double
+    Public Shared Ged_EheDatum() As String
+    Public Shared Ged_EheOrt() As String
+    Public Shared Ged_Kind() As Double
+    Public Shared Ged_KindFam() As Integer
+    Public Shared int_Ged_Fam As Integer = 0
+    Public Shared int_Ged_Kind As Integer = 0
+    Public Shared int_GdMerk_Marr As Integer = 0
     ''' <summary>
     ''' Members declared with Dim in a structure are Public, so Feld1 to Feld3 can be read and set
     ''' from outside.

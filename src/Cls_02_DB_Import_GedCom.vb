@@ -9,6 +9,8 @@ Friend Class Cls_02_DB_Import_GedCom
     Public Shared Sub Imp_GedCom()
         '   lese GedCom File
         Call GedCom_Auswahl()
+        '   Abbruch im Dialog: nichts einlesen
+        If str_PfadGed = "" Then Return
         Call Open_GedCom()
         Call Transfer_Tabellen()
     End Sub
@@ -35,6 +37,7 @@ Friend Class Cls_02_DB_Import_GedCom
 			End Using
 			ofd_Pic.Dispose()
 		Else
+			str_PfadGed = ""
 			Return
 		End If
 
@@ -95,6 +98,17 @@ Friend Class Cls_02_DB_Import_GedCom
         ReDim Ged_BeerdOrt(int_GedAnz)
         ReDim Ged_GebOrt(int_GedAnz)
         ReDim Ged_StOrt(int_GedAnz)
+        ReDim Ged_Vater(int_GedAnz)
+        ReDim Ged_Mutter(int_GedAnz)
+        ' Families and CHIL lines grow from index 1 in GedCom_Fam and GedKind_ID.
+        int_Ged_Fam = 0
+        int_Ged_Kind = 0
+        ReDim Ged_P1(0)
+        ReDim Ged_P2(0)
+        ReDim Ged_EheDatum(0)
+        ReDim Ged_EheOrt(0)
+        ReDim Ged_Kind(0)
+        ReDim Ged_KindFam(0)
         '   lese Ged Datei 2. Durchgang - distribute info
         Try
             fx = New FileStream(str_PfadGed, FileMode.Open)
@@ -111,6 +125,9 @@ Friend Class Cls_02_DB_Import_GedCom
                 If str_GedTest1 = "0" Then
                     Call GedCom_Type()
                 End If
+                ' Every level 1 line clears the event flags, so the level 2 DATE and PLAC lines
+                ' below it go to its own event only (or nowhere, e.g. under OCCU).
+                If str_GedTest1 = "1" Then Call Ged_Merk_Clear()
                 '   if INDI, search in Level 1
                 If int_GedFound = 1 Then
                     If str_GedTest1 = "1" Then
@@ -145,9 +162,7 @@ Friend Class Cls_02_DB_Import_GedCom
                         index1 = 0
                         index1 = str_Ged.IndexOf("BIRT")
                         If index1 > 0 Then
-                            ' Starting an event clears every flag first, so the following level 2
-                            ' DATE and PLAC lines go to this event only. The flag stays set until
-                            ' Ged_Merk_Clear runs again.
+                            ' The flag stays set until the next level 1 line clears it.
                             Call Ged_Merk_Clear()
                             int_GdMerk_Birt = 1
                         End If
@@ -175,6 +190,13 @@ Friend Class Cls_02_DB_Import_GedCom
                         If index1 > 0 Then
                             Call Ged_Merk_Clear()
                             int_GdMerk_Deat = 1
+                        End If
+                        '       get Beerdigung
+                        index1 = 0
+                        index1 = str_Ged.IndexOf("BURI")
+                        If index1 > 0 Then
+                            Call Ged_Merk_Clear()
+                            int_GdMerk_Buri = 1
                         End If
                         '       get Taufe
                         index1 = 0
@@ -212,7 +234,9 @@ Friend Class Cls_02_DB_Import_GedCom
                         End If
                         index2 = 0
                         index2 = str_Ged.IndexOf("PLAC")
-                        If index2 > 0 Then str_Ged3 = Mid(str_Ged, index2 + 6, Len(str_Ged) - 6)
+                        ' The town is the first of the comma fields ("Ahlen,,,,," as the export
+                        ' writes it).
+                        If index2 > 0 Then str_Ged3 = Split(Mid(str_Ged, index2 + 6, Len(str_Ged) - 6), ",")(0)
                         If index2 > 0 Then
                             '.......  Geburtsort
                             If int_GdMerk_Birt = 1 Then
@@ -233,10 +257,25 @@ Friend Class Cls_02_DB_Import_GedCom
                         End If
                     End If
                 End If
-                ' GedCom_ID sets 2 on the header line. Lowering it here lets the level 1 and 2
-                ' lines after the header pass the test above. Until the first INDI header this
-                ' still holds the first pass's line count, so for files of three or more lines
-                ' nothing before that header is read.
+                '   if FAM, search in Level 1 and 2: partners, children, marriage date and place
+                If int_GedFound = 3 Then
+                    If str_GedTest1 = "1" Then
+                        If str_Ged.IndexOf("HUSB") > 0 Then Call GedEhe1_ID()
+                        If str_Ged.IndexOf("WIFE") > 0 Then Call GedEhe2_ID()
+                        If str_Ged.IndexOf("CHIL") > 0 Then Call GedKind_ID()
+                        If str_Ged.IndexOf("MARR") > 0 Then int_GdMerk_Marr = 1
+                    End If
+                    If str_GedTest1 = "2" And int_GdMerk_Marr = 1 Then
+                        index2 = str_Ged.IndexOf("DATE")
+                        If index2 > 0 Then Ged_EheDatum(int_Ged_Fam) = Mid(str_Ged, index2 + 6)
+                        index2 = str_Ged.IndexOf("PLAC")
+                        If index2 > 0 Then Ged_EheOrt(int_Ged_Fam) = Split(Mid(str_Ged, index2 + 6), ",")(0)
+                    End If
+                End If
+                ' GedCom_ID sets 2 on the INDI header line. Lowering it here lets the level 1 and 2
+                ' lines after the header pass the test above. GedCom_Type sets 0 on every other
+                ' level 0 line (GedCom_Fam then 3), so the lines of a FAM, SUBM or other record are
+                ' not read into the person before it.
                 If int_GedFound = 2 Then int_GedFound = 1
             Loop
             srx.Close()
@@ -256,6 +295,7 @@ Friend Class Cls_02_DB_Import_GedCom
     End Sub
 
     Public Shared Sub GedCom_Type()
+        int_GedFound = 0
         Dim index1 As Integer = str_Ged.IndexOf("INDI")
         If index1 > 0 Then
             Call GedCom_ID()
@@ -303,13 +343,29 @@ Friend Class Cls_02_DB_Import_GedCom
     End Sub
 
     Public Shared Sub GedCom_Fam()
-
+        '   new family: next slot of Ged_P1, Ged_P2, Ged_EheDatum, Ged_EheOrt; state 3 for its lines
+        int_Ged_Fam = int_Ged_Fam + 1
+        ReDim Preserve Ged_P1(int_Ged_Fam)
+        ReDim Preserve Ged_P2(int_Ged_Fam)
+        ReDim Preserve Ged_EheDatum(int_Ged_Fam)
+        ReDim Preserve Ged_EheOrt(int_Ged_Fam)
+        int_GedFound = 3
     End Sub
     Public Shared Sub GedEhe1_ID()
-
+        '   "1 HUSB @I12@": Val reads the number after "@I" up to the closing "@", as GedCom_ID
+        Ged_P1(int_Ged_Fam) = Val(Mid(str_Ged, InStr(str_Ged, "@") + 2))
     End Sub
     Public Shared Sub GedEhe2_ID()
-
+        '   "1 WIFE @I13@"
+        Ged_P2(int_Ged_Fam) = Val(Mid(str_Ged, InStr(str_Ged, "@") + 2))
+    End Sub
+    Public Shared Sub GedKind_ID()
+        '   "1 CHIL @I14@": the child and its family; TransferGedPersNr gives it the parents
+        int_Ged_Kind = int_Ged_Kind + 1
+        ReDim Preserve Ged_Kind(int_Ged_Kind)
+        ReDim Preserve Ged_KindFam(int_Ged_Kind)
+        Ged_Kind(int_Ged_Kind) = Val(Mid(str_Ged, InStr(str_Ged, "@") + 2))
+        Ged_KindFam(int_Ged_Kind) = int_Ged_Fam
     End Sub
     Public Shared Sub Ged_Merk_Clear()
         int_GdMerk_Birt = 0
@@ -317,6 +373,7 @@ Friend Class Cls_02_DB_Import_GedCom
         int_GdMerk_Chr = 0
         int_GdMerk_Deat = 0
         int_GdMerk_Reli = 0
+        int_GdMerk_Marr = 0
     End Sub
 
     Public Shared Sub Transfer_Tabellen()
@@ -333,14 +390,37 @@ Friend Class Cls_02_DB_Import_GedCom
 
     End Sub
     Public Shared Sub TransferGedPersNr()
-
+        '   as TransferPersNr of the GM import: count to the log, counters from 0, import mode,
+        '   the main form disabled until Trans_GedPersonen ends, the info form shown
+        Using sw As IO.StreamWriter = IO.File.AppendText(str_LogFile)
+            sw.WriteLine("Anzahl Datensätze Quelle Person: " & int_GedAnz.ToString)
+        End Using
+        int_Imp01 = 0 : int_Imp02 = 0 : int_Imp03 = 0 : int_Imp04 = 0 : int_Imp05 = 0 : int_Imp06 = 0
+        int_Imp07 = 0 : int_Imp08 = 0 : int_Imp09 = 0 : int_Imp10 = 0 : int_Imp11 = 0
+        int_Merk_Import = 1
+        GalvaTor.Enabled = False
+        NM_Info.Visible = True
+        With NM_Info
+            .Text = "Import GedCom"
+            .Lbl_Info00.Text = "Import gestartet - Datensätze: " & int_GedAnz.ToString
+            .Show()
+        End With
+        '   the person numbers of father and mother: each CHIL line gives its child the family's
+        '   HUSB and WIFE
+        For k As Integer = 1 To int_Ged_Kind
+            For i As Integer = 1 To int_GedAnz
+                If Ged_ID(i) = Ged_Kind(k) Then
+                    Ged_Vater(i) = Ged_P1(Ged_KindFam(k))
+                    Ged_Mutter(i) = Ged_P2(Ged_KindFam(k))
+                End If
+            Next
+        Next
     End Sub
     Public Shared Sub Trans_GedPersonen()
 
         Call Trans_GedNeu()
         With NM_Info
-            ' The int_Imp counters are only incremented in this class, so the totals shown include
-            ' whatever they held before the import.
+            ' TransferGedPersNr set the int_Imp counters to 0, so the totals are this import's.
             .Lbl_Info01.Text = "Anzahl Datensätze Person"                           '   Label 1
             .Lbl_Info01Z.Text = int_Imp01.ToString
             .Lbl_Info02.Text = "Anzahl Datensätze Taufe"                         '   Label 2
@@ -414,17 +494,16 @@ Friend Class Cls_02_DB_Import_GedCom
 
         '   Setzen der aktuellen Grundwerte
         Call Cls_04_Util.Grundwerte()
+        '   The mask still holds the last values the import put in: read that person back, so paging
+        '   to the first person finds no changes to save.
+        Call Cls_02_DB_Person_Read.Person_Read_01()
         Call Cls_20_Blaettern.Blaettern_First()
     End Sub
 
     Public Shared Sub Trans_GedNeu()
 
-        '   Person Kopfdaten
+        '   Person Kopfdaten; Taufe, Beerdigung und Text je Person in Trans_GedNeu_t01
         Call Trans_GedNeu_t01()
-        Call Trans_GedNeu_t02()
-        Call Trans_GedNeu_t03()
-        Call Trans_GedNeu_t05_Eltern()
-        Call Trans_GedNeu_t12()
 
     End Sub
 
@@ -438,38 +517,48 @@ Friend Class Cls_02_DB_Import_GedCom
                 dbl_Max_ID = Val(Ged_ID(i))
                 p_int_ID = dbl_Max_ID
                 w = Ged_Name(i)    '    name
-                Call Trans_GedName(Ged_Name(i), Ged_Geschlecht(i))
-                .tx_10_Name.Text = Ged_Name(i)     'Name
+                .tx_10_Name.Text = ""     'Name
                 .tx_10_NameZ.Text = ""  'Name Zusatz
                 .tx_10_GebName.Text = ""   'Geburtsname
                 .tx_10_Vorname.Text = ""  'Vornamen
+                ' Fills Vorname and GebName from "John /Doe/", Name only for men.
+                Call Trans_GedName(Ged_Name(i), Ged_Geschlecht(i))
                 .tx_10_Titel.Text = ""                 'Titel
-                .tx_10_Vater.Text = "0"           'Vater
-                .tx_10_Mutter.Text = "0"           'Mutter
+                ' Person_Insert writes the parents into t01 and their t05 rows (Person_Eltern_Neu).
+                .tx_10_Vater.Text = Ged_Vater(i).ToString           'Vater
+                .tx_10_Mutter.Text = Ged_Mutter(i).ToString           'Mutter
                 .tx_10_Geschl.Text = Ged_Geschlecht(i)        'Geschl
-                ' Slicing assumes "DD.MM.YYYY": "12.03.1890" gives "12", "03", "1890".
-                .tx_10_GDat_TT.Text = Mid(Ged_GebDatum(i), 1, 2)        'Geburtag
-                .tx_10_GDat_MM.Text = Mid(Ged_GebDatum(i), 4, 2)      'Geburtsdatum Monat
-                .tx_10_GDat_JJ.Text = Mid(Ged_GebDatum(i), 7, 4)     'Geburtsdatum Jahr
+                Call Ged_Datum(Ged_GebDatum(i), .tx_10_GDat_TT.Text, .tx_10_GDat_MM.Text, .tx_10_GDat_JJ.Text)
                 int_GDat_Art = 1
-                If GM1_GebTag = "<" Then int_GDat_Art = 2
-                If GM1_GebTag = ">" Then int_GDat_Art = 3
-                If GM1_GebTag = "<>" Then int_GDat_Art = 4
+                If .tx_10_GDat_TT.Text = "<" Then int_GDat_Art = 2
+                If .tx_10_GDat_TT.Text = ">" Then int_GDat_Art = 3
+                If .tx_10_GDat_TT.Text = "<>" Then int_GDat_Art = 4
                 .tx_10_GOrt.Text = Ged_GebOrt(i)        'Geburtsort
-                .tx_10_SDat_TT.Text = Mid(Ged_StDatum(i), 1, 2)       'Sterbetag
-                .tx_10_SDat_MM.Text = Mid(Ged_StDatum(i), 4, 2)      'Sterbedatum Monat
-                .tx_10_SDat_JJ.Text = Mid(Ged_StDatum(i), 7, 4)       'Sterbedatum Jahr
+                Call Ged_Datum(Ged_StDatum(i), .tx_10_SDat_TT.Text, .tx_10_SDat_MM.Text, .tx_10_SDat_JJ.Text)
                 int_SDat_Art = 1
 
-                If GM1_StTag = "<" Then int_SDat_Art = 2
-                If GM1_StTag = ">" Then int_SDat_Art = 3
-                If GM1_StTag = "<>" Then int_SDat_Art = 4
+                If .tx_10_SDat_TT.Text = "<" Then int_SDat_Art = 2
+                If .tx_10_SDat_TT.Text = ">" Then int_SDat_Art = 3
+                If .tx_10_SDat_TT.Text = "<>" Then int_SDat_Art = 4
                 .tx_10_SOrt.Text = Ged_StOrt(i)        'Sterbeort
                 str_AktDat = ""
             End With
             '   Insert neuer Datensatz
             Cls_03_DB_Person_Neu.Person_Insert()
             int_Imp01 = int_Imp01 + 1
+            If Ged_Vater(i) > 0 Then int_Imp06 = int_Imp06 + 1
+            If Ged_Mutter(i) > 0 Then int_Imp06 = int_Imp06 + 1
+            '   Taufe, Beerdigung, Text dieser Person (die Eingaben von Trans_GedNeu_t02/t03/t12)
+            GM1_Konfess = Ged_Religion(i)
+            GM1_TaufDat = Ged_TaufDatum(i)
+            GM1_TaufIn = Ged_TaufOrt(i)
+            GM1_BeerdDat = Ged_BeerdDatum(i)
+            GM1_BeerdIn = Ged_BeerdOrt(i)
+            GM1_TaufKirche = "" : GM1_KonfDat = "" : GM1_Konfin = "" : GM1_KonRegin = "" : GM1_GebRegIn = "" : GM1_Text = ""
+            GM1_GrabIn = "" : GM1_GrabNr = "" : GM1_Todesursache = ""
+            Call Trans_GedNeu_t02()
+            Call Trans_GedNeu_t03()
+            Call Trans_GedNeu_t12()
         Next i
 
     End Sub
@@ -482,15 +571,15 @@ Friend Class Cls_02_DB_Import_GedCom
         index12 = str_X1.IndexOf("/")            '   search firstname deliminiter
         If index12 > 0 Then
             ' IndexOf is 0-based and Mid 1-based, so index12 - 1 characters stop before the
-            ' character ahead of the slash: "John /Doe/" gives "John". str_Nach starts at the
-            ' slash itself: "/Doe/".
+            ' character ahead of the slash: "John /Doe/" gives "John". str_Nach starts after the
+            ' slash: "Doe/".
             str_Vor = Mid(str_X1, 1, index12 - 1)        '   Vorname
-            str_Nach = Mid(str_X1, index12 + 1, Len(str_X1) - index12)    '   Nachname
+            str_Nach = Mid(str_X1, index12 + 2, Len(str_X1) - index12)    '   Nachname
         End If
         If str_Nach > "" Then
             index13 = str_Nach.IndexOf("/")       '   suche 2. Trennungszeichen
             If index13 > 0 Then                           '   test
-                str_Ges = Mid(str_Nach, 1, Len(str_Nach) - 1)
+                str_Ges = Mid(str_Nach, 1, index13)
             End If
         End If
         Trim(str_Vor)
@@ -515,11 +604,8 @@ Friend Class Cls_02_DB_Import_GedCom
         End If
         With GalvaTor
             .cbx_11_Konf.Text = GM1_Konfess      'Konfession
-            ' Here the date has no separators: "12031890" gives "12", "03", "1890", unlike the
-            ' slicing in Trans_GedNeu_t01.
-            .tx_11_TDat_TT.Text = Mid(GM1_TaufDat, 1, 2)        'Tauftag
-            .tx_11_TDat_MM.Text = Mid(GM1_TaufDat, 3, 2)      'Taufdatum Monat
-            .tx_11_TDat_JJ.Text = Mid(GM1_TaufDat, 5, 4)     'Taufdatum Jahr
+            ' The GEDCOM date as in Trans_GedNeu_t01: "12 MAR 1890" gives "12", "03", "1890".
+            Call Ged_Datum(GM1_TaufDat, .tx_11_TDat_TT.Text, .tx_11_TDat_MM.Text, .tx_11_TDat_JJ.Text)
             .tx_11_Tauf_Ort.Text = GM1_TaufIn      'Taufort
             .tx_11_Tauf_Kirche.Text = GM1_TaufKirche        'Taufkirche
             .tx_11_FDat_TT.Text = Mid(GM1_KonfDat, 1, 2)        'Firmtag
@@ -578,10 +664,7 @@ Friend Class Cls_02_DB_Import_GedCom
             Return
         End If
         With GalvaTor
-            ' Same DDMMYYYY layout as in Trans_GedNeu_t02.
-            .tx_12_BDat_TT.Text = Mid(GM1_BeerdDat, 1, 2)        'Beerdigungstag
-            .tx_12_BDat_MM.Text = Mid(GM1_BeerdDat, 3, 2)      'Beerdigungsdatum Monat
-            .tx_12_BDat_JJ.Text = Mid(GM1_BeerdDat, 5, 4)     'Beerdigungsdatum Jahr
+            Call Ged_Datum(GM1_BeerdDat, .tx_12_BDat_TT.Text, .tx_12_BDat_MM.Text, .tx_12_BDat_JJ.Text)
             .tx_12_B_Ort.Text = GM1_BeerdIn      'Beerdigungsort
             .tx_12_Friedhof.Text = GM1_GrabIn      'Grablage
             .tx_12_Grablage.Text = GM1_GrabNr      'Grablage Nr
@@ -638,11 +721,13 @@ Friend Class Cls_02_DB_Import_GedCom
     End Sub
 
     Public Shared Sub Trans_GedEhe()
-
+        '   Nothing left here: as GM_famehe does for the GM import, Ged_famehe has written the
+        '   marriages inside Trans_GedPersonen, before its counts, log end and reload.
     End Sub
 
     Public Shared Sub Trans_GedSonstiges()
-
+        '   the import is over: the program's own dialogs and refreshes work again
+        int_Merk_Import = 0
     End Sub
 
     Public Shared Sub GM_Exists()
@@ -665,7 +750,13 @@ Friend Class Cls_02_DB_Import_GedCom
     End Sub
 
     Public Shared Sub Ged_famadr()
-
+        '   Adressen: the ADDR line of each person, as street (as GM_famadr per person number)
+        For i As Integer = 1 To int_GedAnz
+            p_int_ID = Ged_ID(i)
+            GM4_Strasse = Ged_Adresse(i)
+            GM4_Land = "" : GM4_PLZ = "" : GM4_Ort = "" : GM4_von = "" : GM4_bis = ""
+            Call Trans_Neu_t06()
+        Next
     End Sub
 
     Public Shared Sub Trans_Neu_t06()
@@ -700,7 +791,12 @@ Friend Class Cls_02_DB_Import_GedCom
     End Sub
 
     Public Shared Sub Ged_famdat()
-
+        '   Berufe: the OCCU line of each person (as GM_famdat)
+        For i As Integer = 1 To int_GedAnz
+            p_int_ID = Ged_ID(i)
+            GM5_Text = Ged_Beruf(i)
+            Call Trans_GedNeu_t07()
+        Next
     End Sub
 
     Public Shared Sub Trans_GedNeu_t07()
@@ -718,7 +814,36 @@ Friend Class Cls_02_DB_Import_GedCom
     End Sub
 
     Public Shared Sub Ged_famehe()
+        '   Ehen: each family with husband and wife, its MARR date and place as the civil marriage
+        '   (date block 1, as the export reads it), as GM_famehe
+        For k As Integer = 1 To int_Ged_Fam
+            If Ged_P1(k) > 0 And Ged_P2(k) > 0 Then
+                GM6_ID1 = Ged_P1(k).ToString
+                GM6_ID2 = Ged_P2(k).ToString
+                Call Ged_Datum(Ged_EheDatum(k), GM6_SDat_TT, GM6_SDat_MM, GM6_SDat_JJ)
+                GM6_S_Ort = Ged_EheOrt(k)
+                GM6_S_Beamter = "" : GM6_KDat_TT = "" : GM6_KDat_MM = "" : GM6_KDat_JJ = "" : GM6_K_Ort = "" : GM6_Kirche = ""
+                GM6_K_Priester = "" : GM6_SEnde_TT = "" : GM6_SEnde_MM = "" : GM6_SEnde_JJ = "" : GM6_Text = ""
+                Call Trans_GedNeu_t041()
+            End If
+        Next
+    End Sub
 
+    Public Shared Sub Ged_Datum(ByVal str_Dat As String, ByRef str_TT As String, ByRef str_MM As String, ByRef str_JJ As String)
+        '   GEDCOM date "12 MAR 1850", "MAR 1850" or "1850" => day, month, year ("12", "03", "1850");
+        '   ABT, BEF, AFT in front become the day markers "<>", "<", ">" (as the export writes them)
+        Dim str_T() As String = Split(Trim(str_Dat & ""), " ")
+        Dim k As Integer = UBound(str_T)
+        Dim int_Mon As Integer = 0
+        str_TT = ""
+        str_MM = ""
+        str_JJ = str_T(k)
+        If k >= 1 Then int_Mon = Array.IndexOf(Split("JAN FEB MAR APR MAY JUN JUL AUG SEP OCT NOV DEC"), UCase(str_T(k - 1))) + 1
+        If int_Mon > 0 Then str_MM = Format(int_Mon, "00")
+        If int_Mon > 0 And k >= 2 Then str_TT = Format(Val(str_T(k - 2)), "00")
+        If str_T(0) = "ABT" Then str_TT = "<>"
+        If str_T(0) = "BEF" Then str_TT = "<"
+        If str_T(0) = "AFT" Then str_TT = ">"
     End Sub
 
     Public Shared Sub Trans_GedNeu_t041()
