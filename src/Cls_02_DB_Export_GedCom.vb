@@ -54,12 +54,6 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Daten = ""
         Call Ged_Write()
 
-        ' A tag written with no data relies on the data being empty after the previous write.
-        str_Ged_TAG = "1 GEDC"
-        str_Ged_Daten = ""
-        str_Ged_Fil = ""
-        Call Ged_Write()
-
         str_Ged_TAG = "1 SOUR"
         str_Ged_Daten = "NM-Ahnen"
         Call Ged_Write()
@@ -84,6 +78,12 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Daten = "Germany"
         Call Ged_Write()
 
+        ' A tag written with no data relies on the data being empty after the previous write.
+        str_Ged_TAG = "1 GEDC"
+        str_Ged_Daten = ""
+        str_Ged_Fil = ""
+        Call Ged_Write()
+
         str_Ged_TAG = "2 VERS"
         str_Ged_Daten = "5.5.1"
         Call Ged_Write()
@@ -94,6 +94,10 @@ Friend Class Cls_02_DB_Export_GedCom
 
         str_Ged_TAG = "1 CHAR"
         str_Ged_Daten = "UTF-8"
+        Call Ged_Write()
+
+        str_Ged_TAG = "1 SUBM"
+        str_Ged_Daten = "@S1@"
         Call Ged_Write()
 
         str_Ged_TAG = "1 PLAC"
@@ -109,13 +113,17 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Daten = "SUBM"
         Call Ged_Write()
 
+        str_Ged_TAG = "1 NAME"
+        str_Ged_Daten = "Max Mustermann"
+        Call Ged_Write()
+
     End Sub
     Public Shared Sub Read_NM_DB()
 
         Dim ged_zeile As Integer
 
-        ' Loops from 0 up to and including int_Ged_Anz.
-        For ged_zeile = 0 To int_Ged_Anz
+        ' lng_ID holds the int_Ged_Anz persons from index 0; its last slot stays 0.
+        For ged_zeile = 0 To int_Ged_Anz - 1
             dbl_ID = lng_ID(ged_zeile)
 
             ' Clears the mask first so that fields left over from the previous person do not
@@ -148,6 +156,9 @@ Friend Class Cls_02_DB_Export_GedCom
 
             p_int_Vater = Ged_P1(int_ehe)
             p_int_Mutter = Ged_P2(int_ehe)
+            ' Person_Read_t05_Geschwister leaves out p_int_ID: the husband, no child of his own
+            ' family (after the person loop it held the last person read, maybe a child here).
+            p_int_ID = Ged_P1(int_ehe)
 
             Call Person_Read_t05_Geschwister()
 
@@ -161,8 +172,8 @@ Friend Class Cls_02_DB_Export_GedCom
                 End If
             Next
 
-            'DB Table Partnerschaft
-            dbl_Ehe41 = int_ehe
+            'DB Table Partnerschaft: the t04_Ehe row of partner 1 (p_int_ID) and partner 2
+            p_int_Ehe41 = Ged_P2(int_ehe)
             Call Person_Read_EheDaten()
 
             ' MARR and its sub-lines are written only when int_Gedcom is 1.
@@ -170,7 +181,7 @@ Friend Class Cls_02_DB_Export_GedCom
                 str_Ged_TAG = "1 MARR"
                 Call Ged_Write()
 
-                If p_str_EDat1_TT <> "" Then
+                If p_str_EDat1_JJ <> "" Then
                     Call Gedcom_Datum(p_str_EDat1_TT, p_str_EDat1_MM, p_str_EDat1_JJ)
                 End If
 
@@ -215,6 +226,7 @@ Friend Class Cls_02_DB_Export_GedCom
 
         Call Gedcom_Death()
         Call Gedcom_Buri()
+        Call Gedcom_Familie()
 
 
     End Sub
@@ -253,7 +265,7 @@ Friend Class Cls_02_DB_Export_GedCom
         Call Ged_Write()
 
         ' For strings, > "" is the same test as <> "".
-        If p_str_GDat_TT > "" Then
+        If p_str_GDat_JJ > "" Then
             Call Gedcom_Datum(p_str_GDat_TT, p_str_GDat_MM, p_str_GDat_JJ)
         End If
 
@@ -300,7 +312,7 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Fil = ""
         Call Ged_Write()
 
-        If p_str_TDat_TT <> "" Then
+        If p_str_TDat_JJ <> "" Then
             Call Gedcom_Datum(p_str_TDat_TT, p_str_TDat_MM, p_str_TDat_JJ)
         End If
 
@@ -324,6 +336,30 @@ Friend Class Cls_02_DB_Export_GedCom
         If p_str_TUrk <> "" Then
             str_Ged_TAG = "2 SOUR"
             str_Ged_Daten = p_str_Quelle(5)
+            Call Ged_Write()
+        End If
+
+    End Sub
+    Public Shared Sub Gedcom_Familie()
+
+        ' FAMS for each marriage of the person, FAMC for the marriage of the parents; @F..@ is the
+        ' t04_FK_ID, as in the FAM records.
+        Call Person_Read_t04()
+        For k As Integer = 0 To int_Ehe
+            p_int_Ehe41 = te_lng_ID(k)
+            Call Person_Read_EheDaten()
+            str_Ged_TAG = "1 FAMS"
+            str_Ged_Daten = "@F" + dbl_Ehe41.ToString + "@"
+            Call Ged_Write()
+        Next
+
+        p_int_ID = p_int_Vater
+        p_int_Ehe41 = p_int_Mutter
+        Call Person_Read_EheDaten()
+        p_int_ID = dbl_ID
+        If dbl_Ehe41 > 0 Then
+            str_Ged_TAG = "1 FAMC"
+            str_Ged_Daten = "@F" + dbl_Ehe41.ToString + "@"
             Call Ged_Write()
         End If
 
@@ -394,7 +430,7 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Fil = ""
         Call Ged_Write()
 
-        If p_str_SDat_TT <> "" Then
+        If p_str_SDat_JJ <> "" Then
             Call Gedcom_Datum(p_str_SDat_TT, p_str_SDat_MM, p_str_SDat_JJ)
         End If
 
@@ -428,7 +464,7 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Fil = ""
         Call Ged_Write()
 
-        If p_str_BDat_TT <> "" Then
+        If p_str_BDat_JJ <> "" Then
             Call Gedcom_Datum(p_str_BDat_TT, p_str_BDat_MM, p_str_BDat_JJ)
         End If
 
@@ -521,11 +557,15 @@ Friend Class Cls_02_DB_Export_GedCom
     End Sub
     Public Shared Sub Gedcom_Datum(Ged_TT As String, Ged_MM As String, Ged_JJ As String)
 
+        Dim str_Mon As String = ""
+        If Val(Ged_MM) >= 1 And Val(Ged_MM) <= 12 Then str_Mon = Mid("JANFEBMARAPRMAYJUNJULAUGSEPOCTNOVDEC", Val(Ged_MM) * 3 - 2, 3)
         ' The day is compared as text, so it has to be two digits: "07" passes, "7" does not. The
-        ' result looks like "07.03.1850".
-        If Ged_TT > "00" And Ged_TT < "32" Then
+        ' result looks like "07 MAR 1850"; without a day "MAR 1850", without a month "1850".
+        If (Ged_TT > "00" And Ged_TT < "32") Or Ged_TT = "" Then
             str_Ged_TAG = "2 DATE"
-            str_Ged_Daten = Ged_TT + "." + Ged_MM + "." + Ged_JJ
+            str_Ged_Daten = Ged_JJ
+            If str_Mon <> "" Then str_Ged_Daten = str_Mon + " " + Ged_JJ
+            If str_Mon <> "" And Ged_TT <> "" Then str_Ged_Daten = Ged_TT + " " + str_Mon + " " + Ged_JJ
             Call Ged_Write()
             GoTo Ex_Dat
         End If
