@@ -494,8 +494,9 @@ Friend Class Cls_02_DB_Import_GedCom
 
         '   Setzen der aktuellen Grundwerte
         Call Cls_04_Util.Grundwerte()
-        '   The mask still holds the last values the import put in: read that person back, so paging
-        '   to the first person finds no changes to save.
+        '   The mask still holds the last imported person: read it back, so paging to the first
+        '   person finds no changes to save.
+        dbl_ID = Ged_ID(int_GedAnz)
         Call Cls_02_DB_Person_Read.Person_Read_01()
         Call Cls_20_Blaettern.Blaettern_First()
     End Sub
@@ -529,13 +530,14 @@ Friend Class Cls_02_DB_Import_GedCom
                 .tx_10_Mutter.Text = Ged_Mutter(i).ToString           'Mutter
                 .tx_10_Geschl.Text = Ged_Geschlecht(i)        'Geschl
                 Call Ged_Datum(Ged_GebDatum(i), .tx_10_GDat_TT.Text, .tx_10_GDat_MM.Text, .tx_10_GDat_JJ.Text)
-                int_GDat_Art = 1
+                ' An empty date has kind 0, as the mask shows it.
+                int_GDat_Art = If(.tx_10_GDat_JJ.Text = "", 0, 1)
                 If .tx_10_GDat_TT.Text = "<" Then int_GDat_Art = 2
                 If .tx_10_GDat_TT.Text = ">" Then int_GDat_Art = 3
                 If .tx_10_GDat_TT.Text = "<>" Then int_GDat_Art = 4
                 .tx_10_GOrt.Text = Ged_GebOrt(i)        'Geburtsort
                 Call Ged_Datum(Ged_StDatum(i), .tx_10_SDat_TT.Text, .tx_10_SDat_MM.Text, .tx_10_SDat_JJ.Text)
-                int_SDat_Art = 1
+                int_SDat_Art = If(.tx_10_SDat_JJ.Text = "", 0, 1)
 
                 If .tx_10_SDat_TT.Text = "<" Then int_SDat_Art = 2
                 If .tx_10_SDat_TT.Text = ">" Then int_SDat_Art = 3
