@@ -11,8 +11,8 @@ Friend Class Cls_02_DB_Export_GedCom
     ''' trailer must come after all persons and families.
     ''' </summary>
     Public Shared Sub Exp_GedCom()
-        ' Keeps the current person's ID so it can be restored at the end. The export walks every
-        ' person through the same shared fields.
+        ' Keeps the current person's ID so that person can be read back at the end. The export walks
+        ' every person through the same shared fields.
         Dim dbl_old As Double
         dbl_old = p_int_ID
 
@@ -31,7 +31,8 @@ Friend Class Cls_02_DB_Export_GedCom
         str_Ged_Daten = ""
         Call Ged_Write()
 
-        p_int_ID = dbl_old
+        dbl_ID = dbl_old
+        Call Cls_02_DB_Person_Read.Person_Read_01()
         GalvaTor.Cursor = Cursors.Default
 
     End Sub
