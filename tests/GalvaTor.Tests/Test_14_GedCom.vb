@@ -157,8 +157,14 @@ Public Class Test_14_GedCom
         Assert.That(Ged_Name(2) & "|" & Ged_GebDatum(2), [Is].EqualTo("Anna Maria /Schulze/|1852"))
         Assert.That(int_Ged_Fam & "|" & Ged_P1(1) & "|" & Ged_P2(1) & "|" & Ged_EheDatum(1) & "|" & Ged_EheOrt(1), [Is].EqualTo("1|1|2|3 MAY 1875|Ahlen"))
         Assert.That(int_Ged_Kind & "|" & Ged_Kind(1) & "|" & Ged_KindFam(1), [Is].EqualTo("1|3|1"))
-        Cls_02_DB_Import_GedCom.Trans_GedName(Ged_Name(2), "F")
-        Assert.That(Haupt.tx_10_Vorname.Text & "|" & Haupt.tx_10_GebName.Text, [Is].EqualTo("Anna Maria|Schulze"))
+        Try
+            Cls_02_DB_Import_GedCom.Trans_GedName(Ged_Name(2), "F")
+            Assert.That(Haupt.tx_10_Vorname.Text & "|" & Haupt.tx_10_GebName.Text, [Is].EqualTo("Anna Maria|Schulze"))
+        Finally
+            ' the mask as it was, or the next paging asks to save the change
+            Haupt.tx_10_Vorname.Text = ""
+            Haupt.tx_10_GebName.Text = ""
+        End Try
     End Sub
 
     ' Dates: GEDCOM to day, month, year on import and back on export, with ABT/BEF/AFT as day markers.
