@@ -494,10 +494,11 @@ Friend Class Cls_02_DB_Import_GedCom
 
         '   Setzen der aktuellen Grundwerte
         Call Cls_04_Util.Grundwerte()
-        '   The mask still holds the last imported person: read it back, so paging to the first
-        '   person finds no changes to save.
+        '   The mask still holds the last imported person: read it back with its address fields,
+        '   so paging to the first person or leaving a tab finds no changes to save.
         dbl_ID = Ged_ID(int_GedAnz)
         Call Cls_02_DB_Person_Read.Person_Read_01()
+        Call Cls_02_DB_Person_Read.Person_Adresse_Zeigen()
         Call Cls_20_Blaettern.Blaettern_First()
     End Sub
 
