@@ -74,6 +74,9 @@ Public Class Test_14_GedCom
         Einlesen(Datei(str_Dir, Familie))
         Assert.That(int_Merk_Import, [Is].EqualTo(0))
         Assert.That(Haupt.Enabled, [Is].True)
+        ' the import leaves no address in the mask that leaving the address tab would offer to save
+        Cls_50_Daten_14.Change_Pruef_Tab14()
+        Assert.That(int_Merk_vgl, [Is].EqualTo(0))
         With Haupt
             Zeige(3)
             Assert.That(.tx_10_Vorname.Text & " " & .tx_10_Name.Text & " " & .tx_10_GebName.Text, [Is].EqualTo("Heinrich Meier Meier"))
@@ -109,6 +112,9 @@ Public Class Test_14_GedCom
         Sql("insert into t041_EheDaten (t041_ID, t041_Dat1_TT, t041_Dat1_MM, t041_Dat1_JJ, t041_Ort1) values (7, '03', '05', '1875', 'Ahlen')")
         Sql("insert into t04_Ehe values (1, 1, 2, 7), (2, 2, 1, 7)")
         Cls_02_DB_Export_GedCom.Exp_GedCom()
+        ' the shown person is the one read: paging on finds no changes to save
+        Cls_50_Daten_10.Change_Pruef_Tab10()
+        Assert.That(int_Merk_vgl, [Is].EqualTo(0))
         ' (a tag without data, as "1 MARR" or "0 TRLR", is written with a blank after it)
         Dim z As String() = File.ReadAllLines(str_LogFile).Select(Function(x) x.TrimEnd()).ToArray()
         Assert.That(z.First(), [Is].EqualTo("0 HEAD"))
