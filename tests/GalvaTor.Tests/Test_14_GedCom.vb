@@ -111,10 +111,11 @@ Public Class Test_14_GedCom
         Sql("insert into t03_Beerd (t03_ID, t03_BDat_TT, t03_BDat_MM, t03_BDat_JJ, t03_BOrt) values (1, '05', '01', '1921', 'Beckum')")
         Sql("insert into t041_EheDaten (t041_ID, t041_Dat1_TT, t041_Dat1_MM, t041_Dat1_JJ, t041_Ort1) values (7, '03', '05', '1875', 'Ahlen')")
         Sql("insert into t04_Ehe values (1, 1, 2, 7), (2, 2, 1, 7)")
+        dbl_ID = 1
+        Cls_02_DB_Person_Read.Person_Read_01()
         Cls_02_DB_Export_GedCom.Exp_GedCom()
-        ' the shown person is the one read: paging on finds no changes to save
-        Cls_50_Daten_10.Change_Pruef_Tab10()
-        Assert.That(int_Merk_vgl, [Is].EqualTo(0))
+        ' the person fields hold the shown person again, not the last one exported
+        Assert.That(p_int_ID & "|" & p_str_Vorname & "|" & p_str_GDat_JJ, [Is].EqualTo("1|Johann|1850"))
         ' (a tag without data, as "1 MARR" or "0 TRLR", is written with a blank after it)
         Dim z As String() = File.ReadAllLines(str_LogFile).Select(Function(x) x.TrimEnd()).ToArray()
         Assert.That(z.First(), [Is].EqualTo("0 HEAD"))
