@@ -553,22 +553,22 @@ Class Cls_02_DB_Import_GM
         GalvaTor.Visible = True
         GalvaTor.Show()
 
-        ' The boxes held the imported rows: the shown person's values and date kinds go back in,
-        ' the address and occupation boxes are emptied with the shown address, so Blaettern_First
-        ' and the tabs find no change to save.
-        Mask_Out_Person()
-        Mask14_Clear()
-        Mask15_Clear()
-        Person_Adresse_Clear()
-        int_GDat_Art = p_int_GArt
-        int_SDat_Art = p_int_SArt
-
         ' The settings and the database are reloaded and the first record is shown, so the main
         ' form displays the imported data.
         Load_INI()
         Open_DB()
         Open_Para()
         Grundwerte()
+
+        ' The boxes hold the imported rows: nobody (ID 0) is read into them and their stored
+        ' values, the address too, the occupation box is emptied and the date kinds follow, so
+        ' Blaettern_First and the tabs find no change to save.
+        dbl_ID = 0
+        Person_Read_01()
+        Person_Adresse_Zeigen()
+        Mask15_Clear()
+        int_GDat_Art = p_int_GArt
+        int_SDat_Art = p_int_SArt
 
         Blaettern_First()
 

@@ -28,7 +28,9 @@ Public Class Test_15_Import_GM
     ' log file): 1 Karl and 2 Anna O'Hara (married 1875, her witness), their son 3 Hans (godparent,
     ' two pictures: one beside the source, one under a Windows path) married to 4 Maria in 1905.
     Private Function Quelle() As String
-        Dim str_Dir As String = NeueDB("ImportGM")
+        ' a message that an earlier test leaves for the start is closed, not waited for
+        Dim str_Dir As String = ""
+        Dialoge(Sub() str_Dir = NeueDB("ImportGM"))
         str_PfadGM = Path.Combine(str_Dir, "GenMaster.mdb")
         str_FileGM = str_PfadGM
         str_LogFile = Path.Combine(str_Dir, "LogImpGM.txt")
@@ -89,6 +91,9 @@ Public Class Test_15_Import_GM
     <Test>
     Public Sub Import_PersonenMitIhrenDaten_ZaehlerImInfo()
         Quelle()
+        ' started from the marriage tab, whose boxes take the imported marriages meanwhile (a
+        ' message that an earlier test's date kinds leave on the way is closed)
+        Dialoge(Sub() Haupt.tb1.SelectTab(3))
         Import()
         Assert.That(int_Merk_Import, [Is].EqualTo(0))
         Assert.That(Haupt.Enabled, [Is].True)
