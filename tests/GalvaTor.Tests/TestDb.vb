@@ -50,6 +50,13 @@ Public Module TestDb
             Open_DB()
             Open_Para()
             Grundwerte()
+            ' what a fresh start has: no date kinds chosen, an empty mask on the first tab, so the
+            ' save check of the paging finds nothing that an earlier test left
+            int_GDat_Art = 0 : int_SDat_Art = 0 : int_TDat_Art = 0 : int_FDat_Art = 0
+            int_EDat1_Art = 0 : int_EDat2_Art = 0 : int_EDat3_Art = 0 : int_BDat_Art = 0
+            dbl_ID = 0
+            Global.GalvaTor.Cls_02_DB_Person_Read.Person_Read_01()
+            Haupt.tb1.SelectTab(0)
             Global.GalvaTor.Cls_20_Blaettern.Blaettern_First()
         Else
             Haupt.Show()

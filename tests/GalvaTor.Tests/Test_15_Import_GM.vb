@@ -28,9 +28,7 @@ Public Class Test_15_Import_GM
     ' log file): 1 Karl and 2 Anna O'Hara (married 1875, her witness), their son 3 Hans (godparent,
     ' two pictures: one beside the source, one under a Windows path) married to 4 Maria in 1905.
     Private Function Quelle() As String
-        ' a message that an earlier test leaves for the start is closed, not waited for
-        Dim str_Dir As String = ""
-        Dialoge(Sub() str_Dir = NeueDB("ImportGM"))
+        Dim str_Dir As String = NeueDB("ImportGM")
         str_PfadGM = Path.Combine(str_Dir, "GenMaster.mdb")
         str_FileGM = str_PfadGM
         str_LogFile = Path.Combine(str_Dir, "LogImpGM.txt")
@@ -91,9 +89,8 @@ Public Class Test_15_Import_GM
     <Test>
     Public Sub Import_PersonenMitIhrenDaten_ZaehlerImInfo()
         Quelle()
-        ' started from the marriage tab, whose boxes take the imported marriages meanwhile (a
-        ' message that an earlier test's date kinds leave on the way is closed)
-        Dialoge(Sub() Haupt.tb1.SelectTab(3))
+        ' started from the marriage tab, whose boxes take the imported marriages meanwhile
+        Assert.That(Dialoge(Sub() Haupt.tb1.SelectTab(3)), [Is].Empty)
         Import()
         Assert.That(int_Merk_Import, [Is].EqualTo(0))
         Assert.That(Haupt.Enabled, [Is].True)
