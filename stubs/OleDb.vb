@@ -2,14 +2,12 @@
 ' which can't be had on this machine. These classes take the names of System.Data.OleDb's types,
 ' with only the members that GalvaTor calls, and hand the work on to SQLite through
 ' Mono.Data.Sqlite: one SQLite file per database file name (the connection string's Data Source).
-Imports System.Text.RegularExpressions
-Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
         Public Property ConnectionString As String
-        Friend Sqlite As SqliteConnection
+        Friend Sqlite As Mono.Data.Sqlite.SqliteConnection
 
         Public ReadOnly Property State As ConnectionState
             Get
@@ -20,10 +18,10 @@ Namespace Global.System.Data.OleDb
 
         ' Only Data Source counts; Provider and the password are ignored. "\" becomes "/".
         Public Sub Open()
-            Dim m As Match = Regex.Match(ConnectionString, "Data Source\s*=\s*([^;]*)", RegexOptions.IgnoreCase)
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(ConnectionString, "Data Source\s*=\s*([^;]*)", Text.RegularExpressions.RegexOptions.IgnoreCase)
             Dim file As String = m.Groups(1).Value.Trim().Replace("\", "/")
             If Not IO.File.Exists(file) Then Throw New OleDbStandInException("Die Datei '" & file & "' wurde nicht gefunden.")
-            Sqlite = New SqliteConnection("Data Source=" & file & ";Version=3;")
+            Sqlite = New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file & ";Version=3;")
             Sqlite.Open()
         End Sub
 
@@ -73,13 +71,13 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteNonQuery() As Integer
-            Using cmd As SqliteCommand = ToSqlite()
+            Using cmd As Mono.Data.Sqlite.SqliteCommand = ToSqlite()
                 Return cmd.ExecuteNonQuery()
             End Using
         End Function
 
         Public Function ExecuteScalar() As Object
-            Using cmd As SqliteCommand = ToSqlite()
+            Using cmd As Mono.Data.Sqlite.SqliteCommand = ToSqlite()
                 Dim value As Object = cmd.ExecuteScalar()
                 Return If(value Is Nothing, DBNull.Value, value)
             End Using
@@ -91,12 +89,12 @@ Namespace Global.System.Data.OleDb
 
         ' A fresh SQLite command per execution. OleDb binds its parameters by position, whatever
         ' their names: every marker becomes "?" and the values are bound unnamed in the order added.
-        Friend Function ToSqlite() As SqliteCommand
+        Friend Function ToSqlite() As Mono.Data.Sqlite.SqliteCommand
             If Connection Is Nothing OrElse Connection.Sqlite Is Nothing Then Throw New InvalidOperationException("Die Verbindung ist nicht geöffnet.")
-            Dim cmd As SqliteCommand = Connection.Sqlite.CreateCommand()
+            Dim cmd As Mono.Data.Sqlite.SqliteCommand = Connection.Sqlite.CreateCommand()
             cmd.CommandText = Translate(CommandText)
             For Each p As OleDbParameter In Parameters
-                cmd.Parameters.Add(New SqliteParameter With {.Value = If(p.Value, DBNull.Value)})
+                cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = If(p.Value, DBNull.Value)})
             Next
             Return cmd
         End Function
@@ -106,10 +104,10 @@ Namespace Global.System.Data.OleDb
         Private Shared Function Translate(sql As String) As String
             Dim parts() As String = sql.Split("'"c)
             For i As Integer = 0 To parts.Length - 1 Step 2
-                parts(i) = Regex.Replace(parts(i), "\bdelete\s+\*\s+from\b", "delete from", RegexOptions.IgnoreCase)
-                parts(i) = Regex.Replace(parts(i), "@\w+", "?")
-                If Regex.IsMatch(sql, "^\s*create\s+table", RegexOptions.IgnoreCase) Then
-                    parts(i) = Regex.Replace(parts(i), "\b(varchar\s*\(\s*\d+\s*\)|(varchar|longtext|text)\b)", "$1 COLLATE NOCASE", RegexOptions.IgnoreCase)
+                parts(i) = Text.RegularExpressions.Regex.Replace(parts(i), "\bdelete\s+\*\s+from\b", "delete from", Text.RegularExpressions.RegexOptions.IgnoreCase)
+                parts(i) = Text.RegularExpressions.Regex.Replace(parts(i), "@\w+", "?")
+                If Text.RegularExpressions.Regex.IsMatch(sql, "^\s*create\s+table", Text.RegularExpressions.RegexOptions.IgnoreCase) Then
+                    parts(i) = Text.RegularExpressions.Regex.Replace(parts(i), "\b(varchar\s*\(\s*\d+\s*\)|(varchar|longtext|text)\b)", "$1 COLLATE NOCASE", Text.RegularExpressions.RegexOptions.IgnoreCase)
                 End If
             Next
             Return String.Join("'", parts)
@@ -117,9 +115,9 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbDataReader
-        Private ReadOnly reader As SqliteDataReader
+        Private ReadOnly reader As Mono.Data.Sqlite.SqliteDataReader
 
-        Friend Sub New(reader As SqliteDataReader)
+        Friend Sub New(reader As Mono.Data.Sqlite.SqliteDataReader)
             Me.reader = reader
         End Sub
 
@@ -160,7 +158,7 @@ Namespace Global.System.Data.OleDb
         Public Function Fill(dataSet As DataSet, srcTable As String) As Integer
             Dim table As DataTable = If(dataSet.Tables(srcTable), dataSet.Tables.Add(srcTable))
             Dim before As Integer = table.Rows.Count
-            Using reader As SqliteDataReader = SelectCommand.ToSqlite().ExecuteReader()
+            Using reader As Mono.Data.Sqlite.SqliteDataReader = SelectCommand.ToSqlite().ExecuteReader()
                 table.Load(reader)
             End Using
             Return table.Rows.Count - before
