@@ -64,6 +64,39 @@ Public Module TestDb
         Return str_Dir
     End Function
 
+    ''' <summary>Calls a (private) event handler of a form, as its control would.</summary>
+    Public Sub Handler(o As Object, str_Sub As String, ParamArray args() As Object)
+        o.GetType().GetMethod(str_Sub, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(o, args)
+    End Sub
+
+    ''' <summary>A click on a grid row, as the user makes it: current cell, then the grid's CellClick event.</summary>
+    Public Sub Zeile_Klicken(dgv As DataGridView, zeile As Integer, Optional spalte As Integer = 1)
+        dgv.CurrentCell = dgv.Rows(zeile).Cells(spalte)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(spalte, zeile)})
+    End Sub
+
+    ''' <summary>
+    ''' Runs a step; a modal window that opens meanwhile (a message, its text kept) is closed, so a
+    ''' fault fails the test instead of hanging it. Returns the messages.
+    ''' </summary>
+    Public Function Dialoge(schritt As Action) As List(Of String)
+        Dim gesehen As New List(Of String)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal Then gesehen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))) : f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            schritt()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return gesehen
+    End Function
+
     ''' <summary>Runs SQL on the open database, the values bound as parameters.</summary>
     Public Sub Sql(str_Sql As String, ParamArray werte() As Object)
         mySelect.Connection = con

@@ -65,12 +65,6 @@ Public Class Test_04_Person_Read
         Assert.That(Haupt.tx_10_Vorname.Text, [Is].EqualTo("Otto"))
     End Sub
 
-    ' A click on a grid row, as the user makes it: current row, then the grid's CellClick event.
-    Private Sub Zeile_Klicken(dgv As DataGridView, zeile As Integer)
-        dgv.CurrentCell = dgv.Rows(zeile).Cells(1)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(1, zeile)})
-    End Sub
-
     <Test>
     Public Sub GridKlick_OeffnetKindGeschwisterPartnerPateUndZeuge()
         Familie()

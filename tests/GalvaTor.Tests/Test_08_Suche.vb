@@ -27,38 +27,13 @@ Public Class Test_08_Suche
         Cls_02_DB_Person_Read.Person_Read_01()
     End Sub
 
-    ' Calls a (private) event handler of a form, as its button or menu would.
-    Private Sub Klick(f As Object, str_Sub As String)
-        f.GetType().GetMethod(str_Sub, BF).Invoke(f, {Nothing, EventArgs.Empty})
-    End Sub
-
-    ' Runs a step; a window that opens meanwhile with ShowDialog (a MsgBox) is closed, so a
-    ' fault fails the test instead of hanging it. Returns the captions of such windows.
-    Private Function Dialoge(schritt As Action) As List(Of String)
-        Dim gesehen As New List(Of String)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal Then gesehen.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))) : f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            schritt()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return gesehen
-    End Function
-
     ' The search of the given type, as the buttons open it, with these entries, started.
     Private Sub Suchen(Optional name_von As String = "", Optional name_bis As String = "", Optional vorname As String = "", Optional jahr As String = "")
         Suche.tx_91_Name_von.Text = name_von
         Suche.tx_91_Name_bis.Text = name_bis
         Suche.tx_91_Vorname_von.Text = vorname
         Suche.tx_91_GDat_JJ_von.Text = jahr
-        Assert.That(Dialoge(Sub() Klick(Suche, "Bt_91_Go_Click")), [Is].Empty)
+        Assert.That(Dialoge(Sub() Handler(Suche, "Bt_91_Go_Click", Nothing, EventArgs.Empty)), [Is].Empty)
     End Sub
 
     Private Function Zeilen() As List(Of String)
@@ -69,14 +44,14 @@ Public Class Test_08_Suche
     Private Sub Waehle(id As Integer)
         Dim r As DataGridViewRow = Suche.dgv_91_Tab.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = id.ToString)
         Suche.dgv_91_Tab.CurrentCell = r.Cells(0)
-        Dim ergebnis As List(Of String) = Dialoge(Sub() Suche.GetType().GetMethod("Dgv_91_Tab_CellContentClick", BF).Invoke(Suche, {Nothing, New DataGridViewCellEventArgs(0, r.Index)}))
+        Dim ergebnis As List(Of String) = Dialoge(Sub() Handler(Suche, "Dgv_91_Tab_CellContentClick", Nothing, New DataGridViewCellEventArgs(0, r.Index)))
         Assert.That(ergebnis, [Is].Empty)
     End Sub
 
     <Test>
     Public Sub Suche_NamensbereichInJederSchreibung_VornameUndGeburtsjahr_ZeileZeigtPerson()
         Familie()
-        Klick(Haupt, "Bt_00_Search_Click")
+        Handler(Haupt, "Bt_00_Search_Click", Nothing, EventArgs.Empty)
         ' the same search twice: the list holds each person once
         Suchen("muster", "MUSTER")
         Suchen("muster", "MUSTER")
@@ -92,7 +67,7 @@ Public Class Test_08_Suche
     <Test>
     Public Sub Suche_NurBis_ZeigtAllePersonen()
         Familie()
-        Klick(Haupt, "Bt_00_Search_Click")
+        Handler(Haupt, "Bt_00_Search_Click", Nothing, EventArgs.Empty)
         Suchen(name_bis:="M")
         Assert.That(Zeilen().Count, [Is].EqualTo(8))
     End Sub
@@ -100,19 +75,19 @@ Public Class Test_08_Suche
     <Test>
     Public Sub Verknuepfen_VaterMutterPatePartnerZeuge_StehenInDerDatenbankUndImHauptfenster()
         Familie()
-        Klick(Haupt, "Bt_10_Vater_Click_1")
+        Handler(Haupt, "Bt_10_Vater_Click_1", Nothing, EventArgs.Empty)
         Suchen("Muster")
         Waehle(1)
-        Klick(Haupt, "Bt_10_Mutter_Click_1")
+        Handler(Haupt, "Bt_10_Mutter_Click_1", Nothing, EventArgs.Empty)
         Suchen("Beispiel")
         Waehle(2)
-        Klick(Haupt, "Bt_11_07_TaufPaten_Click")
+        Handler(Haupt, "Bt_11_07_TaufPaten_Click", Nothing, EventArgs.Empty)
         Suchen("Pate")
         Waehle(6)
-        Klick(Haupt, "Bt_13_Partner_Click_1")
+        Handler(Haupt, "Bt_13_Partner_Click_1", Nothing, EventArgs.Empty)
         Suchen("Schmidt")
         Waehle(9)
-        Klick(Haupt, "Bt_13_05_TZ1_Click_1")
+        Handler(Haupt, "Bt_13_05_TZ1_Click_1", Nothing, EventArgs.Empty)
         Suchen("Zeuge")
         Waehle(7)
         Assert.That(Wert("select t01_Vater from t01_Person where t01_ID = 3"), [Is].EqualTo(1))
@@ -135,14 +110,14 @@ Public Class Test_08_Suche
         Familie()
         ' a plain search first; the form stays loaded afterwards
         Suche.Close()
-        Klick(Haupt, "Bt_00_Search_Click")
+        Handler(Haupt, "Bt_00_Search_Click", Nothing, EventArgs.Empty)
         Suchen("Weber")
         Waehle(5)
         dbl_ID = 3
         Cls_02_DB_Person_Read.Person_Read_01()
-        Klick(Haupt, "Bt_10_Vater_Click_1")
+        Handler(Haupt, "Bt_10_Vater_Click_1", Nothing, EventArgs.Empty)
         Assert.That(Suche.bt_91_Neu.Visible, [Is].True)
-        Klick(Suche, "Bt_91_Neu_Click")
+        Handler(Suche, "Bt_91_Neu_Click", Nothing, EventArgs.Empty)
         Dim k As Global.GalvaTor.GalvaTor_PersK = Global.GalvaTor.My.MyProject.Forms.GalvaTor_PersK
         Assert.That(k.tx_301_ID.Text, [Is].EqualTo("10"))
         k.tx_301_Name.Text = "Neu"
@@ -151,7 +126,7 @@ Public Class Test_08_Suche
         k.tx_301_GDat_TT.Text = "03"
         k.tx_301_GDat_MM.Text = "04"
         k.tx_301_GDat_JJ.Text = "1850"
-        Assert.That(Dialoge(Sub() Klick(k, "Bt_301_OK_Click")), [Is].Empty)
+        Assert.That(Dialoge(Sub() Handler(k, "Bt_301_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Assert.That(Wert("select t01_Vater from t01_Person where t01_ID = 3"), [Is].EqualTo(10))
         Assert.That(Wert("select t01_Vorname || '/' || t01_GDat_Sort || '/' || t01_SDat from t01_Person where t01_ID = 10"), [Is].EqualTo("Otto/18500403/.."))
         Assert.That(Wert("select t99_FK_t01 from t99_Aufgabe"), [Is].EqualTo(3))
@@ -161,25 +136,25 @@ Public Class Test_08_Suche
     <Test>
     Public Sub Sortieren_OrdnetDieListe_LoeschenVergisstDieRaenge()
         Familie()
-        Klick(Haupt, "Bt_00_Search_Click")
+        Handler(Haupt, "Bt_00_Search_Click", Nothing, EventArgs.Empty)
         Suchen("Muster", "Weber")
         Dim s As Global.GalvaTor.GalvaTor_Sort = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
         s.Show()
-        Klick(s, "Bt_Clear_Click")
+        Handler(s, "Bt_Clear_Click", Nothing, EventArgs.Empty)
         s.Tx_Sort_GebDat.Text = "1"
-        Assert.That(Dialoge(Sub() Klick(s, "Bt_Sort_OK_Click")), [Is].Empty)
+        Assert.That(Dialoge(Sub() Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Assert.That(Zeilen(), [Is].EqualTo({"1", "5", "6", "3", "9"}))
         s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
         s.Show()
-        Klick(s, "Bt_Clear_Click")
+        Handler(s, "Bt_Clear_Click", Nothing, EventArgs.Empty)
         s.Tx_Sort_Vorname.Text = "1"
-        Assert.That(Dialoge(Sub() Klick(s, "Bt_Sort_OK_Click")), [Is].Empty)
+        Assert.That(Dialoge(Sub() Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Assert.That(Zeilen(), [Is].EqualTo({"3", "1", "5", "9", "6"}))
         ' OK without any rank keeps the list
         s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
         s.Show()
-        Klick(s, "Bt_Clear_Click")
-        Klick(s, "Bt_Sort_OK_Click")
+        Handler(s, "Bt_Clear_Click", Nothing, EventArgs.Empty)
+        Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)
         Assert.That(Zeilen().Count, [Is].EqualTo(5))
     End Sub
 
@@ -187,9 +162,9 @@ Public Class Test_08_Suche
     Public Sub Drucken_JederDruckFuelltDieSeitenbreite_OhneTrefferKeinAbsturz()
         Familie()
         Suche.Close()
-        Klick(Haupt, "Bt_00_Search_Click")
+        Handler(Haupt, "Bt_00_Search_Click", Nothing, EventArgs.Empty)
         ' before any search the list is empty: no dialog, no error
-        Assert.That(Dialoge(Sub() Klick(Suche, "Bt91_Print_Click")), [Is].Empty)
+        Assert.That(Dialoge(Sub() Handler(Suche, "Bt91_Print_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Suchen("Muster", "Weber")
         Dim pd As PrintDocument = Suche.GetType().GetProperty("PrintDoc", BF).GetValue(Suche)
         pd.PrintController = New PreviewPrintController()
@@ -214,7 +189,7 @@ Public Class Test_08_Suche
         Assert.That(Wert("select t01_Search_Name from t01_Person where t01_ID = 1"), [Is].EqualTo("6827"))
         Assert.That(Wert("select count(*) from t21_Search"), [Is].EqualTo(10))
         ' the person shown is still the one that a link goes to
-        Klick(Haupt, "Bt_10_Mutter_Click_1")
+        Handler(Haupt, "Bt_10_Mutter_Click_1", Nothing, EventArgs.Empty)
         Suchen("Beispiel")
         Waehle(2)
         Assert.That(Wert("select t01_Mutter from t01_Person where t01_ID = 3"), [Is].EqualTo(2))

@@ -24,11 +24,6 @@ Public Class Test_09_Quellen
         Cls_02_DB_Person_Read.Person_Read_01()
     End Sub
 
-    ' A private event handler of a form, as its control would call it.
-    Private Sub Handler(o As Object, str_Sub As String, ParamArray args() As Object)
-        o.GetType().GetMethod(str_Sub, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, args)
-    End Sub
-
     Private Function Zeile(int_Typ As Integer) As String
         Return Wert("select t13_Event || '|' || t13_Ort || '|' || t13_KB || '|' || t13_Detail || '|' || t13_Quelle || '|' || t13_Datum || '|' || t13_Bemerkung from t13_Quelle where t13_ID_t01 = 1 and t13_Typ = " & int_Typ)
     End Function

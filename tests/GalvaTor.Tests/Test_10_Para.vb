@@ -41,8 +41,7 @@ Public Class Test_10_Para
     ' A click on the row that shows text in column spalte: current cell, then the grid's CellClick.
     Private Sub Klick(dgv As DataGridView, spalte As Integer, text As String)
         Dim z = dgv.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(spalte).Value) = text)
-        dgv.CurrentCell = z.Cells(spalte)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(spalte, z.Index)})
+        Zeile_Klicken(dgv, z.Index, spalte)
     End Sub
 
     Private Function Spalte(dgv As DataGridView, s As Integer) As List(Of String)

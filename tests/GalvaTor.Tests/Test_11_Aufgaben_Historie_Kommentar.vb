@@ -19,8 +19,7 @@ Public Class Test_11_Aufgaben_Historie_Kommentar
     ' The Click handler of an info button on the main window (a button hidden by an earlier
     ' Neu can't take PerformClick).
     Private Sub Klick(str_Handler As String)
-        GetType(Global.GalvaTor.GalvaTor).GetMethod(str_Handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(Haupt, New Object() {Haupt, EventArgs.Empty})
+        Handler(Haupt, str_Handler, Haupt, EventArgs.Empty)
     End Sub
 
     Private Sub Drei_Personen()

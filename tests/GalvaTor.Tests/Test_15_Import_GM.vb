@@ -56,26 +56,6 @@ Public Class Test_15_Import_GM
         Return str_Dir
     End Function
 
-    ' Runs a step; a window that opens meanwhile (a message, its text kept) is closed, so a fault
-    ' fails the test instead of hanging it. Returns the messages.
-    Private Function Dialoge(schritt As Action) As List(Of String)
-        Dim gesehen As New List(Of String)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal Then gesehen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))) : f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            schritt()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return gesehen
-    End Function
-
     ' The steps of Imp_GenMaster below the dialog, then the menu's read of the shown person; no
     ' message may come.
     Private Sub Import()
