@@ -928,6 +928,7 @@ Public Class Cls_00_Def
     Public Shared int_PicOK As Integer()
     Public Shared int_PicDir As Integer
     Public Shared int_Pic_OK As Integer
+    Public Shared int_Pic_DB As Integer
     '## Quellen
     Public Shared str_Q1 As String()
     Public Shared str_Q1K As String()

@@ -51,6 +51,7 @@ Public Class Cls_02_DB_Person_Read
         Person_Read_Beruf()
         Person_Read_Text()
         Person_Read_t13()
+        If GalvaTor.rb_01_Pic.Checked Then Tab_Bilder() : Bilder_Load() ' the picture view shown lists this person
         Person_Komm_Nr()
 
         int_Merk_Tab_Anschr = If(int_Adr >= 0, 1, 0)

@@ -280,10 +280,10 @@ Public Class Cls_03_DB_Bilder
             .tx_01_LFD.Text = int_Max_LFD.ToString()
             .tx_01_Bez.Text = ""
         End With
-        ' During an import the display and int_Para_DB are left unchanged.
+        ' During an import the display and int_Pic_DB are left unchanged.
         If int_Merk_Import = 0 Then
             Bild_Aendern_2()
-            int_Para_DB = 2
+            int_Pic_DB = 2
         End If
 
     End Sub

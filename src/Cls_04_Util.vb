@@ -291,7 +291,7 @@ Public Class Cls_04_Util
     End Sub
     '---------------------------------------------------------------------------
     Public Shared Sub Tab_Reiter_Change_15()
-        ' Tabs 5 to 7 run their checks here but never prompt or save.
+        ' Tabs 5 and 7 run their checks here but never prompt or save.
         Plausi_Daten_Tab15()
         Change_Pruef_Tab15()
     End Sub
@@ -299,6 +299,23 @@ Public Class Cls_04_Util
     Public Shared Sub Tab_Reiter_Change_16()
         Plausi_Daten_Tab16()
         Change_Pruef_Tab16()
+        If int_Merk_vgl > 0 Then
+            Wechselabfrage()
+            If response = MsgBoxResult.No Then
+                Mask_Out_16()
+            End If
+            If response = MsgBoxResult.Yes Then
+                If int_Merk_Tab_Text = 1 Then
+                    Plausi_DB_Zeichen_Tab16()
+                    Check_Daten_Tab16()
+                    mySelect.CommandText = "update t12_Text set " & str_UString & "where t12_ID = " & p_int_ID.ToString
+                    DB_Execute()
+                Else
+                    Person_Text_Insert()
+                End If
+                Person_Read_01()
+            End If
+        End If
     End Sub
     '---------------------------------------------------------------------------
     Public Shared Sub Tab_Reiter_Change_17()

@@ -275,9 +275,9 @@ Partial Public Class GalvaTor
     '        ================
 
     Private Sub Dgv_Pictures_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_Pictures.CellContentClick
-        ' int_Para_DB = 2 puts the picture OK button into update mode for the clicked entry. 1
+        ' int_Pic_DB = 2 puts the picture OK button into update mode for the clicked entry. 1
         ' means insert.
-        int_Para_DB = 2
+        int_Pic_DB = 2
         Bild_Aendern()
     End Sub
 
@@ -286,8 +286,8 @@ Partial Public Class GalvaTor
 
     Private Sub Bt_01_PicOK_Click(sender As Object, e As EventArgs) Handles bt_01_PicOK.Click
         ' Only 1 and 2 write anything; any other value just reloads the picture list.
-        If int_Para_DB = 1 Then Bild_Insert()
-        If int_Para_DB = 2 Then Bild_Update()
+        If int_Pic_DB = 1 Then Bild_Insert()
+        If int_Pic_DB = 2 Then Bild_Update()
         '
         Tab_Bilder()
         Bilder_Load()

@@ -166,4 +166,43 @@ Public Class Test_06_Person_Speichern
         Nein()
     End Sub
 
+    ' Issue 26: tab int_Tab chosen as the user does; a question is answered with the button str_Knopf.
+    Private Function Reiter(int_Tab As Integer, Optional str_Knopf As String = "") As Integer
+        Dim int_Fragen As Integer = 0
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                   int_Fragen += 1
+                                   Dim b As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text = str_Knopf)
+                                   If b Is Nothing Then f.Close() Else b.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Haupt.tb1.SelectTab(int_Tab)
+        t.Stop() : t.Dispose()
+        Return int_Fragen
+    End Function
+
+    <Test>
+    Public Sub Text_Aendern_Ja_Speichert_Nein_Gibt_Zurueck()
+        Person_Mit_Allen_Reitern()
+        Sql("insert into t12_Text (t12_ID, t12_Text) values (1, 'alt')")
+        Cls_02_DB_Person_Read.Person_Read_01()
+        Assert.That(Reiter(6), [Is].EqualTo(0))
+        Haupt.rtx_16_1.Text = "weg"
+        Assert.That(Reiter(0, "No"), [Is].EqualTo(1))
+        Assert.That(Haupt.rtx_16_1.Text, [Is].EqualTo("alt"))
+        ' Ja: person 1's text is updated, person 2's first text inserted; each read again
+        For Each id As Integer In {1, 2}
+            dbl_ID = id
+            Cls_02_DB_Person_Read.Person_Read_01()
+            Assert.That(Reiter(6), [Is].EqualTo(0))
+            Haupt.rtx_16_1.Text = "neu, O'Hara " & id
+            Assert.That(Reiter(0, "Yes"), [Is].EqualTo(1))
+            Assert.That(Wert("select t12_Text from t12_Text where t12_ID = " & id), [Is].EqualTo("neu, O'Hara " & id))
+            Assert.That(Haupt.rtx_16_1.Text, [Is].EqualTo("neu, O'Hara " & id))
+        Next
+        Assert.That(Wert("select count(*) from t12_Text"), [Is].EqualTo(2))
+    End Sub
+
 End Class

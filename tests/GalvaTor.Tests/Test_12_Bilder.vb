@@ -25,11 +25,16 @@ Public Class Test_12_Bilder
         Return str_Pers
     End Function
 
-    ' The grid's click handler: update mode, then the row.
+    ' Back to the data view, so a later start reads no pictures (no placeholder there).
+    <TearDown>
+    Public Sub Ende()
+        Haupt.rb_01_Daten.Checked = True
+    End Sub
+
+    ' A click on row i: current cell, then the grid's click handler.
     Private Sub Zeile(i As Integer)
         Haupt.dgv_Pictures.CurrentCell = Haupt.dgv_Pictures.Rows(i).Cells(0)
-        int_Para_DB = 2
-        Cls_03_DB_Bilder.Bild_Aendern()
+        Handler(Haupt, "Dgv_Pictures_CellContentClick", Haupt.dgv_Pictures, New DataGridViewCellEventArgs(0, i))
     End Sub
 
     <Test>
@@ -40,14 +45,15 @@ Public Class Test_12_Bilder
             Assert.That(.Rows(0).Cells(1).Value & .Rows(1).Cells(1).Value, [Is].EqualTo("NEUNEU"))
             Assert.That(.Rows(0).Cells(2).Value & .Rows(1).Cells(2).Value, [Is].EqualTo("a.pngb.png"))
         End With
-        ' a person without a folder: the placeholder, an empty list
-        Haupt.rb_01_Daten.Checked = True
+        ' a person without a folder, read while the view is shown: the placeholder, an empty list
         dbl_ID = 2
         Cls_02_DB_Person_Read.Person_Read_01()
-        Haupt.rb_01_Pic.Checked = True
         Assert.That(Haupt.dgv_Pictures.Rows.Count, [Is].EqualTo(0))
         Assert.That(Haupt.pbx_01_01.Image, [Is].SameAs(Img_Pers))
         Assert.That(Img_Pers.Size, [Is].EqualTo(New Size(16, 16)))
+        dbl_ID = 1
+        Cls_02_DB_Person_Read.Person_Read_01()
+        Assert.That(Haupt.dgv_Pictures.Rows.Count, [Is].EqualTo(2))
     End Sub
 
     <Test>
@@ -72,8 +78,9 @@ Public Class Test_12_Bilder
         Haupt.bt_01_PicOK.PerformClick()
         Assert.That(Wert("select t09_Text from t09_Bild where t09_FK_t01 = 1 and t09_lfd = 1 and t09_FileName = 'a.png'"), [Is].EqualTo("Taufe"))
         Assert.That(Wert("select t09_Text from t09_Bild where t09_FK_t01 = 1 and t09_lfd = 2 and t09_FileName = 'b.png'"), [Is].EqualTo("Hochzeit"))
-        ' a second save of the same row changes its text, adds no row
+        ' a second save of the same row changes its text, adds no row, also after a Neu in the parameter window
         Zeile(1)
+        int_Para_DB = 1
         Haupt.tx_01_Bez.Text = "Hochzeit 1900"
         Haupt.bt_01_PicOK.PerformClick()
         Assert.That(Wert("select count(*) from t09_Bild"), [Is].EqualTo(2))
