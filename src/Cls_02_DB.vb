@@ -93,7 +93,7 @@ Class Cls_02_DB
             MessageBox.Show(ex.Message, "Beim Öffnen der Datenbank ist ein Fehler aufgetreten.")
             int_Total_Error = 1
         End Try
-        GalvaTor.Stat_DB.Text = str_DBName
+        GalvaTor.Stat1_DB.Text = str_DBName
     End Sub
 
     Public Shared Sub Open_Para()
@@ -217,6 +217,7 @@ Class Cls_02_DB
         ' Slots 0 to count, indexed by a00_SubTyp, so SubTyp must lie in that range; a duplicate
         ' SubTyp overwrites the earlier row.
         ReDim str_Para_DA(int_AnzPara)
+        str_Para_DA(0) = "" ' slot 0 reads as the blank first item of the boxes
         ReDim int_Para_DA(int_AnzPara)
         mySelect.Connection = con
         mySelect.CommandText = "Select * from a00_Para where a00_Typ = 5"
@@ -1093,8 +1094,8 @@ Class Cls_02_DB
 
     ' Parameter aktualisieren in a00_Para
     Public Shared Sub Parameter_Save()
-        ' Val returns 0 for an empty or non-numeric ID box.
-        int_P1 = CInt(Val(GalvaTor.tx_00_ID.Text))
+        ' The ID of the person shown; Val returns 0 for an empty box.
+        int_P1 = CInt(Val(GalvaTor.tx_001_ID.Text))
         int_ID = 5
         Para00_Update(1)
 

@@ -60,9 +60,9 @@ Friend Class Cls_06_Person_Konsistenz
     Public Shared Sub Ermitteln_TabPos()
         'Ermittelt die Tabellenposition'
         Dim IDZ As Integer
-        ' The search is inclusive up to dbl_Max. If no entry matches, int_Zeig_Pers keeps its old
+        ' The search runs over the dbl_Max persons. If no entry matches, int_Zeig_Pers keeps its old
         ' value.
-        For IDZ = 0 To dbl_Max
+        For IDZ = 0 To dbl_Max - 1
             If dbl_ID = lng_ID(IDZ) Then
                 int_Zeig_Pers = IDZ
                 Exit Sub

@@ -12,16 +12,10 @@ Public Class GalvaTor_DB
 
     End Sub
 
-    Private Sub Lbx_DBC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbx_DBC.SelectedIndexChanged
-
-        ' The chosen name reaches the ini only when OK is clicked.
-        str_DBName = lbx_DBC.SelectedItem.ToString
-
-
-    End Sub
-
     Private Sub Bt_DBC_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_DBC_OK.Click
 
+        ' The chosen name is taken only when OK is clicked; with none chosen the open one stays.
+        If lbx_DBC.SelectedItem IsNot Nothing Then str_DBName = lbx_DBC.SelectedItem.ToString
         ' Change_Ini must rewrite the ini before Load_INI rereads it, so the new name takes
         ' effect.
         Change_Ini()
@@ -89,7 +83,7 @@ Public Class GalvaTor_DB
         GalvaTor_DB.lbx_DBC.Items.Clear()
 
         For anz1 = 1 To i - 1
-            GalvaTor_DB.lbx_DBC.Items.Add(str_IN1(anz1))
+            If str_IN1(anz1) <> "" Then GalvaTor_DB.lbx_DBC.Items.Add(str_IN1(anz1))
         Next
 
         GalvaTor_DB.lbx_DBC.Visible = True

@@ -121,6 +121,11 @@ Public Class Test_04_Person_Read
         dbl_ID = 99
         Cls_02_DB_Person_Read.Person_Read_01()
         Assert.That(Haupt.tx_10_Name.Text, [Is].EqualTo(""))
+        ' an ID with a letter reads as 0; paging goes on from the persons, not from a slot after them
+        Haupt.tx_00_ID.Text = "x"
+        Haupt.bt_00_ID.PerformClick()
+        Cls_20_Blaettern.Blaettern_Next()
+        Assert.That(Haupt.tx_10_Name.Text, [Is].Not.Empty)
     End Sub
 
 End Class
