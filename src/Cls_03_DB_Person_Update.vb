@@ -11,9 +11,11 @@ Public Class Cls_03_DB_Person_Update
         ' or mother flag was set.
         If int_Merk_VUP > 0 Then
             Call Eltern_Update(int_Vater_Alt, int_Merk_Vater_Update)
+            int_Merk_VUP = 0
         End If
         If int_Merk_MUP > 0 Then
             Call Eltern_Update(int_Mutter_Alt, int_Merk_Mutter_Update)
+            int_Merk_MUP = 0
         End If
     End Sub
 
@@ -56,6 +58,7 @@ Public Class Cls_03_DB_Person_Update
         str_Tab &= ", t01_AendDat = '" & str_AktDat & "'"
         mySelect.CommandText = "update t01_Person set " & str_Tab & str_Where
         Call DB_Execute()
+        Call Eltern_Update(p_int_Vater_Save, dbl_Sel_ID)
     End Sub
 
     Public Shared Sub Person_Mutter_Update()
@@ -64,6 +67,7 @@ Public Class Cls_03_DB_Person_Update
         str_Tab &= ", t01_AendDat = '" & str_AktDat & "'"
         mySelect.CommandText = "update t01_Person set " & str_Tab & str_Where
         Call DB_Execute()
+        Call Eltern_Update(p_int_Mutter_Save, dbl_Sel_ID)
     End Sub
 
     Public Shared Sub Person_Ehe_Insert()
@@ -220,13 +224,15 @@ Public Class Cls_03_DB_Person_Update
 
 
     ''' <summary>
-    ''' Both the task ID and its running number are taken as the current highest plus one.
+    ''' Both the task ID and the running number of the person dbl_Pers_ID are taken as the
+    ''' current highest plus one.
     ''' </summary>
     Public Shared Sub Person_Aufgabe_Insert()
-        Call DB_Tab_High("t99_ID", "t99_Aufgabe")
-        dbl_Max_ID += 1
+        dbl_Max_ID = dbl_Pers_ID
         Call DB_T99_LFD_High()
         int_Max_LFD += 1
+        Call DB_Tab_High("t99_ID", "t99_Aufgabe")
+        dbl_Max_ID += 1
 
         Dim f As GalvaTor_PersK = GalvaTor_PersK
         str_DBD_t99 = " values ('" & dbl_Max_ID.ToString & "',"

@@ -51,7 +51,8 @@ Public Class GalvaTor_Search
 
         ' An empty list (no search yet, no hits) has no rows to print.
         If dgv_91_Tab.Rows.Count = 0 Then Exit Sub
-        PrintDialogS.ShowDialog()
+        PrintDialogS.Document = PrintDoc
+        If PrintDialogS.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' This must run before Print(), because PrintPage divides every column width by
         ' int_GBreite.
         SpaltenBreitenErmitteln()

@@ -2,9 +2,10 @@ Public Class GalvaTor_Sort
 
     ''' <summary>
     ''' Clears the boxes only the first time; once int_Sort_Merk is 1, later loads keep what is
-    ''' there.
+    ''' there. The ranks start from 0 on every load, as the new window's empty boxes show.
     ''' </summary>
     Private Sub GalvaTor_Sort_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Array.Clear(int_Sort_Wert, 0, int_Sort_Wert.Length)
         If int_Sort_Merk = 0 Then
             Sort_Clear()
             int_Sort_Merk = 1

@@ -92,6 +92,8 @@ Public Class Test_08_Suche
         Waehle(7)
         Assert.That(Wert("select t01_Vater from t01_Person where t01_ID = 3"), [Is].EqualTo(1))
         Assert.That(Wert("select t01_Mutter from t01_Person where t01_ID = 3"), [Is].EqualTo(2))
+        ' both parents with their role row, as the mask's save writes it
+        Assert.That(Wert("select count(*) from t05_Rolle where t05_Typ = 3 and t05_FK_Rolle = 3 and t05_FK_t01 in (1, 2)"), [Is].EqualTo(2))
         Assert.That(Wert("select count(*) from t041_EheDaten"), [Is].EqualTo(1))
         ' read again from the database, as after a restart
         dbl_ID = 3
@@ -131,6 +133,16 @@ Public Class Test_08_Suche
         Assert.That(Wert("select t01_Vorname || '/' || t01_GDat_Sort || '/' || t01_SDat from t01_Person where t01_ID = 10"), [Is].EqualTo("Otto/18500403/.."))
         Assert.That(Wert("select t99_FK_t01 from t99_Aufgabe"), [Is].EqualTo(3))
         Assert.That(Haupt.lbx_01_Vater1.Text, [Does].Contain("(10) Neu"))
+        ' the mother the same way: her task gets the next running number, both parents a role row
+        Handler(Haupt, "Bt_10_Mutter_Click_1", Nothing, EventArgs.Empty)
+        Handler(Suche, "Bt_91_Neu_Click", Nothing, EventArgs.Empty)
+        k = Global.GalvaTor.My.MyProject.Forms.GalvaTor_PersK
+        k.tx_301_Name.Text = "Neu"
+        k.tx_301_Geschl.Text = "f"
+        Assert.That(Dialoge(Sub() Handler(k, "Bt_301_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
+        Assert.That(Wert("select t01_Mutter from t01_Person where t01_ID = 3"), [Is].EqualTo(11))
+        Assert.That(Wert("select count(*) from t99_Aufgabe where t99_FK_t01 = 3 and t99_Lfd = 2"), [Is].EqualTo(1))
+        Assert.That(Wert("select count(*) from t05_Rolle where t05_Typ = 3 and t05_FK_Rolle = 3 and t05_FK_t01 in (10, 11)"), [Is].EqualTo(2))
     End Sub
 
     <Test>
@@ -144,9 +156,9 @@ Public Class Test_08_Suche
         s.Tx_Sort_GebDat.Text = "1"
         Assert.That(Dialoge(Sub() Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Assert.That(Zeilen(), [Is].EqualTo({"1", "5", "6", "3", "9"}))
+        ' a new window starts without the ranks of the last one
         s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
         s.Show()
-        Handler(s, "Bt_Clear_Click", Nothing, EventArgs.Empty)
         s.Tx_Sort_Vorname.Text = "1"
         Assert.That(Dialoge(Sub() Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Assert.That(Zeilen(), [Is].EqualTo({"3", "1", "5", "9", "6"}))
@@ -168,6 +180,11 @@ Public Class Test_08_Suche
         Suchen("Muster", "Weber")
         Dim pd As PrintDocument = Suche.GetType().GetProperty("PrintDoc", BF).GetValue(Suche)
         pd.PrintController = New PreviewPrintController()
+        ' the print dialog closed without OK prints nothing
+        Dim int_Drucke As Integer = 0
+        AddHandler pd.BeginPrint, Sub() int_Drucke += 1
+        Assert.That(Dialoge(Sub() Handler(Suche, "Bt91_Print_Click", Nothing, EventArgs.Empty)), [Is].Not.Empty)
+        Assert.That(int_Drucke, [Is].EqualTo(0))
         ' what the button does below its print dialog, twice
         For i As Integer = 1 To 2
             Suche.GetType().GetMethod("SpaltenBreitenErmitteln", BF).Invoke(Suche, Nothing)
@@ -183,7 +200,13 @@ Public Class Test_08_Suche
         Assert.That(Haupt.mn1_Datei.DropDownItems.Contains(Haupt.mn1_Drucker), [Is].True)
         Person(8, "Marcel", "Ina", "F")
         Person(10, "Beck", "Uwe", "M")
+        ' a father saved in the mask before: the index run adds no role rows
+        Haupt.tx_10_Vater.Text = "1"
+        p_int_Vater = 1
+        Cls_50_Daten_10.Check_Daten_Tab10()
+        Cls_03_DB_Person_Update.Person_Update_T01()
         Haupt.mn_Util_Search.PerformClick()
+        Assert.That(Wert("select count(*) from t05_Rolle"), [Is].EqualTo(1))
         Assert.That(Wert("select t01_Search_Name from t01_Person where t01_ID = 8"), [Is].EqualTo("6785"))
         Assert.That(Wert("select t01_Search_Name from t01_Person where t01_ID = 10"), [Is].EqualTo("14"))
         Assert.That(Wert("select t01_Search_Name from t01_Person where t01_ID = 1"), [Is].EqualTo("6827"))
