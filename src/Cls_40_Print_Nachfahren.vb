@@ -140,6 +140,11 @@ LoM10:
                 Gen_Kind = 0
                 iWriteMode = 1
                 int_T1 = int_T1 + 1
+                If int_T1 > UBound(Gen_NF, 1) Then
+                    Dim Gen_NF_Alt As Long(,) = Gen_NF
+                    ReDim Gen_NF(int_T1, Gen_Nach_Max)
+                    Array.Copy(Gen_NF_Alt, Gen_NF, Gen_NF_Alt.Length)
+                End If
                 ReDim Gen_AltID(Gen_Nach_Max)
                 ' The proband's row 0 was already set before the first call. Every later parent
                 ' with children opens a new row with its ID in column 0.
@@ -157,6 +162,8 @@ LoM10:
                     ' More than Gen_Nach_Max (20) children of one person would exceed the array
                     ' bounds.
                     Gen_AltID(int_T2) = Kind '  --- t05_FK_Rolle = Kind-ID 
+                    ' A descendant reached on two lines takes two entries, here and in Gen_NF; Stufe_Ermitteln reads up to int_T5 + 1.
+                    If int_T5 >= UBound(Gen_StufID) Then ReDim Preserve Gen_StufID(int_T5 + 1), Gen_XStufe(int_T5 + 1)
                     Gen_StufID(int_T5) = CInt(Kind) '  --- Nur für Nachfolger = Sohn, Enkel usw. der ID aus anderer Ebene
                     Gen_XStufe(int_T5) = Gen_XStuf
                     Gen_STZ = Gen_STZ + 1
@@ -225,6 +232,12 @@ LoM10:
     Public Shared Sub Tab_Nachfahren_Aufbau()
         Dim iZ1 = 0, iZ2 = 0
         Dim iStufe As Integer
+        ' Descendants reached on two lines can outnumber the persons: every table gets room for all int_T5 entries.
+        If int_T5 >= Gen_NF_High Then
+            Gen_NF_High = int_T5 + 1
+            ReDim Gen_Str(Gen_NF_High), Gen_01(Gen_NF_High, 2), Gen_02(Gen_NF_High, 2), Gen_03(Gen_NF_High, 2), Gen_04(Gen_NF_High, 2), Gen_05(Gen_NF_High, 2), Gen_06(Gen_NF_High, 2), Gen_07(Gen_NF_High, 2),
+                Gen_08(Gen_NF_High, 2), Gen_09(Gen_NF_High, 2), Gen_10(Gen_NF_High, 2), Gen_11(Gen_NF_High, 2), Gen_12(Gen_NF_High, 2), Gen_13(Gen_NF_High, 2), Gen_14(Gen_NF_High, 2), Gen_15(Gen_NF_High, 2)
+        End If
         ' First pass: each (parent, child) pair is appended to the table of the child's level.
         ' Levels above 15 are not stored.
         ReDim Gen_x1(Gen_NF_High)
@@ -614,9 +627,8 @@ LoM10:
             Gen_Zeil7(iT1) = "*" & p_str_GDat_TT & "." & p_str_GDat_MM & "." & p_str_GDat_JJ
             Gen_Zeil8(iT1) = "+" & p_str_SDat_TT & "." & p_str_SDat_MM & "." & p_str_SDat_JJ
         Next
-        int_Anz_Seit = CInt(Gen_Zeilen / int_NF_Seit_Max)
-        dbl_Anz_Seit = int_Anz_Seit * int_NF_Seit_Max
-        If dbl_Anz_Seit < Gen_Zeilen Then int_Anz_Seit = int_Anz_Seit + 1
+        ' A page prints int_NF_Seit_Max + 1 rows; Gen_Zeilen is the last row index.
+        int_Anz_Seit = Gen_Zeilen \ (int_NF_Seit_Max + 1) + 1
         int_Anz_Sub = 0
         Gen_Merk_Zeile = 0
     End Sub

@@ -136,12 +136,8 @@ Public Class Cls_40_Print_Vorfahren
             Gen_Zeil8(xx) = "+" & p_str_SDat_TT & "." & p_str_SDat_MM & "." & p_str_SDat_JJ
         Next
 
-        ' Integer assignment rounds to the nearest value, so the next lines add a page when that
-        ' fell short. 45 lines at 20 per page give 2, and 40 < 45 makes it 3.
-        int_Anz_Seit = Gen_Zeilen / int_NF_Seit_Max
-        ' Seiten Anzahl berechnen und hochzählen
-        dbl_Anz_Seit = int_Anz_Seit * int_NF_Seit_Max
-        If dbl_Anz_Seit < Gen_Zeilen Then int_Anz_Seit = int_Anz_Seit + 1
+        ' Seiten Anzahl berechnen: a page prints int_NF_Seit_Max + 1 rows, Gen_Zeilen is the last row index.
+        int_Anz_Seit = Gen_Zeilen \ (int_NF_Seit_Max + 1) + 1
         int_Anz_Sub = 0
         Gen_Merk_Zeile = 0
     End Sub

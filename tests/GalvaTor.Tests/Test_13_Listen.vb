@@ -105,6 +105,43 @@ Public Class Test_13_Listen
     End Sub
 
     <Test>
+    Public Sub Nachfahren_Seitenzahl()
+        ' 1 with three children of twenty children each: 64 rows, 32 a page
+        NeueDB("Seiten")
+        Person(1, "Viel", "P1", "M")
+        For i As Integer = 2 To 64
+            Kind(i, "Viel", "P" & i, "M", If(i < 5, 1, 2 + (i - 5) \ 20), 0, (1800 + i).ToString())
+        Next
+        Start(2, 1)
+        Cls_40_Print_Nachfahren.Read_Start_Person_Nachfahren()
+        Assert.That(Gen_Zeilen & " " & int_Anz_Seit, [Is].EqualTo("63 2"))
+        Assert.That(Drucken(), [Is].EqualTo(2))
+        Start(2, 64)
+        Cls_40_Print_Nachfahren.Read_Start_Person_Nachfahren()
+        Assert.That(Gen_Zeilen & " " & int_Anz_Seit, [Is].EqualTo("0 1"))
+    End Sub
+
+    <Test>
+    Public Sub Nachfahren_VetternHeiraten()
+        ' the cousins 5 and 6 (grandchildren of 1) have six children, or a line of six generations
+        For Each breit As Boolean In {True, False}
+            NeueDB("Vettern")
+            Person(1, "Stamm", "Adam", "M")
+            Kind(3, "Stamm", "Kain", "M", 1, 0, "1820")
+            Kind(4, "Stamm", "Lea", "F", 1, 0, "1822")
+            Kind(5, "Stamm", "Karl", "M", 3, 0, "1850")
+            Kind(6, "Stamm", "Lina", "F", 0, 4, "1852")
+            Kind(7, "Stamm", "K7", "M", 5, 6, "1877")
+            For i As Integer = 8 To 12
+                Kind(i, "Stamm", "K" & i, "M", If(breit, 5, i - 1), If(breit, 6, 0), (1870 + i).ToString())
+            Next
+            Start(2, 1)
+            Assert.That(Dialoge(AddressOf Cls_40_Print_Nachfahren.Read_Start_Person_Nachfahren), [Is].Empty)
+            Assert.That(IDs().Distinct(), [Is].EquivalentTo(Enumerable.Range(1, 12).Except({2}).Select(Function(i) i.ToString())))
+        Next
+    End Sub
+
+    <Test>
     Public Sub Vorfahren_MitKekuleNummern()
         Familie()
         Start(1, 34)
@@ -113,6 +150,9 @@ Public Class Test_13_Listen
         Assert.That(Enumerable.Range(0, 7).Select(Function(i) Gen_Zeil5(i)), [Is].EqualTo({"1", "2", "3", "4", "5", "8", "9"}))
         Assert.That(Gen_Zeil2(5) & Gen_Zeil3(5), [Is].EqualTo("Urgroßeltern...Ur, Georg"))
         Assert.That(Drucken(), [Is].EqualTo(1))
+        Start(1, 44)
+        Cls_40_Print_Vorfahren.Read_Start_Person_Vorfahren()
+        Assert.That(Gen_Zeilen & " " & int_Anz_Seit, [Is].EqualTo("0 1"))
     End Sub
 
     <Test>
