@@ -115,7 +115,7 @@ Friend Class Cls_02_DB_Export_GedCom
         Call Ged_Write()
 
         str_Ged_TAG = "1 NAME"
-        str_Ged_Daten = "Max Mustermann"
+        str_Ged_Daten = str_DBName
         Call Ged_Write()
 
     End Sub
@@ -160,6 +160,8 @@ Friend Class Cls_02_DB_Export_GedCom
             ' Person_Read_t05_Geschwister leaves out p_int_ID: the husband, no child of his own
             ' family (after the person loop it held the last person read, maybe a child here).
             p_int_ID = Ged_P1(int_ehe)
+            ' the marriage source (p_str_EUrk1, slots 9 and 10) is the husband's
+            Call Person_Read_t13()
 
             Call Person_Read_t05_Geschwister()
 
@@ -245,8 +247,8 @@ Friend Class Cls_02_DB_Export_GedCom
     Public Shared Sub Gedcom_Name()
 
         str_Ged_TAG = "1 NAME"
-        ' The slashes mark the birth name as the surname, for example "Anna /Meier/".
-        str_Ged_Daten = p_str_Vorname + " /" + p_str_GebName + "/"
+        ' The slashes mark the birth name (or the name, without one) as the surname: "Anna /Meier/".
+        str_Ged_Daten = p_str_Vorname + " /" + If(p_str_GebName = "", p_str_Name, p_str_GebName) + "/"
         Call Ged_Write()
 
         str_Ged_TAG = "1 SEX"

@@ -572,11 +572,11 @@ Friend Class Cls_02_DB_Import_GedCom
         Dim str_Nach As String = ""
         Dim str_Ges As String = ""
         index12 = str_X1.IndexOf("/")            '   search firstname deliminiter
-        If index12 > 0 Then
-            ' IndexOf is 0-based and Mid 1-based, so index12 - 1 characters stop before the
-            ' character ahead of the slash: "John /Doe/" gives "John". str_Nach starts after the
+        If index12 >= 0 Then
+            ' IndexOf is 0-based and Mid 1-based, so index12 characters stop before the slash:
+            ' "John /Doe/" gives "John", "/Doe/" no given name. str_Nach starts after the
             ' slash: "Doe/".
-            str_Vor = Mid(str_X1, 1, index12 - 1)        '   Vorname
+            str_Vor = Trim(Mid(str_X1, 1, index12))        '   Vorname
             str_Nach = Mid(str_X1, index12 + 2, Len(str_X1) - index12)    '   Nachname
         End If
         If str_Nach > "" Then

@@ -122,12 +122,37 @@ Public Class Test_14_GedCom
         Assert.That(z.Last(), [Is].EqualTo("0 TRLR"))
         Assert.That(Satz(z, "0 HEAD").SkipWhile(Function(x) x <> "1 GEDC").Take(3), [Is].EqualTo({"1 GEDC", "2 VERS 5.5.1", "2 FORM Lineage Linked"}))
         Assert.That(Satz(z, "0 HEAD"), [Has].Member("1 SUBM @S1@"))
-        Assert.That(Satz(z, "0 @S1@ SUBM"), [Has].Member("1 NAME Max Mustermann"))
+        Assert.That(Satz(z, "0 @S1@ SUBM"), [Is].EqualTo({"1 NAME Export"}))
         Assert.That(z.Where(Function(x) x.StartsWith("0 @")).ToArray(), [Is].EqualTo({"0 @S1@ SUBM", "0 @I1@ INDI", "0 @I2@ INDI", "0 @I3@ INDI", "0 @F7@ FAM"}))
         Assert.That(Satz(z, "0 @I1@ INDI"), [Is].SupersetOf({"1 NAME Johann /Meier/", "2 DATE 12 MAR 1850", "2 DATE 1920", "1 BURI", "2 DATE 05 JAN 1921", "1 FAMS @F7@"}))
         Assert.That(Satz(z, "0 @I2@ INDI"), [Is].SupersetOf({"1 NAME Anna /Schulze/", "2 DATE 1852", "1 FAMS @F7@"}))
         Assert.That(Satz(z, "0 @I3@ INDI"), [Has].Member("1 FAMC @F7@").And.No.Member("1 FAMS @F7@"))
         Assert.That(Satz(z, "0 @F7@ FAM"), [Is].EqualTo({"1 HUSB @I1@", "1 WIFE @I2@", "1 CHIL @I3@", "1 MARR", "2 DATE 03 MAY 1875", "2 PLAC Ahlen,59227,Kreis Warendorf,NORDRHEIN-WESTFALEN,DEUTSCHLAND,", "3 MAP", "4 LATI N51.763380", "4 LONG E7.888700"}))
+    End Sub
+
+    ' Each family with the marriage source of its husband; no birth name: the name is the surname,
+    ' and it comes back on import.
+    <Test>
+    Public Sub Export_EheQuelleJeFamilie_NameOhneGeburtsname()
+        Dim str_Dir As String = NeueDB("Quellen")
+        Person(1, "Meier", "Johann", "M")
+        Person(2, "Schulze", "Anna", "F")
+        Person(3, "Weber", "Paul", "M")
+        Person(4, "Koch", "Eva", "F")
+        Sql("update t01_Person set t01_GebName = '' where t01_ID = 3")
+        Sql("insert into t041_EheDaten (t041_ID, t041_Dat1_JJ) values (7, '1875'), (8, '1900')")
+        Sql("insert into t04_Ehe values (1, 1, 2, 7), (2, 2, 1, 7), (3, 3, 4, 8), (4, 4, 3, 8)")
+        Sql("insert into t13_Quelle values (1, 1, 1, 9, 0, 0, 0, '', 'StA Ahlen 12', '', ''), (2, 3, 1, 9, 0, 0, 0, '', 'StA Beckum 5', '', '')")
+        Cls_02_DB_Export_GedCom.Exp_GedCom()
+        Dim z As String() = File.ReadAllLines(str_LogFile).Select(Function(x) x.TrimEnd()).ToArray()
+        Assert.That(Satz(z, "0 @F7@ FAM").Where(Function(x) x.StartsWith("2 SOUR")).ToArray(), [Is].EqualTo({"2 SOUR StA Ahlen 12"}))
+        Assert.That(Satz(z, "0 @F8@ FAM").Where(Function(x) x.StartsWith("2 SOUR")).ToArray(), [Is].EqualTo({"2 SOUR StA Beckum 5"}))
+        Assert.That(Satz(z, "0 @I3@ INDI"), [Has].Member("1 NAME Paul /Weber/"))
+        Dim str_Export As String = Path.Combine(str_Dir, "Export.ged")
+        File.Copy(str_LogFile, str_Export)
+        NeueDB("Zurueck", str_Dir)
+        Einlesen(str_Export)
+        Assert.That(Wert("select t01_Name || '|' || t01_Vorname from t01_Person where t01_ID = 3"), [Is].EqualTo("Weber|Paul"))
     End Sub
 
     ' Import, export, import the export into another new database: the same persons, dates, places,
@@ -167,7 +192,11 @@ Public Class Test_14_GedCom
         Try
             Cls_02_DB_Import_GedCom.Trans_GedName(Ged_Name(2), "F")
             Assert.That(Haupt.tx_10_Vorname.Text & "|" & Haupt.tx_10_GebName.Text, [Is].EqualTo("Anna Maria|Schulze"))
+            ' a surname alone, without given name
+            Cls_02_DB_Import_GedCom.Trans_GedName("/Krause/", "M")
+            Assert.That(Haupt.tx_10_Vorname.Text & "|" & Haupt.tx_10_Name.Text & "|" & Haupt.tx_10_GebName.Text, [Is].EqualTo("|Krause|Krause"))
         Finally
+            Haupt.tx_10_Name.Text = ""
             ' the mask as it was, or the next paging asks to save the change
             Haupt.tx_10_Vorname.Text = ""
             Haupt.tx_10_GebName.Text = ""
