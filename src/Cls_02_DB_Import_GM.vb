@@ -178,6 +178,7 @@ Class Cls_02_DB_Import_GM
             Try
                 myReaderGM = mySelectGM.ExecuteReader
                 Do While myReaderGM.Read
+                    GM1_Leeren()
 
                     myNull = IsDBNull(myReaderGM.Item(0))
                     If myNull = False Then
@@ -1047,6 +1048,7 @@ Class Cls_02_DB_Import_GM
                 ' Unlike the godparent pass, rows are not joined here. When there are several
                 ' rows, only the last row's partner number and text remain.
                 Do While myReaderGM.Read
+                    str_Partner2 = "" : GM5_Text = ""
 
                     myNull = IsDBNull(myReaderGM.Item(2))
                     If myNull = False Then
@@ -1211,6 +1213,7 @@ Class Cls_02_DB_Import_GM
             Try
                 myReaderGM = mySelectGM.ExecuteReader
                 Do While myReaderGM.Read
+                    GM4_Leeren()
 
                     myNull = IsDBNull(myReaderGM.Item(1))
                     If myNull = False Then
@@ -1356,6 +1359,7 @@ Class Cls_02_DB_Import_GM
             Try
                 myReaderGM = mySelectGM.ExecuteReader
                 Do While myReaderGM.Read
+                    GM5_Text = ""
 
                     myNull = IsDBNull(myReaderGM.Item(4))
                     If myNull = False Then
@@ -1415,6 +1419,7 @@ Class Cls_02_DB_Import_GM
         Try
             myReaderGM = mySelectGM.ExecuteReader
             Do While myReaderGM.Read
+                GM6_Leeren()
 
                 myNull = IsDBNull(myReaderGM.Item(0))
                 If myNull = False Then
@@ -1682,6 +1687,7 @@ Class Cls_02_DB_Import_GM
         Try
             myReaderGM = mySelectGM.ExecuteReader
             Do While myReaderGM.Read
+                GM6_Leeren()
 
                 myNull = IsDBNull(myReaderGM.Item(0))
                 If myNull = False Then
@@ -1762,6 +1768,29 @@ Class Cls_02_DB_Import_GM
         NM_Info.Lbl_Info09Z.Text = int_Imp09.ToString
         NM_Info.Refresh()
 
+    End Sub
+
+    ' The fields a source row reads, emptied before each row, so a NULL column gives "" and not
+    ' the value of the row before.
+    Public Shared Sub GM1_Leeren()
+        GM1_Name = "" : GM1_Vorname = "" : GM1_Titel = "" : GM1_Vater = "" : GM1_Mutter = "" : GM1_Text = ""
+        GM1_Geschlecht = "" : GM1_GebTag = "" : GM1_GebMonat = "" : GM1_GebJahr = "" : GM1_StTag = "" : GM1_StMonat = ""
+        GM1_StJahr = "" : GM1_GebOrt = "" : GM1_StOrt = "" : GM1_Name2 = "" : GM1_GebName = "" : GM1_GNummer = ""
+        GM1_SNummer = "" : GM1_Konfess = "" : GM1_TaufDat = "" : GM1_TaufIn = "" : GM1_TaufReg = "" : GM1_TaufRegIn = ""
+        GM1_KonfDat = "" : GM1_Konfin = "" : GM1_KonReg = "" : GM1_KonRegin = "" : GM1_GebRegIn = "" : GM1_GesRegIn = ""
+        GM1_BeerdDat = "" : GM1_BeerdIn = "" : GM1_GrabNr = "" : GM1_GrabIn = "" : GM1_Todesursache = ""
+        GM1_AnlDat = "" : GM1_AenDat = ""
+    End Sub
+    Public Shared Sub GM4_Leeren()
+        GM4_Land = "" : GM4_PLZ = "" : GM4_Ort = "" : GM4_Strasse = "" : GM4_Tel1 = "" : GM4_Tel2 = ""
+        GM4_von = "" : GM4_bis = "" : GM4_Fax = "" : GM4_Mail = ""
+    End Sub
+    Public Shared Sub GM6_Leeren()
+        GM6_ID1 = "" : GM6_ID2 = "" : GM6_Text = "" : GM6_KDat_TT = "" : GM6_KDat_MM = "" : GM6_KDat_JJ = ""
+        GM6_K_Ort = "" : GM6_K_Priester = "" : GM6_SDat_TT = "" : GM6_SDat_MM = "" : GM6_SDat_JJ = "" : GM6_S_Ort = ""
+        GM6_S_Beamter = "" : GM6_KEnde_TT = "" : GM6_KEnde_MM = "" : GM6_KEnde_JJ = "" : GM6_SEnde_TT = "" : GM6_SEnde_MM = ""
+        GM6_SEnde_JJ = "" : GM6_K_Urk = "" : GM6_S_Urk = "" : GM6_KEnde_Urk = "" : GM6_SEnde_Urk = ""
+        GM6_VDat = "" : GM6_VOrt = "" : GM6_Kirche = ""
     End Sub
 
     Public Shared Sub Trans_Update_t02()

@@ -132,6 +132,28 @@ Public Class Test_15_Import_GM
         Assert.That(Wert("select t02_TOrt || '|' || t02_Tkirche from t02_Taufe where t02_ID = 2"), [Is].EqualTo("|"))
     End Sub
 
+    ' Empty columns as NULL, as a real source holds them (and an address and an occupation of 4
+    ' with NULL columns): no row takes a value of the row before.
+    <Test>
+    Public Sub LeereSpaltenAlsNull_NichtsVomVorigenSatz()
+        Quelle()
+        GM("famadr", "NUMMER, STRASSE", "4", "Markt 2")
+        GM("famdat", "NUMMER, ART", "4", "2")
+        For Each t In Tabellen
+            For Each str_Sp As String In t.Value.Split(" "c)
+                mySelectGM.CommandText = "update " & t.Key & " set " & str_Sp & " = NULL where " & str_Sp & " = ''"
+                mySelectGM.ExecuteNonQuery()
+            Next
+        Next
+        Import()
+        Assert.That(Wert("select t01_SDat_JJ || '|' || t01_SOrt from t01_Person where t01_ID = 2"), [Is].EqualTo("|"))
+        Assert.That(Wert("select t01_Vater || '|' || t01_Mutter from t01_Person where t01_ID = 4"), [Is].EqualTo("0|0"))
+        Assert.That(Wert("select count(*) from t02_Taufe"), [Is].EqualTo(3))
+        Assert.That(Wert("select t041_Kirche || '|' || t041_Dat2_JJ from t041_EheDaten d join t04_Ehe e on e.t04_FK_ID = d.t041_ID where e.t04_Partner1 = 3"), [Is].EqualTo("|"))
+        Assert.That(Wert("select t06_Land || '|' || t06_Ort || '|' || t06_Mail from t06_Adr where t06_FK_t01 = 4"), [Is].EqualTo("||"))
+        Assert.That(Wert("select count(*) from t07_Beruf"), [Is].EqualTo(1))
+    End Sub
+
     ' The witness that 2 names for her marriage with 1 goes to that marriage, not to the one
     ' imported last (3 and 4), and the task to 2.
     <Test>
