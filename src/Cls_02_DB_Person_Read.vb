@@ -28,6 +28,7 @@ Public Class Cls_02_DB_Person_Read
     '**************************************************************************************************
     Public Shared Sub Person_Read_01()
         ' Eingabe dbl_ID: die ganze Person lesen und anzeigen
+        If dbl_ID <> p_int_ID Then int_Merk_Neu = 1   ' another person: new-person mode (OK) ends
         Mask_Clear()
         'Bei Index-Change Zeiger korrigieren
         If dbl_ID <> lng_ID(int_Zeig_Pers) Then
@@ -48,6 +49,7 @@ Public Class Cls_02_DB_Person_Read
         int_Pate = Rollen_Fuellen(Rollen_IDs(5), tp_lng_ID, tp_str_Name, tp_str_GebName, tp_str_Vorname, tp_str_GDat_TT, tp_str_GDat_MM, tp_str_GDat_JJ, tp_str_GOrt, tp_str_SDat_TT, tp_str_SDat_MM, tp_str_SDat_JJ, tp_str_SOrt, tp_str_Geschl)
         int_Zeuge = Rollen_Fuellen(Rollen_IDs(7), tz_lng_ID, tz_str_Name, tz_str_GebName, tz_str_Vorname, tz_str_GDat_TT, tz_str_GDat_MM, tz_str_GDat_JJ, tz_str_GOrt, tz_str_SDat_TT, tz_str_SDat_MM, tz_str_SDat_JJ, tz_str_SOrt, tz_str_Geschl)
         Person_Read_Adresse()
+        Person_Adresse_Zeigen()
         Person_Read_Beruf()
         Person_Read_Text()
         Person_Read_t13()

@@ -109,36 +109,30 @@ Public Class Cls_03_DB_Person_Neu
     End Sub
 
     Public Shared Sub Person_Neu()         ' Insert Personendaten neu 
-        ' Each tab writes only its own table, after its plausibility and character checks for that
-        ' tab.
+        ' Each tab writes only its own table, after its plausibility checks for that tab (the
+        ' inserts bind their values, so apostrophes are not doubled).
         If int_Sel_Tab = 0 Then
             Plausi_Daten_Tab10()
-            Plausi_DB_Zeichen_Tab10()
             Person_Insert()                 ' insert in Tab t01_Person
         End If
         If int_Sel_Tab = 1 Then
             Plausi_Daten_Tab11()
-            Plausi_DB_Zeichen_Tab11()
             Person_Taufe_Insert()            ' insert In Tab t02_Taufe
         End If
         If int_Sel_Tab = 2 Then
             Plausi_Daten_Tab12()
-            Plausi_DB_Zeichen_Tab12()
             Person_Beerd_Insert()            ' insert In Tab t03_Beerd
         End If
         If int_Sel_Tab = 3 Then
             Plausi_Daten_Tab13()
-            Plausi_DB_Zeichen_Tab13()
             Person_Ehe_041()                 ' insert In Tab t041_EheDaten
         End If
         If int_Sel_Tab = 4 Then
             Plausi_Daten_Tab14()
-            Plausi_DB_Zeichen_Tab14()
             Person_Adresse_Insert()          ' insert In Tab t06_Adr
         End If
         If int_Sel_Tab = 5 Then
             Plausi_Daten_Tab15()
-            Plausi_DB_Zeichen_Tab15()
             Person_Beruf_Insert()           ' insert In Tab t07_Beruf
             ' After an occupation insert, the occupation is read back and tab 15 is redrawn.
             Person_Read_Beruf()                        ' Read Beruf1
@@ -146,7 +140,6 @@ Public Class Cls_03_DB_Person_Neu
         End If
         If int_Sel_Tab = 6 Then
             Plausi_Daten_Tab16()
-            Plausi_DB_Zeichen_Tab16()
             Person_Text_Insert()            ' insert In Tab t12_Text
         End If
         ' After any insert the mode is switched back and the person is read again.

@@ -172,7 +172,7 @@ Public Class Cls_04_Util
             End If
             If response = MsgBoxResult.Yes Then
                 ' 1 means the base record exists and is updated. Otherwise a new person is
-                ' inserted and Blaettern_Last moves to the last record.
+                ' inserted and read into the mask (no second check of this tab).
                 If int_Merk_Tab_Grund = 1 Then
                     Plausi_DB_Zeichen_Tab10()
                     Check_Daten_Tab10()
@@ -182,9 +182,8 @@ Public Class Cls_04_Util
                     ' Reread, so the p_ fields compared on the next change hold the saved values.
                     Person_Read_01()
                 Else
-                    Plausi_DB_Zeichen_Tab10()
                     Person_Insert()
-                    Blaettern_Last()
+                    Person_Read_01()
                 End If
             End If
 
@@ -276,8 +275,11 @@ Public Class Cls_04_Util
             If response = MsgBoxResult.No Then
                 Mask_Out_Person()
             End If
-            ' This tab has no insert branch; Yes always updates.
-            If response = MsgBoxResult.Yes Then
+            ' Yes inserts the typed address for a person without one, else updates the picked one.
+            If response = MsgBoxResult.Yes And int_Merk_Tab_Anschr = 0 Then
+                Person_Adresse_Insert()
+                Person_Read_01()
+            ElseIf response = MsgBoxResult.Yes Then
                 Plausi_DB_Zeichen_Tab14()
                 Check_Daten_Tab14()
                 Person_Update_T06()

@@ -629,6 +629,7 @@ Public Class Cls_05_Strukturen
         Cls_00_Def.str_Feld_Text(3, 12) = "Ehe.Datumsart"
         Cls_00_Def.str_Feld_Text(3, 13) = "Ehe.Urkunde 3"
         Cls_00_Def.str_Feld_Text(3, 14) = "Ehe.Bemerk"
+        Cls_00_Def.str_Feld_Text(3, 15) = "Ehe.Kirche"
 
         ' Captions 1 to 11 follow the t06 columns from t06_Land to t06_Homepage in the same order.
         ' t06_ID, t06_FK_t01, t06_Lfd and t06_Komm get no caption. Tabs 5 to 7 get no field

@@ -133,6 +133,7 @@ Public Class Cls_50_Daten_10
                 Datum_Date(str_DatV2, True)                     ' Änderungsdatum ins Datenbank-Date-Format
                 int_Merk_vgl = int_Merk_vgl + 1
                 str_UString = str_UString + "t01_GDat = '" + str_Dat_H + "', "
+                str_UString = str_UString + "t01_GDat_Sort = '" + .tx_10_GDat_JJ.Text + .tx_10_GDat_MM.Text + .tx_10_GDat_TT.Text + "', "
                 HisTab(11, str_DatV1)
             End If
 
@@ -170,6 +171,7 @@ Public Class Cls_50_Daten_10
                 Datum_Date(str_DatV2, False)                    ' Änderungsdatum ins Datenbank-Date-Format
                 int_Merk_vgl = int_Merk_vgl + 1
                 str_UString = str_UString + "t01_SDat = '" + str_Dat_H + "', "
+                str_UString = str_UString + "t01_SDat_Sort = '" + .tx_10_SDat_JJ.Text + .tx_10_SDat_MM.Text + .tx_10_SDat_TT.Text + "', "
                 HisTab(16, str_DatV1)
             End If
 

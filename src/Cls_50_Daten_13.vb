@@ -27,6 +27,7 @@ Public Class Cls_50_Daten_13
             If p_str_Edat2_JJ <> .tx_13_Dat2_JJ.Text Then int_Merk_vgl = int_Merk_vgl + 1
             'p_str_EOrt2
             If p_str_EOrt2 <> .tx_13_Ort2.Text Then int_Merk_vgl = int_Merk_vgl + 1
+            If p_str_EKirche <> .tx_13_Kirche.Text Then int_Merk_vgl = int_Merk_vgl + 1
             'p_str_EPriester
             If p_str_EPriester <> .tx_13_Priester.Text Then int_Merk_vgl = int_Merk_vgl + 1
             'p_str_EDat3_TT
@@ -142,6 +143,11 @@ Public Class Cls_50_Daten_13
                 int_Merk_vgl = int_Merk_vgl + 1
                 str_UString = str_UString & "t041_Ort2 = '" & .tx_13_Ort2.Text & "', "
                 HisTab(8, p_str_EOrt2)
+            End If
+            If p_str_EKirche <> .tx_13_Kirche.Text Then
+                int_Merk_vgl = int_Merk_vgl + 1
+                str_UString = str_UString & "t041_Kirche = '" & .tx_13_Kirche.Text & "', "
+                HisTab(15, p_str_EKirche)
             End If
             'tx_13_Priester
             If p_str_EPriester <> .tx_13_Priester.Text Then

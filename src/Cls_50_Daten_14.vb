@@ -256,6 +256,7 @@ Public Class Cls_50_Daten_14
       .tx_14_Dat2_MM.Text = ""
       .tx_14_Dat2_JJ.Text = ""
     End With
+    Cls_06_Person_Konsistenz.Person_Adresse_Clear()
 
   End Sub
 

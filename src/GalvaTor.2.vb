@@ -839,7 +839,7 @@ Partial Public Class GalvaTor
 
     '      ==== Person_Neu
     Private Sub Mn2_Person_Neu_Click(sender As Object, e As EventArgs) Handles mn21_Person_Neu.Click
-        Person_Neu()
+        If int_Merk_Neu = 0 Then Person_Neu()   ' as OK: only in new-person mode
     End Sub
 
     '      ==== Person_Change (14.04.20)

@@ -77,14 +77,17 @@ Public Module TestDb
 
     ''' <summary>
     ''' Runs a step; a modal window that opens meanwhile (a message, its text kept) is closed, so a
-    ''' fault fails the test instead of hanging it. Returns the messages.
+    ''' fault fails the test instead of hanging it, or answered antwort (e.g. DialogResult.Yes
+    ''' for Ja). Returns the messages.
     ''' </summary>
-    Public Function Dialoge(schritt As Action) As List(Of String)
+    Public Function Dialoge(schritt As Action, Optional antwort As DialogResult = DialogResult.None) As List(Of String)
         Dim gesehen As New List(Of String)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal Then gesehen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))) : f.Close()
+                                   If Not f.Modal Then Continue For
+                                   gesehen.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)))
+                                   If antwort <> DialogResult.None Then f.DialogResult = antwort Else f.Close()
                                Next
                            End Sub
         t.Start()

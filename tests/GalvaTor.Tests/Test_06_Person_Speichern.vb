@@ -86,7 +86,7 @@ Public Class Test_06_Person_Speichern
         Ja(0)
         ' comma kept, apostrophe stored once, day above 12 parsed German
         Assert.That(Wert("select t01_Name from t01_Person where t01_ID = 1"), [Is].EqualTo("Meier, geb. O'Hara"))
-        Assert.That(Wert("select t01_GDat from t01_Person where t01_ID = 1"), [Is].EqualTo("24.02.1850"))
+        Assert.That(Wert("select t01_GDat || '|' || t01_GDat_Sort from t01_Person where t01_ID = 1"), [Is].EqualTo("24.02.1850|18500224"))
         Assert.That(Historie(0), [Is].EqualTo("1=Muster;11=01.02.1850;"))
         ' read again: leaving the tab once more finds nothing to save
         Assert.That(Haupt.tx_10_Name.Text, [Is].EqualTo("Meier, geb. O'Hara"))
@@ -125,6 +125,9 @@ Public Class Test_06_Person_Speichern
             .tx_12_Tod_Ursache.Text = "Alter"
             .tx_12_BDat_TT.Text = "13"
             Ja(2)
+            .tx_13_Kirche.Text = "St. Mary's"
+            Cls_50_Daten_13.Change_Pruef_Tab13()
+            Assert.That(int_Merk_vgl, [Is].EqualTo(1))
             .tx_13_Dat1_TT.Text = "24"
             .rtx_13_Bemerk.Text = "Aufgebot"
             Ja(3)
@@ -135,14 +138,38 @@ Public Class Test_06_Person_Speichern
         End With
         Assert.That(Wert("select t02_TOrt || '|' || t02_Tkirche || '|' || t02_TDat || '|' || t02_FDat from t02_Taufe where t02_ID = 1"), [Is].EqualTo("Aachen|St. Mary's|27.02.1850|15.04.1864"))
         Assert.That(Wert("select t03_Tod_Ursache || '|' || t03_BDat_TT || '|' || t03_BDat from t03_Beerd where t03_ID = 1"), [Is].EqualTo("Alter|13|13.03.1920"))
-        Assert.That(Wert("select t041_Dat1_TT || '|' || t041_Dat1 || '|' || t041_Bemerkung from t041_EheDaten where t041_ID = 7"), [Is].EqualTo("24|24.06.1878|Aufgebot"))
+        Assert.That(Wert("select t041_Dat1_TT || '|' || t041_Dat1 || '|' || t041_Bemerkung || '|' || t041_Kirche from t041_EheDaten where t041_ID = 7"), [Is].EqualTo("24|24.06.1878|Aufgebot|St. Mary's"))
         Assert.That(Wert("select t06_Strasse from t06_Adr where t06_ID = 1"), [Is].EqualTo("Domplatz 2"))
         ' each change once, under its own tab
         Assert.That(Historie(1), [Is].EqualTo("1=03.02.1850;3=Köln;4=St. Peter;15=..;"))
         Assert.That(Historie(2), [Is].EqualTo("1=10.03.1920;8=Fieber;"))
-        Assert.That(Historie(3), [Is].EqualTo("1=05.06.1878;14=;"))
+        Assert.That(Historie(3), [Is].EqualTo("1=05.06.1878;15=;14=;"))
         Assert.That(Historie(4), [Is].EqualTo("4=Domplatz 1;"))
         ' read again: leaving the address tab once more finds nothing to save
+        Cls_50_Daten_14.Change_Pruef_Tab14()
+        Assert.That(int_Merk_vgl, [Is].EqualTo(0))
+    End Sub
+
+    ' Paging shows each person's own address; one typed for a person without any is stored on
+    ' leaving the tab with Ja; after Neu the untouched address tab has nothing to save.
+    <Test>
+    Public Sub Adresse_Beim_Blaettern_Neu_Mit_Ja_Und_Nach_Neu()
+        Person_Mit_Allen_Reitern()
+        int_Adr_Akt = 1
+        Cls_02_DB_Person_Read.Person_Adresse_Zeigen()
+        dbl_ID = 2
+        Cls_02_DB_Person_Read.Person_Read_01()
+        With Haupt
+            Assert.That(.tx_14_Strasse.Text, [Is].Empty)
+            .tx_14_Ort.Text = "Bonn"
+            int_Sel_TabX = 4 : int_Sel_Tab = 5
+            Assert.That(Dialoge(AddressOf Tab_Reiter_Change, DialogResult.Yes).Count, [Is].EqualTo(1))
+            Assert.That(Wert("select t06_Ort from t06_Adr where t06_FK_t01 = 2"), [Is].EqualTo("Bonn"))
+            dbl_ID = 1 : int_Sel_Tab = 0
+            Cls_02_DB_Person_Read.Person_Read_01()
+            Assert.That(.tx_14_Strasse.Text, [Is].EqualTo("Domplatz 1"))
+            .bt_00_Neu.PerformClick()
+        End With
         Cls_50_Daten_14.Change_Pruef_Tab14()
         Assert.That(int_Merk_vgl, [Is].EqualTo(0))
     End Sub

@@ -77,6 +77,32 @@ Public Class Test_07_Person_Neu
         Assert.That(Haupt.dgv_Ehen.Rows(0).Cells(0).Value, [Is].EqualTo("3"))
     End Sub
 
+    ' A new person with an apostrophe, stored by leaving tab 0 with Ja (one question) and by OK;
+    ' then on a stored person OK and Bearbeiten > Neuanlage write nothing.
+    <Test>
+    Public Sub Neu_Apostroph_Eine_Frage_Danach_Ok_Schreibt_Nichts()
+        NeueDB("Neu27")
+        Person(1, "Beispiel", "Anna", "F")
+        With Haupt
+            .bt_00_Neu.PerformClick()
+            .tx_10_Name.Text = "O'Brien" : .tx_10_Vorname.Text = "Sean" : .tx_10_Mutter.Text = "1"
+            Assert.That(Dialoge(Sub() .tb1.SelectTab(1), DialogResult.Yes).Count, [Is].EqualTo(1))
+            .tb1.SelectTab(0)
+            .bt_00_Neu.PerformClick()
+            .tx_10_Name.Text = "O'Hara" : .tx_10_Vorname.Text = "Kate"
+            .bt_xx_OK.PerformClick()
+            .bt_00_First.PerformClick()
+            .tx_10_Vorname.Text = "Anne"
+            Assert.That(Dialoge(Sub()
+                                    .bt_xx_OK.PerformClick()
+                                    .mn21_Person_Neu.PerformClick()
+                                End Sub), [Is].Empty)
+            .tx_10_Vorname.Text = "Anna"
+        End With
+        Assert.That(Wert("select group_concat(t01_Name, '|') from t01_Person"), [Is].EqualTo("Beispiel|O'Brien|O'Hara"))
+        Assert.That(Wert("select count(*) from t05_Rolle") & " " & Wert("select count(*) from t88_Historie"), [Is].EqualTo("1 0"))
+    End Sub
+
     ' The GEDCOM and GM imports call the same inserts with int_Merk_Import = 1 (a failing insert
     ' goes to the log, no dialog): every insert fits its table, a new occupation goes to a06_Beruf.
     <Test>
