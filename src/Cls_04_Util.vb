@@ -209,7 +209,6 @@ Public Class Cls_04_Util
                     Person_Update_T01_ADat()
                     If int_His_Count > 0 Then Tab_His_Insert()
                 Else
-                    Plausi_DB_Zeichen_Tab11()
                     Person_Taufe_Insert()
                 End If
                 ' Runs after both update and insert, so the mask is reread after saving.

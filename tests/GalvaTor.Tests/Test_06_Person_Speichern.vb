@@ -165,6 +165,11 @@ Public Class Test_06_Person_Speichern
             int_Sel_TabX = 4 : int_Sel_Tab = 5
             Assert.That(Dialoge(AddressOf Tab_Reiter_Change, DialogResult.Yes).Count, [Is].EqualTo(1))
             Assert.That(Wert("select t06_Ort from t06_Adr where t06_FK_t01 = 2"), [Is].EqualTo("Bonn"))
+            ' likewise the first baptism row, its text bound as typed
+            .tx_11_Tauf_Kirche.Text = "St. Mary's"
+            int_Sel_TabX = 1
+            Dialoge(AddressOf Tab_Reiter_Change, DialogResult.Yes)
+            Assert.That(Wert("select t02_Tkirche from t02_Taufe where t02_ID = 2"), [Is].EqualTo("St. Mary's"))
             dbl_ID = 1 : int_Sel_Tab = 0
             Cls_02_DB_Person_Read.Person_Read_01()
             Assert.That(.tx_14_Strasse.Text, [Is].EqualTo("Domplatz 1"))
