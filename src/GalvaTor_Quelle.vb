@@ -58,10 +58,11 @@ Public Class GalvaTor_Quelle
         End If
 
         ' -1 means "nothing chosen". OK creates a new entry for a level below 0, and Start leaves
-        ' such a level out of the filter.
+        ' such a level out of the filter. A stored event source keeps its levels.
         int_Sel_t31 = -1
         int_Sel_t32 = -1 ' Quellen-Ortsbezeichnung
         int_Sel_t33 = -1
+        If int_QuellMask = 2 And int_Event_OK(int_QuellenTyp) <> 0 Then int_Sel_t31 = p_int_Event : int_Sel_t32 = p_int_Ort : int_Sel_t33 = p_int_KB
 
         tb_Quelle.SelectTab(int_QuellMask)
         tb_Quelle.Show()
@@ -195,6 +196,8 @@ Public Class GalvaTor_Quelle
         lbx_E32.Items.Clear()
         lbx_t33.Items.Clear()
         lbx_E33.Items.Clear()
+        int_Sel_t32 = -1 : int_Sel_t33 = -1 : tx_QN2_Bez.Text = "" : tx_QN3_Bez.Text = ""
+        cbx_t32_Ort.Text = "" : cbx_t33_Detail.Text = ""
 
         For int_Help As Integer = 0 To int_AnzQ1
             ' If no name matches, int_Sel_t31 keeps its previous value.
@@ -221,6 +224,7 @@ Public Class GalvaTor_Quelle
         ' auflisten Items aus table 2
         lbx_t33.Items.Clear()
         lbx_E33.Items.Clear()
+        int_Sel_t33 = -1 : tx_QN3_Bez.Text = "" : cbx_t33_Detail.Text = ""
         ' Index 0 and -1 both skip the lookup.
         If int_Sel_t31 > 0 Then
             For int_Help As Integer = 0 To int_AnzQ2

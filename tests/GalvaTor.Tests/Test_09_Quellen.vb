@@ -52,6 +52,13 @@ Public Class Test_09_Quellen
         Assert.That(Wert("select t32_Typ || '|' || t32_Ort || '|' || t32_Bemerkung from t32_Q2 where t32_ID = 2"), [Is].EqualTo("16|St. Paul|Pfarrei"))
         Assert.That(Wert("select t33_Ort || '|' || t33_Detail || '|' || t33_Bemerkung from t33_Q3 where t33_ID = 2"), [Is].EqualTo("2|Trauungen|Band 3"))
         Assert.That(Q.lbx_t33.Items.Cast(Of String).ToArray(), [Is].EqualTo({"Trauungen"}))
+        ' another level 1 chosen and renamed: no level 2 or 3 choice from before goes with it
+        Q.lbx_E31.SelectedItem = "Staatsarchiv"
+        Q.tx_QN1_Bez.Text = "Staatsarchiv Kassel"
+        Q.bt_Q_OK.PerformClick()
+        Assert.That(Wert("select t31_Bezeichnung from t31_Q1 where t31_ID = 2"), [Is].EqualTo("Staatsarchiv Kassel"))
+        Assert.That(Wert("select group_concat(t32_ID || '|' || t32_Typ) from t32_Q2"), [Is].EqualTo("1|1,2|16"))
+        Assert.That(Wert("select count(*) from t33_Q3"), [Is].EqualTo(2))
         Q.Close()
         ' change a level 2 and a level 3 entry
         Haupt.bt_00_Quelle.PerformClick()
@@ -113,6 +120,11 @@ Public Class Test_09_Quellen
         Q.tx_3x_Datum.Text = "04.02.1850"
         Q.bt_Q_OK.PerformClick()
         Assert.That(Zeile(1), [Is].EqualTo("1|1|1|Nr. 12|KB Taufen/Nr. 12; St. Peter|04.02.1850|gut lesbar"))
+        ' only the date changed: the stored levels stay
+        Haupt.bt_10_QG1.PerformClick()
+        Q.tx_3x_Datum.Text = "05.02.1850"
+        Q.bt_Q_OK.PerformClick()
+        Assert.That(Zeile(1), [Is].EqualTo("1|1|1|Nr. 12|KB Taufen/Nr. 12; St. Peter|05.02.1850|gut lesbar"))
     End Sub
 
     <Test>
