@@ -30,8 +30,7 @@ Public Class Cls_91_DB_Para_04
 
 	Public Shared Sub Para_Orte_Neu()
 		With GalvaTor_Para
-			int_AnzOrte = int_AnzOrte + 1
-			.lbl_201_Lfdnr1.Text = int_AnzOrte
+			.lbl_201_Lfdnr1.Text = int_AnzOrte + 1
 			.tx_201_Z1.Text = ""
 			.tx_201_Z2.Text = ""
 			.tx_201_Z3.Text = ""
@@ -50,7 +49,7 @@ Public Class Cls_91_DB_Para_04
 		End With
 		str_DBD_a04 = " values ('" & dbl_Max_ID.ToString & "',"
 		str_DBD_a04 = str_DBD_a04 & "'" & i1.ToString & "',"
-		str_DBD_a04 = str_DBD_a04 & "'" & int_AnzOrte.ToString & "',"
+		str_DBD_a04 = str_DBD_a04 & "'" & (int_AnzOrte + 1).ToString & "',"
 		str_DBD_a04 = str_DBD_a04 & "'" & GalvaTor_Para.tx_201_Z1.Text & "', "
 		str_DBD_a04 = str_DBD_a04 & "'" & GalvaTor_Para.tx_201_Z2.Text & "', "
 		str_DBD_a04 = str_DBD_a04 & "'" & GalvaTor_Para.tx_201_Z3.Text & "',"

@@ -24,8 +24,7 @@ Public Class Cls_91_DB_Para_06
         With GalvaTor_Para
             ' The New button stays off after this call until Para_Beruf_Insert turns it back on.
             .bt_201_Neu.Enabled = False
-            ' Only the counter goes up here. Nothing is written until Para_Beruf_Insert.
-            int_AnzBeruf += 1
+            ' Nothing is written until Para_Beruf_Insert.
             .tx_201_Z1.Text = ""
         End With
 

@@ -20,7 +20,6 @@ Public Class Cls_91_DB_Para_08
     Public Shared Sub Para_Tod_Neu()
 
         With GalvaTor_Para
-            int_AnzTod += 1
             .tx_201_Z1.Text = ""
         End With
 

@@ -86,7 +86,6 @@ Public Class Cls_91_DB_Para_09
     Public Shared Sub Para_Vornamen_Neu()
 
         With GalvaTor_Para
-            int_AnzNam2 += 1
             .tx_201_Z1.Text = ""
         End With
 

@@ -213,6 +213,28 @@ Public Class Test_10_Para
     End Sub
 
     <Test>
+    Public Sub NeuUndAbbruch_ListenBleibenBeimWiederoeffnen()
+        NeueDB("Abbruch")
+        Person(1, "Weber", "Karl", "M", gort:="Köln")
+        Person(2, "Muster", "Anna", "F", gort:="Bonn")
+        Sql("insert into a06_Beruf values (1, 'Schmied', 1), (2, 'Bäcker', 1)")
+        Sql("insert into t03_Beerd (t03_ID, t03_Tod_Ursache) values (1, 'Fieber'), (2, 'Alter')")
+        Open_Para()
+        For Each t As Integer In {5, 7, 8}
+            Fenster(t).bt_201_kpl.PerformClick()
+        Next
+        For Each t As Integer In {5, 6, 7, 8}
+            Dim f = Fenster(t)
+            f.bt_201_Neu.PerformClick()
+            f.bt_201_Cancel.PerformClick()
+        Next
+        Assert.That(Spalte(Fenster(5).dgv_Vorname, 1), [Is].EqualTo({"Anna", "Karl"}))
+        Assert.That(Spalte(Fenster(6).dgv_Beruf, 1), [Is].EqualTo({"Schmied", "Bäcker"}))
+        Assert.That(Spalte(Fenster(7).dgv_Ort, 1), [Is].EqualTo({"Köln", "Bonn"}))
+        Assert.That(Spalte(Fenster(8).dgv_Tod, 1), [Is].EqualTo({"Alter", "Fieber"}))
+    End Sub
+
+    <Test>
     Public Sub Pfad_WirktSofortUndNachNeustart()
         Dim d As String = NeueDB("Pfad")
         Dim f = Fenster(9)
