@@ -32,6 +32,14 @@ Public Class Cls_03_DB_Person_Update
         Call DB_Execute()
     End Sub
 
+    Public Shared Sub Person_Update_T12()
+        mySelect.Parameters.Clear()
+        mySelect.Parameters.AddWithValue("?", p_int_ID)
+        mySelect.CommandText = "update t12_Text set " & str_UString & "where t12_ID = ?"
+        Call DB_Execute()
+        mySelect.Parameters.Clear()
+    End Sub
+
     Public Shared Sub Person_Update_T041()
         str_Where = "where t041_ID = " & dbl_T41_ID.ToString
         mySelect.CommandText = "update t041_Ehedaten set " & str_UString & str_Where

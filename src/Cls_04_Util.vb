@@ -274,16 +274,17 @@ Public Class Cls_04_Util
             If response = MsgBoxResult.No Then
                 Mask_Out_Person()
             End If
-            ' Yes inserts the typed address for a person without one, else updates the picked one.
-            If response = MsgBoxResult.Yes And int_Merk_Tab_Anschr = 0 Then
-                Person_Adresse_Insert()
-                Person_Read_01()
-            ElseIf response = MsgBoxResult.Yes Then
-                Plausi_DB_Zeichen_Tab14()
-                Check_Daten_Tab14()
-                Person_Update_T06()
-                Person_Update_T01_ADat()
-                If int_His_Count > 0 Then Tab_His_Insert()
+            If response = MsgBoxResult.Yes Then
+                ' 1 updates the picked address; a person without one gets the typed address inserted.
+                If int_Merk_Tab_Anschr = 1 Then
+                    Plausi_DB_Zeichen_Tab14()
+                    Check_Daten_Tab14()
+                    Person_Update_T06()
+                    Person_Update_T01_ADat()
+                    If int_His_Count > 0 Then Tab_His_Insert()
+                Else
+                    Person_Adresse_Insert()
+                End If
                 Person_Read_01()
             End If
             ' The address shown is read again: its stored values after No, the saved ones after Yes.
@@ -309,8 +310,7 @@ Public Class Cls_04_Util
                 If int_Merk_Tab_Text = 1 Then
                     Plausi_DB_Zeichen_Tab16()
                     Check_Daten_Tab16()
-                    mySelect.CommandText = "update t12_Text set " & str_UString & "where t12_ID = " & p_int_ID.ToString
-                    DB_Execute()
+                    Person_Update_T12()
                 Else
                     Person_Text_Insert()
                 End If
