@@ -836,6 +836,7 @@ Class Cls_02_DB
         ' These are set before DB_Execute and stay set if the insert fails, since DB_Execute only
         ' reports errors.
         int_Event_OK(int_QuellenTyp) = 1
+        t13_Tab_ID(int_QuellenTyp) = dbl_Max_ID
         p_str_Quelle(int_QuellenTyp) = str_QXNeu
 
         DB_Execute()

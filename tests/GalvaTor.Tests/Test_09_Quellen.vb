@@ -88,10 +88,19 @@ Public Class Test_09_Quellen
         Q.lbx_E31.SelectedItem = "Kirchenbuch"
         Q.lbx_E32.SelectedItem = "St. Peter"
         Q.lbx_E33.SelectedItem = "Taufen"
-        Q.tx_3x_Detail.Text = "Nr. 12"
+        Q.tx_3x_Detail.Text = "Nr. 11"
         Q.tx_3x_Datum.Text = "03.02.1850"
         Q.tx_3x_Bem.Text = "gut lesbar"
         Q.bt_Q_OK.PerformClick()
+        ' opened again before paging: the new row is shown, and a change updates that row
+        Haupt.bt_10_QG1.PerformClick()
+        Assert.That(Q.tx_3x_Detail.Text & "|" & Q.tx_3x_Datum.Text & "|" & Q.tx_3x_Bem.Text, [Is].EqualTo("Nr. 11|03.02.1850|gut lesbar"))
+        Q.lbx_E31.SelectedItem = "Kirchenbuch"
+        Q.lbx_E32.SelectedItem = "St. Peter"
+        Q.lbx_E33.SelectedItem = "Taufen"
+        Q.tx_3x_Detail.Text = "Nr. 12"
+        Q.bt_Q_OK.PerformClick()
+        Assert.That(Wert("select count(*) from t13_Quelle where t13_Typ = 1"), [Is].EqualTo(1))
         ' civil marriage (the first marriage row), level 1 only: nothing carried over from the birth
         Handler(Haupt, "Bt_13_QE1_Click", Haupt.bt_13_QE1, EventArgs.Empty)
         Assert.That(Q.lbl_3x_QTyp.Text, [Is].EqualTo("Ereignis: Ehe Standesamt"))
@@ -100,6 +109,14 @@ Public Class Test_09_Quellen
         Q.bt_Q_OK.PerformClick()
         Assert.That(Zeile(1), [Is].EqualTo("1|1|1|Nr. 12|KB Taufen/Nr. 12; St. Peter|03.02.1850|gut lesbar"))
         Assert.That(Zeile(9), [Is].EqualTo("2|-1|-1||SA|12.10.1875|"))
+        ' a source saved and deleted before paging is gone
+        Handler(Haupt, "Bt_13_QE1_Click", Haupt.bt_13_QE1, EventArgs.Empty)
+        Dialoge(Sub() Q.bt_Q_Del.PerformClick(), DialogResult.Yes)
+        Assert.That(Wert("select count(*) from t13_Quelle where t13_Typ = 9"), [Is].EqualTo(0))
+        Handler(Haupt, "Bt_13_QE1_Click", Haupt.bt_13_QE1, EventArgs.Empty)
+        Q.lbx_E31.SelectedItem = "Staatsarchiv"
+        Q.tx_3x_Datum.Text = "12.10.1875"
+        Q.bt_Q_OK.PerformClick()
         ' paging away and back, then a restart: each source on its own label
         Cls_20_Blaettern.Blaettern_Next()
         Cls_20_Blaettern.Blaettern_Before()
