@@ -95,9 +95,6 @@ Public Class Test_09_Quellen
         ' opened again before paging: the new row is shown, and a change updates that row
         Haupt.bt_10_QG1.PerformClick()
         Assert.That(Q.tx_3x_Detail.Text & "|" & Q.tx_3x_Datum.Text & "|" & Q.tx_3x_Bem.Text, [Is].EqualTo("Nr. 11|03.02.1850|gut lesbar"))
-        Q.lbx_E31.SelectedItem = "Kirchenbuch"
-        Q.lbx_E32.SelectedItem = "St. Peter"
-        Q.lbx_E33.SelectedItem = "Taufen"
         Q.tx_3x_Detail.Text = "Nr. 12"
         Q.bt_Q_OK.PerformClick()
         Assert.That(Wert("select count(*) from t13_Quelle where t13_Typ = 1"), [Is].EqualTo(1))
