@@ -31,7 +31,9 @@ Public Class Cls_03_DB_Bilder
         If System.IO.Directory.Exists(str_PicDirectory) = False Then
             Filepdf = str_Pfad_Pic & "\#000000\" & "NoPicDirectory.png"
             Dim f As New IO.FileStream(Filepdf, IO.FileMode.Open, IO.FileAccess.Read)
-            Img_Pers = Image.FromStream(f)
+            Using img_Tmp As Image = Image.FromStream(f)
+                Img_Pers = New Bitmap(img_Tmp)
+            End Using
             f.Close()
             f.Dispose()
             int_PicDir = 1
@@ -52,9 +54,9 @@ Public Class Cls_03_DB_Bilder
         int_LFD = 0
         str_Text = ""
 
-        ' Slots are indexed by t09_lfd, and Bild_Auswahl appends folder files after the database
-        ' entries, so both must stay within 25 times the entry count; 3 entries give indices 0 to
-        ' 75.
+        ' Slots are indexed by t09_lfd, which must stay within 25 times the entry count; 3 entries
+        ' give indices 0 to 75. Bild_Auswahl appends folder files after the database entries and
+        ' grows the arrays when needed.
         ReDim str_PicBez(int_Anz * 25)
         ReDim str_PicName(int_Anz * 25)
         ReDim int_PicOK(int_Anz * 25)
@@ -65,16 +67,19 @@ Public Class Cls_03_DB_Bilder
         Dim rstSQL As OleDbDataReader = mySelect.ExecuteReader
         ' Each row lands in the slot of its own number, and int_PicOK marks the slot as filled. A
         ' row with a null number reuses the previous row's slot.
-        Do While rstSQL.Read()
-            myNull = IsDBNull(rstSQL("t09_lfd"))
-            If myNull = False Then int_LFD = CInt(rstSQL("t09_lfd"))
-            myNull = IsDBNull(rstSQL("t09_Text"))
-            If myNull = False Then str_PicBez(int_LFD) = CStr(rstSQL("t09_Text"))
-            myNull = IsDBNull(rstSQL("t09_FileName"))
-            If myNull = False Then str_PicName(int_LFD) = CStr(rstSQL("t09_FileName"))
-            int_PicOK(int_LFD) = int_LFD
-        Loop
-        rstSQL.Close()
+        Try
+            Do While rstSQL.Read()
+                myNull = IsDBNull(rstSQL("t09_lfd"))
+                If myNull = False Then int_LFD = CInt(rstSQL("t09_lfd"))
+                myNull = IsDBNull(rstSQL("t09_Text"))
+                If myNull = False Then str_PicBez(int_LFD) = CStr(rstSQL("t09_Text"))
+                myNull = IsDBNull(rstSQL("t09_FileName"))
+                If myNull = False Then str_PicName(int_LFD) = CStr(rstSQL("t09_FileName"))
+                int_PicOK(int_LFD) = int_LFD
+            Loop
+        Finally
+            rstSQL.Close()
+        End Try
 
         With GalvaTor
             .tx_01_LFD.Text = ""
@@ -125,6 +130,11 @@ Public Class Cls_03_DB_Bilder
                 ' Unlisted files get the next slot and the text "NEU" but are not written to the
                 ' database here.
                 int_AnzPic = int_AnzPic + 1
+                If int_AnzPic > UBound(str_PicName) Then
+                    ReDim Preserve str_PicName(int_AnzPic)
+                    ReDim Preserve str_PicBez(int_AnzPic)
+                    ReDim Preserve int_PicOK(int_AnzPic)
+                End If
                 str_PicName(int_AnzPic) = str_File
                 str_PicBez(int_AnzPic) = "NEU"
                 int_PicOK(int_AnzPic) = int_AnzPic
@@ -211,7 +221,9 @@ Public Class Cls_03_DB_Bilder
         ' An image is read by a stream, as the placeholder in Tab_Bilder, so the file stays free.
         If int_Pic_OK = 1 Then
             Dim f As New IO.FileStream(Filepdf, IO.FileMode.Open, IO.FileAccess.Read)
-            Img_Pers = AutoSizeImage(Image.FromStream(f), GalvaTor.pbx_01_01.Width, GalvaTor.pbx_01_01.Height)
+            Using img_Tmp As Image = Image.FromStream(f)
+                Img_Pers = AutoSizeImage(New Bitmap(img_Tmp), GalvaTor.pbx_01_01.Width, GalvaTor.pbx_01_01.Height)
+            End Using
             f.Close()
             Bild_Typ01()
         End If
@@ -273,6 +285,8 @@ Public Class Cls_03_DB_Bilder
             DB_Anz = mySelect.ExecuteNonQuery
         Catch myException
             MsgBox(myException.Message)
+            mySelect.Parameters.Clear()
+            Exit Sub
         End Try
         mySelect.Parameters.Clear()
 
@@ -358,6 +372,7 @@ Public Class Cls_03_DB_Bilder
                 str_Where = "t09_FK_t01 = " & dbl_ID.ToString()
                 str_Where = str_Where & " and t09_lfd = " & i.ToString()
                 str_Where = str_Where & " and t09_Typ = 1"
+                dbl_x = 0
                 Read_Bild()
 
                 Dim int_neu As Integer = i - 1
