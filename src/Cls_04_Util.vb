@@ -565,7 +565,7 @@ Public Class Cls_04_Util
         int_Len = Len(str_Path_1)
         ' The rightmost backslash wins, because setting int_Stro to 0 ends the loop after the
         ' first hit from the end. Example: "C:\Bilder\a.jpg" gives str_FileName "a.jpg".
-        For int_Stro = int_Len To 0 Step -1
+        For int_Stro = int_Len To 1 Step -1
             If Mid(str_Path_1, int_Stro, 1) = "\" Then
                 str_FileName = Mid(str_Path_1, int_Stro + 1, int_Len - int_Stro)
                 str_Path_2 = str_PicDirectory + str_FileName
@@ -933,6 +933,7 @@ Public Class Cls_04_Util
                 If str_MM = "02" Then
                     str_TT = "28"
                 End If
+                If str_MM = "04" Or str_MM = "06" Or str_MM = "09" Or str_MM = "11" Then str_TT = "30"
             End If
         End If
 
