@@ -59,13 +59,13 @@ Public Class Cls_09_Mask_Person
 
             '   Sortierung der Paten
             '--------------------------
-            .dgv_11_Paten.Sort(.dgv_11_Paten.Columns(6), System.ComponentModel.ListSortDirection.Ascending)
+            .dgv_11_Paten.Sort(.dgv_11_Paten.Columns(7), System.ComponentModel.ListSortDirection.Ascending)
 
             '   Sortierung der Zeugen Trauung 1 + 2
             '--------------------------
-            .dgv_13_TZ1.Sort(.dgv_13_TZ1.Columns(6), System.ComponentModel.ListSortDirection.Ascending)
+            .dgv_13_TZ1.Sort(.dgv_13_TZ1.Columns(7), System.ComponentModel.ListSortDirection.Ascending)
             ' In the two witness grids, column 6 holds str_X and column 7 holds str_HDat3.
-            .dgv_13_TZ2.Sort(.dgv_13_TZ2.Columns(6), System.ComponentModel.ListSortDirection.Ascending)
+            .dgv_13_TZ2.Sort(.dgv_13_TZ2.Columns(7), System.ComponentModel.ListSortDirection.Ascending)
 
             '   Sortierung der Adressen
             '--------------------------
@@ -97,48 +97,56 @@ Public Class Cls_09_Mask_Person
         '   Werte eintragen in die Maske
         With GalvaTor
             .Tab_Grund.Text = tab_Reiter(0)
+            .Tab_Grund.ResetForeColor()
             If int_Merk_Tab_Grund = 1 Then
                 .Tab_Grund.Text = tab_Reiter(0).ToUpper
                 .Tab_Grund.ForeColor = col_TabPositiv
             End If
 
             .Tab_Taufe.Text = tab_Reiter(1)
+            .Tab_Taufe.ResetForeColor()
             If int_Merk_Tab_Taufe = 1 Then
                 .Tab_Taufe.Text = tab_Reiter(1).ToUpper
                 .Tab_Taufe.ForeColor = col_TabPositiv
             End If
 
             .Tab_Beerd.Text = tab_Reiter(2)
+            .Tab_Beerd.ResetForeColor()
             If int_Merk_Tab_Beerd = 1 Then
                 .Tab_Beerd.Text = tab_Reiter(2).ToUpper
                 .Tab_Beerd.ForeColor = col_TabPositiv
             End If
 
             .Tab_Ehe.Text = tab_Reiter(3)
+            .Tab_Ehe.ResetForeColor()
             If int_Merk_Tab_Ehe = 1 Then
                 .Tab_Ehe.Text = tab_Reiter(3).ToUpper
                 .Tab_Ehe.ForeColor = col_TabPositiv
             End If
 
             .Tab_Anschr.Text = tab_Reiter(4)
+            .Tab_Anschr.ResetForeColor()
             If int_Merk_Tab_Anschr = 1 Then
                 .Tab_Anschr.Text = tab_Reiter(4).ToUpper
                 .Tab_Anschr.ForeColor = col_TabPositiv
             End If
 
             .Tab_Beruf.Text = tab_Reiter(5)
+            .Tab_Beruf.ResetForeColor()
             If int_Merk_Tab_Beruf = 1 Then
                 .Tab_Beruf.Text = tab_Reiter(5).ToUpper
                 .Tab_Beruf.ForeColor = col_TabPositiv
             End If
 
             .Tab_Text.Text = tab_Reiter(6)
+            .Tab_Text.ResetForeColor()
             If int_Merk_Tab_Text = 1 Then
                 .Tab_Text.Text = tab_Reiter(6).ToUpper
                 .Tab_Text.ForeColor = col_TabPositiv
             End If
 
             .Tab_Paten.Text = tab_Reiter(7)
+            .Tab_Paten.ResetForeColor()
             If int_Merk_Tab_Paten = 1 Then
                 .Tab_Paten.Text = tab_Reiter(7).ToUpper
                 .Tab_Paten.ForeColor = col_TabPositiv
@@ -1156,6 +1164,7 @@ Public Class Cls_09_Mask_Person
 
         ' Tabs löschen
         '-------------
+        int_Merk_Tab_Grund = 0
         int_Merk_Tab_Anschr = 0
         int_Merk_Tab_Beerd = 0
         int_Merk_Tab_Beruf = 0
@@ -1275,6 +1284,17 @@ Public Class Cls_09_Mask_Person
         p_str_Komm_FKirche = "0"        ' Die Kirche in der man gefirmt wurde
         p_str_Komm_FPriester = "0"     ' Der Priester
         p_str_Komm_FUrk = "0"          ' Die Urkunde
+        p_str_Komm_TKonf = "0"
+        ' Beerdigung
+        p_str_Komm_BDat = "0"
+        p_str_Komm_BOrt = "0"
+        p_str_Komm_BArt = "0"
+        p_str_Komm_BPriester = "0"
+        p_str_Komm_Friedhof = "0"
+        p_str_Komm_Grablage = "0"
+        p_str_Komm_TodUrsache = "0"
+        p_str_Komm_BUrk1 = "0"
+        p_str_Komm_BUrk2 = "0"
 
         With GalvaTor
             .bt_10_01_Name.BackColor = col_info1
