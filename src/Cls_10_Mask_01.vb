@@ -175,7 +175,7 @@ Class Cls_10_Mask_01
                 .BorderStyle = 1
                 .Font = font_Label
                 .MinimumSize() = New Size(int_lbx_Width, int_lbl_Height)
-                .Size = New Size(int_lbx_Width, int_lbx_Kinder_Height)
+                .Size = New Size(int_lbx_Width, int_lbl_Height)
             End With
             int_Pos_y = int_Pos_y + int_lbl_Height
             With .dgv_Kinder
@@ -298,10 +298,10 @@ Class Cls_10_Mask_01
             ' The literal 10 brings x back to the left margin, which is the same value int_x gets
             ' at the start.
             int_Pos_x = 10
-            ' The viewer takes the rest of int_spc1_pan2_height below this row, less one
-            ' text-field height. With 600, a row at 400 and a text height of 20, it is 180 pixels
-            ' tall.
-            Dim int_Pic_Height As Integer = int_spc1_pan2_height - int_Pos_y - int_txt_Height
+            ' The viewer takes the rest of int_spc1_pan2_height below this row, less the two int_y
+            ' gaps, the rotate button and one text-field height. With 600, a row at 400, int_y of
+            ' 20, a label height of 20 and a text height of 20, it is 100 pixels tall.
+            Dim int_Pic_Height As Integer = int_spc1_pan2_height - int_Pos_y - int_txt_Height - (int_y * 2 + int_lbl_Height * 2)
             With .pbx_01_01
                 ' The picture box and the browser share the same bounds. The browser starts
                 ' hidden, so the picture box shows first.
