@@ -287,7 +287,7 @@ Class Cls_10_Mask_10
             .tx_10_GDat_TT.BorderStyle = BorderStyle.FixedSingle
             .tx_10_GDat_TT.Font = font_Foretext_Bold
             .tx_10_GDat_TT.MinimumSize = New Size(int_DatTT_Width, int_Dat_Height)
-            .tx_10_GDat_TT.Size = New Size(int_DatTT_Width, int_txt_Height)
+            .tx_10_GDat_TT.Size = New Size(int_DatTT_Width, int_Dat_Height)
             int_Pos_x = int_Pos_x + int_DatTT_Width
             ' Labels of width int_DatP_Width sit between the TT, MM and JJ fields, in the same
             ' colour as the row labels.
@@ -305,7 +305,7 @@ Class Cls_10_Mask_10
             .tx_10_GDat_MM.Font = font_Foretext_Bold
             .tx_10_GDat_MM.MinimumSize = New Size(int_DatMM_Width, int_Dat_Height)
             .tx_10_GDat_MM.Size = New Size(int_DatMM_Width, int_Dat_Height)
-            int_Pos_x = int_Pos_x + int_DatTT_Width
+            int_Pos_x = int_Pos_x + int_DatMM_Width
             .lbl_10_GDat_P2.Location = New Point(int_Pos_x, int_Pos_y)
             .lbl_10_GDat_P2.BackColor = col_lbl
             .lbl_10_GDat_P2.BorderStyle = BorderStyle.FixedSingle
@@ -316,7 +316,7 @@ Class Cls_10_Mask_10
             .tx_10_GDat_JJ.Location = New Point(int_Pos_x, int_Pos_y)
             .tx_10_GDat_JJ.BackColor = col_txt
             .tx_10_GDat_JJ.ForeColor = col_Pers
-            .tx_10_GDat_JJ.BorderStyle = BorderStyle.Fixed3D
+            .tx_10_GDat_JJ.BorderStyle = BorderStyle.FixedSingle
             .tx_10_GDat_JJ.Font = font_Foretext_Bold
             .tx_10_GDat_JJ.MinimumSize = New Size(int_DatJJ_Width, int_Dat_Height)
             .tx_10_GDat_JJ.Size = New Size(int_DatJJ_Width, int_Dat_Height)
