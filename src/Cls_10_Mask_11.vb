@@ -309,8 +309,8 @@ Friend Class Cls_10_Mask_11
             .tx_11_FDat_TT.ForeColor = col_Pers
             .tx_11_FDat_TT.BorderStyle = BorderStyle.FixedSingle
             .tx_11_FDat_TT.Font = font_Foretext_Bold
-            .tx_11_FDat_TT.MinimumSize = New Size(int_DatMM_Width, int_Dat_Height)
-            .tx_11_FDat_TT.Size = New Size(int_DatMM_Width, int_Dat_Height)
+            .tx_11_FDat_TT.MinimumSize = New Size(int_DatTT_Width, int_Dat_Height)
+            .tx_11_FDat_TT.Size = New Size(int_DatTT_Width, int_Dat_Height)
             ' The position moves on by int_DatTT_Width, as in row 1, so the confirmation date
             ' parts line up under the baptism date parts.
             int_Pos_x = int_Pos_x + int_DatTT_Width
