@@ -78,7 +78,7 @@ Class Cls_10_Mask_12
             .tx_12_BDat_MM.MinimumSize = New Size(Cls_00_Def.int_DatMM_Width, Cls_00_Def.int_Dat_Height)
             .tx_12_BDat_MM.Size = New Size(Cls_00_Def.int_DatMM_Width, Cls_00_Def.int_Dat_Height)
 
-            Cls_00_Def.int_Pos_x = Cls_00_Def.int_Pos_x + Cls_00_Def.int_DatTT_Width
+            Cls_00_Def.int_Pos_x = Cls_00_Def.int_Pos_x + Cls_00_Def.int_DatMM_Width
 
             .lbl_12_BDat_P2.Location = New System.Drawing.Point(Cls_00_Def.int_Pos_x, Cls_00_Def.int_Pos_y)
             .lbl_12_BDat_P2.BackColor = Cls_00_Def.col_lbl
