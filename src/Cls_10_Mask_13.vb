@@ -124,7 +124,7 @@ Class Cls_10_Mask_13
         nmA.tx_13_Dat1_MM.MinimumSize = New Size(int_DatMM_Width, int_Dat_Height)
         nmA.tx_13_Dat1_MM.Size = New Size(int_DatMM_Width, int_Dat_Height)
 
-        int_Pos_x += int_DatTT_Width
+        int_Pos_x += int_DatMM_Width
         nmA.lbl_13_Edat1_P2.Location = New Point(int_Pos_x, int_Pos_y)
         nmA.lbl_13_Edat1_P2.BackColor = col_lbl
         nmA.lbl_13_Edat1_P2.BorderStyle = BorderStyle.FixedSingle
@@ -234,10 +234,9 @@ Class Cls_10_Mask_13
         nmA.lbl_13_Urk1.BackColor = col_lbl
         nmA.lbl_13_Urk1.BorderStyle = BorderStyle.FixedSingle
         nmA.lbl_13_Urk1.Font = font_Label
-        ' This label's width is derived from int_txt_Width and int_lbl_Height instead of the plain
-        ' label width. Its height is int_txt_Height.
-        nmA.lbl_13_Urk1.MinimumSize = New Size(int_txt_Width - int_lbl_Height, int_txt_Height)
-        nmA.lbl_13_Urk1.Size = New Size(int_txt_Width - int_lbl_Height, int_txt_Height)
+        ' This label uses the plain label width, as in rows 18 and 25. Its height is int_txt_Height.
+        nmA.lbl_13_Urk1.MinimumSize = New Size(int_lbl_Width, int_txt_Height)
+        nmA.lbl_13_Urk1.Size = New Size(int_lbl_Width, int_txt_Height)
 
         ' The document field is a label in the source colour, not a text box, so it cannot be
         ' typed into. It is int_lbl_Height narrower than a text box to leave room for the extra
@@ -604,7 +603,7 @@ Class Cls_10_Mask_13
         nmA.tx_13_Dat3_MM.MinimumSize = New Size(int_DatMM_Width, int_Dat_Height)
         nmA.tx_13_Dat3_MM.Size = New Size(int_DatMM_Width, int_Dat_Height)
 
-        int_Pos_x += int_DatTT_Width
+        int_Pos_x += int_DatMM_Width
         nmA.lbl_13_EDat3_P2.Location = New Point(int_Pos_x, int_Pos_y)
         nmA.lbl_13_EDat3_P2.BackColor = col_lbl
         nmA.lbl_13_EDat3_P2.BorderStyle = BorderStyle.FixedSingle
