@@ -132,7 +132,7 @@ Class Cls_10_Mask_14
             .tx_14_Dat1_MM.Font = Cls_00_Def.font_Foretext_Bold
             .tx_14_Dat1_MM.MinimumSize = New Size(Cls_00_Def.int_DatMM_Width, Cls_00_Def.int_Dat_Height)
             .tx_14_Dat1_MM.Size = New Size(Cls_00_Def.int_DatMM_Width, Cls_00_Def.int_Dat_Height)
-            Cls_00_Def.int_Pos_x = Cls_00_Def.int_Pos_x + Cls_00_Def.int_DatTT_Width
+            Cls_00_Def.int_Pos_x = Cls_00_Def.int_Pos_x + Cls_00_Def.int_DatMM_Width
 
 
             .lbl_14_Dat1_P2.Location = New Point(Cls_00_Def.int_Pos_x, Cls_00_Def.int_Pos_y)
@@ -188,7 +188,7 @@ Class Cls_10_Mask_14
             .tx_14_Dat2_MM.Font = Cls_00_Def.font_Foretext_Bold
             .tx_14_Dat2_MM.MinimumSize = New Size(Cls_00_Def.int_DatMM_Width, Cls_00_Def.int_Dat_Height)
             .tx_14_Dat2_MM.Size = New Size(Cls_00_Def.int_DatMM_Width, Cls_00_Def.int_Dat_Height)
-            Cls_00_Def.int_Pos_x = Cls_00_Def.int_Pos_x + Cls_00_Def.int_DatTT_Width
+            Cls_00_Def.int_Pos_x = Cls_00_Def.int_Pos_x + Cls_00_Def.int_DatMM_Width
 
             .lbl_14_Dat2_P2.Location = New Point(Cls_00_Def.int_Pos_x, Cls_00_Def.int_Pos_y)
             .lbl_14_Dat2_P2.BackColor = Cls_00_Def.col_lbl
@@ -229,7 +229,7 @@ Class Cls_10_Mask_14
             .lbl_14_Tel2.BorderStyle = BorderStyle.FixedSingle
             .lbl_14_Tel2.Font = Cls_00_Def.font_Label
             .lbl_14_Tel2.MinimumSize = New Size(Cls_00_Def.int_lbl_Width, Cls_00_Def.int_lbl_Height)
-            .lbl_14_Tel2.Size = New Size(Cls_00_Def.int_txt_Width, Cls_00_Def.int_lbl_Height)
+            .lbl_14_Tel2.Size = New Size(Cls_00_Def.int_lbl_Width, Cls_00_Def.int_lbl_Height)
             .tx_14_Tel2.Location = New Point(Cls_00_Def.int_Pos_x + Cls_00_Def.int_lbl_Width, Cls_00_Def.int_Pos_y)
             .tx_14_Tel2.BackColor = Cls_00_Def.col_txt
             .tx_14_Tel2.ForeColor = Cls_00_Def.col_Pers
