@@ -52,7 +52,7 @@ Friend Class Cls_10_Mask_15
             .tx_15_Dat1_MM.BorderStyle = BorderStyle.FixedSingle : .tx_15_Dat1_MM.Font = font_Foretext_Bold
             .tx_15_Dat1_MM.MinimumSize = New System.Drawing.Size(int_DatMM_Width, int_Dat_Height)
             .tx_15_Dat1_MM.Size = New System.Drawing.Size(int_DatMM_Width, int_Dat_Height)
-            int_Pos_x += int_DatTT_Width
+            int_Pos_x += int_DatMM_Width
             .lbl_15_Dat1_P2.Location = New System.Drawing.Point(int_Pos_x, int_Pos_y) : .lbl_15_Dat1_P2.BackColor = col_lbl
             .lbl_15_Dat1_P2.BorderStyle = BorderStyle.FixedSingle : .lbl_15_Dat1_P2.Font = font_Label
             .lbl_15_Dat1_P2.MinimumSize = New System.Drawing.Size(int_DatP_Width, int_Dat_Height)
@@ -85,7 +85,7 @@ Friend Class Cls_10_Mask_15
             .tx_15_Dat2_MM.BorderStyle = BorderStyle.FixedSingle : .tx_15_Dat2_MM.Font = font_Foretext_Bold
             .tx_15_Dat2_MM.MinimumSize = New System.Drawing.Size(int_DatMM_Width, int_Dat_Height)
             .tx_15_Dat2_MM.Size = New System.Drawing.Size(int_DatMM_Width, int_Dat_Height)
-            int_Pos_x += int_DatTT_Width
+            int_Pos_x += int_DatMM_Width
             .lbl_15_Dat2_P2.Location = New System.Drawing.Point(int_Pos_x, int_Pos_y) : .lbl_15_Dat2_P2.BackColor = col_lbl
             .lbl_15_Dat2_P2.BorderStyle = BorderStyle.FixedSingle : .lbl_15_Dat2_P2.Font = font_Label
             .lbl_15_Dat2_P2.MinimumSize = New System.Drawing.Size(int_DatP_Width, int_Dat_Height)
