@@ -219,12 +219,12 @@ Public Class Cls_30_Search
         End If
 
         str_Dat_bis = Frm.tx_91_GDat_JJ_bis.Text &
-            Frm.tx_91_GDat_MM_bis.Text &
-            Frm.tx_91_GDat_TT_bis.Text
+            Pad_2(Frm.tx_91_GDat_MM_bis.Text) &
+            Pad_2(Frm.tx_91_GDat_TT_bis.Text)
 
         str_Dat_von = Frm.tx_91_GDat_JJ_von.Text &
-            Frm.tx_91_GDat_MM_von.Text &
-            Frm.tx_91_GDat_TT_von.Text
+            Pad_2(Frm.tx_91_GDat_MM_von.Text) &
+            Pad_2(Frm.tx_91_GDat_TT_von.Text)
 
         ' The range is checked only when some bis part is filled. Year, month and day are joined
         ' as text and compared as strings: von 1850/03/15 gives "18500315", bis 1849/12/31 gives
@@ -292,12 +292,12 @@ Public Class Cls_30_Search
         End If
 
         str_Dat_bis = Frm.tx_91_SDat_JJ_bis.Text &
-            Frm.tx_91_SDat_MM_bis.Text &
-            Frm.tx_91_SDat_TT_bis.Text
+            Pad_2(Frm.tx_91_SDat_MM_bis.Text) &
+            Pad_2(Frm.tx_91_SDat_TT_bis.Text)
 
         str_Dat_von = Frm.tx_91_SDat_JJ_von.Text &
-            Frm.tx_91_SDat_MM_von.Text &
-            Frm.tx_91_SDat_TT_von.Text
+            Pad_2(Frm.tx_91_SDat_MM_von.Text) &
+            Pad_2(Frm.tx_91_SDat_TT_von.Text)
 
         If str_Dat_bis > "" Then
             If str_Dat_von > str_Dat_bis Then
@@ -383,6 +383,11 @@ Public Class Cls_30_Search
         Return int_Merk_Plausi
     End Function
 
+    Private Shared Function Pad_2(ByVal prs As String) As String
+        If prs = "" Then Return prs
+        Return prs.PadLeft(2, "0"c)
+    End Function
+
     Private Shared Function Sql_Str(ByVal prs As String) As String
         ' Each single quote is doubled so the value stays inside its SQL string literal. For
         ' example, a name with one ' is written with ''.
@@ -442,8 +447,8 @@ Public Class Cls_30_Search
         If Frm.tx_91_GDat_TT_von.Text <> "" Then
             If int_Where > 0 Then str_Where &= " and "
             If Frm.tx_91_GDat_TT_bis.Text <> "" Then
-                str_Where &= "(t01_GDat_TT >= '" & Sql_Str(Frm.tx_91_GDat_TT_von.Text) & "' and " &
-                                          "t01_GDat_TT <= '" & Sql_Str(Frm.tx_91_GDat_TT_bis.Text) & "')"
+                str_Where &= "(t01_GDat_TT >= '" & Sql_Str(Pad_2(Frm.tx_91_GDat_TT_von.Text)) & "' and " &
+                                          "t01_GDat_TT <= '" & Sql_Str(Pad_2(Frm.tx_91_GDat_TT_bis.Text)) & "')"
                 int_Where += 1
             Else
                 str_Where &= "(t01_GDat_TT = '" & Sql_Str(Frm.tx_91_GDat_TT_von.Text) & "')"
@@ -454,8 +459,8 @@ Public Class Cls_30_Search
         If Frm.tx_91_GDat_MM_von.Text <> "" Then
             If int_Where > 0 Then str_Where &= " and "
             If Frm.tx_91_GDat_MM_bis.Text <> "" Then
-                str_Where &= "(t01_GDat_MM >= '" & Sql_Str(Frm.tx_91_GDat_MM_von.Text) & "' and " &
-                                          "t01_GDat_MM <= '" & Sql_Str(Frm.tx_91_GDat_MM_bis.Text) & "')"
+                str_Where &= "(t01_GDat_MM >= '" & Sql_Str(Pad_2(Frm.tx_91_GDat_MM_von.Text)) & "' and " &
+                                          "t01_GDat_MM <= '" & Sql_Str(Pad_2(Frm.tx_91_GDat_MM_bis.Text)) & "')"
                 int_Where += 1
             Else
                 str_Where &= "(t01_GDat_MM = '" & Sql_Str(Frm.tx_91_GDat_MM_von.Text) & "')"
@@ -490,8 +495,8 @@ Public Class Cls_30_Search
         If Frm.tx_91_SDat_TT_von.Text <> "" Then
             If int_Where > 0 Then str_Where &= " and "
             If Frm.tx_91_SDat_TT_bis.Text <> "" Then
-                str_Where &= "(t01_SDat_TT >= '" & Sql_Str(Frm.tx_91_SDat_TT_von.Text) & "' and " &
-                                          "t01_SDat_TT <= '" & Sql_Str(Frm.tx_91_SDat_TT_bis.Text) & "')"
+                str_Where &= "(t01_SDat_TT >= '" & Sql_Str(Pad_2(Frm.tx_91_SDat_TT_von.Text)) & "' and " &
+                                          "t01_SDat_TT <= '" & Sql_Str(Pad_2(Frm.tx_91_SDat_TT_bis.Text)) & "')"
                 int_Where += 1
             Else
                 str_Where &= "(t01_SDat_TT = '" & Sql_Str(Frm.tx_91_SDat_TT_von.Text) & "')"
@@ -503,8 +508,8 @@ Public Class Cls_30_Search
         If Frm.tx_91_SDat_MM_von.Text <> "" Then
             If int_Where > 0 Then str_Where &= " and "
             If Frm.tx_91_SDat_MM_bis.Text <> "" Then
-                str_Where &= "(t01_SDat_MM >= '" & Sql_Str(Frm.tx_91_SDat_MM_von.Text) & "' and " &
-                                          "t01_SDat_MM <= '" & Sql_Str(Frm.tx_91_SDat_MM_bis.Text) & "')"
+                str_Where &= "(t01_SDat_MM >= '" & Sql_Str(Pad_2(Frm.tx_91_SDat_MM_von.Text)) & "' and " &
+                                          "t01_SDat_MM <= '" & Sql_Str(Pad_2(Frm.tx_91_SDat_MM_bis.Text)) & "')"
                 int_Where += 1
             Else
                 str_Where &= "(t01_SDat_MM = '" & Sql_Str(Frm.tx_91_SDat_MM_von.Text) & "')"
