@@ -34,11 +34,11 @@ Public Class Cls_40_Print_Nachfahren
         ReDim Gen_08(GenZ08, 2)
         ReDim Gen_07(GenZ07, 2)
         ReDim Gen_06(GenZ06, 2)
-        ReDim Gen_05(GenZ05, 2)
-        ReDim Gen_04(GenZ05, 2)
-        ReDim Gen_03(GenZ05, 2)
-        ReDim Gen_02(GenZ05, 2)
-        ReDim Gen_01(GenZ05, 2)
+        ReDim Gen_05(GenZ12, 2)
+        ReDim Gen_04(GenZ12, 2)
+        ReDim Gen_03(GenZ12, 2)
+        ReDim Gen_02(GenZ12, 2)
+        ReDim Gen_01(GenZ12, 2)
         ' Counters start at 1, so row 0 of every level table stays empty. A "000" slot in the sort
         ' key therefore means no ancestor at that level, and a parent's key sorts before the keys
         ' of its children.
@@ -114,7 +114,7 @@ LoM10:
     End Sub '  --- Zwischenwert Nachfahren-Ebenen (Kinder-Altersfolge)
 
     Public Shared Sub Read_Kinder()
-        Dim sqlQ As OleDbDataReader
+        Dim sqlQ As OleDbDataReader = Nothing
         Dim Kind As Long
         int_T2 = 0 '  --- int_T2 = Geschwister und eigene Kinder (max. Gen_Nach_Max) 
 
@@ -172,6 +172,7 @@ LoM10:
             End If
             sqlQ.Close()
         Catch ex As Exception
+            If sqlQ IsNot Nothing AndAlso Not sqlQ.IsClosed Then sqlQ.Close()
             MsgBox(ex.Message)
         End Try
 
