@@ -25,6 +25,8 @@ Public Class Cls_50_Daten_13
             If p_str_EDat2_MM <> .tx_13_Dat2_MM.Text Then int_Merk_vgl = int_Merk_vgl + 1
             'p_str_EDat2_JJ
             If p_str_Edat2_JJ <> .tx_13_Dat2_JJ.Text Then int_Merk_vgl = int_Merk_vgl + 1
+            'int_EDat2_Art
+            If p_int_EDat2_Art <> int_EDat2_Art Then int_Merk_vgl = int_Merk_vgl + 1
             'p_str_EOrt2
             If p_str_EOrt2 <> .tx_13_Ort2.Text Then int_Merk_vgl = int_Merk_vgl + 1
             If p_str_EKirche <> .tx_13_Kirche.Text Then int_Merk_vgl = int_Merk_vgl + 1
