@@ -491,14 +491,14 @@ Public Class Cls_90_Mask_201
             .dgv_Name.RowsDefaultCellStyle.BackColor = Color.Beige
             .dgv_Name.RowsDefaultCellStyle.ForeColor = Color.Black
 
-            ' Item(n) needs the columns to exist first. The shares below add up to 88 % of
+            ' Item(n) needs the columns to exist first. The shares below add up to 100 % of
             ' int_dgv_SizeB.
             .dgv_Name.Columns.Item(0).Width = int_dgv_SizeB / 100 * 12   ' laufende Nummer
             .dgv_Name.Columns.Item(1).Width = int_dgv_SizeB / 100 * 40   ' Nachname
             .dgv_Name.Columns.Item(2).Width = int_dgv_SizeB / 100 * 12   ' Vorname
             .dgv_Name.Columns.Item(3).Width = int_dgv_SizeB / 100 * 12   ' Familie
             .dgv_Name.Columns.Item(4).Width = int_dgv_SizeB / 100 * 12   ' Genannt
-            .dgv_Name.Columns.Item(4).Width = int_dgv_SizeB / 100 * 12   ' Konfession
+            .dgv_Name.Columns.Item(5).Width = int_dgv_SizeB / 100 * 12   ' Konfession
 
             ' Only the surname column is switched to automatic header sorting.
             .dgv_Name.Columns.Item(1).SortMode = DataGridViewColumnSortMode.Automatic
