@@ -75,8 +75,8 @@ Public Class Cls_90_Mask_801
             .bt_t08_Cancel.TextAlign = ContentAlignment.MiddleLeft
 
             .bt_t08_Neu.Location = New Point(int_Pos_x + int_lbl_Width * 2, int_Pos_y)
-            .bt_t08_Neu.MinimumSize = New Size(int_lbl_Width, int_lbl_Height)
-            .bt_t08_Neu.Size = New Size(int_lbl_Height / 2, int_lbl_Height)
+            .bt_t08_Neu.MinimumSize = New Size(int_lbl_Height, int_lbl_Height)
+            .bt_t08_Neu.Size = New Size(int_lbl_Width / 2, int_lbl_Height)
             .bt_t08_Neu.TextAlign = ContentAlignment.MiddleLeft
 
             int_Zeil = 6
