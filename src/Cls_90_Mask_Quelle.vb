@@ -63,7 +63,7 @@ Public Class Cls_90_Mask_Quelle
         GalvaTor_Quelle.Height = int_P_Max_H
         GalvaTor_Quelle.BackColor = col_Ant
         ' The form is placed from the shared start values, which were set to 10 just above.
-        GalvaTor_Quelle.Location = New Point(int_Pos_x, int_Pos_x + int_Pos_y)
+        GalvaTor_Quelle.Location = New Point(int_Pos_x, int_Pos_y)
 
         With GalvaTor_Quelle
 
@@ -98,6 +98,7 @@ Public Class Cls_90_Mask_Quelle
             .lbl_t31_Bez.TextAlign() = ContentAlignment.MiddleLeft
             'Feldinhalte in Spalte 2 bis 4
             int_Pos_x = int_Pos_x + int_lbl_w1
+            .cbx_t31_Bez.Location = New Point(int_Pos_x, int_Pos_y)
             .cbx_t31_Bez.Font = font_Foretext
             .cbx_t31_Bez.MinimumSize() = New Size(int_gbx_w1, int_gbx_Height)
             .cbx_t31_Bez.Size() = New Size(int_gbx_w1, int_gbx_Height)
