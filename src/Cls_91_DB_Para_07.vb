@@ -129,10 +129,10 @@ Public Class Cls_91_DB_Para_07
 
         Dim int_Anz As Integer = GetNumberOfRecords(con, "t01_Person")
 
-        ' The arrays are sized at twice the person count. Index 0 stays unused, since entries
-        ' start at 1.
-        ReDim str_Name(int_Anz * 2)
-        ReDim int_Anz_Name(int_Anz * 2, 3)
+        ' The arrays are sized at four times the person count, one slot per name field. Index 0
+        ' stays unused, since entries start at 1.
+        ReDim str_Name(int_Anz * 4)
+        ReDim int_Anz_Name(int_Anz * 4, 3)
         ' int_Anz_Ort is the next free slot, so resetting it to 1 empties the table.
         int_Anz_Ort = 1
 
@@ -148,6 +148,7 @@ Public Class Cls_91_DB_Para_07
         Dim str_NamZus As String
         Dim str_RufNam As String
         Dim myReader As System.Data.OleDb.OleDbDataReader = mySelect.ExecuteReader
+        Try
         Do While myReader.Read()
             str_Nam = ""
             str_gebNam = ""
@@ -172,7 +173,9 @@ Public Class Cls_91_DB_Para_07
             If str_NamZus > "" Then Para_Namen_Tabelle(str_NamZus, 2)
             If str_RufNam > "" Then Para_Namen_Tabelle(str_RufNam, 3)
         Loop
-        myReader.Close()
+        Finally
+            myReader.Close()
+        End Try
         Para_Namen_Aufbau_Insert()
 
     End Sub
