@@ -119,6 +119,7 @@ Partial Public Class GalvaTor
         ' Selection in dgv_13 TZ2 (Kirche)
         '
         int_SelCol = e.ColumnIndex
+        dbl_Sel_ID = dgv_13_TZ2.CurrentRow.Cells(0).Value
         If int_SelCol < 6 Then
             '
             dbl_Sel_ID = dgv_13_TZ2.CurrentRow.Cells(0).Value
