@@ -37,7 +37,7 @@ Partial Public Class GalvaTor
             If Not (.Rows(e.RowIndex).IsNewRow) Then
                 Dim newColor As Color
                 ' Compare cell value against the current row
-                Select Case .Rows(e.RowIndex).Cells(7).Value
+                Select Case Convert.ToString(.Rows(e.RowIndex).Cells(7).Value)
                     Case "F"
                         newColor = Color.Red
                     Case "M"
@@ -105,8 +105,9 @@ Partial Public Class GalvaTor
 
     Private Sub Bt_12_QB2_Click(sender As Object, e As EventArgs) Handles bt_12_QB2.Click
         int_QuellenTyp = 8
-        lbl_12_ISUrk2.Text = p_str_Quelle(8)
         Quellen()
+        lbl_12_ISUrk2.Text = p_str_Quelle(8)
+        Refresh()
     End Sub
 
     Private Sub Bt_13_QE1_Click(sender As Object, e As EventArgs) Handles bt_13_QE1.Click
