@@ -115,7 +115,7 @@ Public Class GalvaTor_PersK
     End Sub
 
     Private Sub Tx_301_Vorname_TextChanged(sender As Object, e As EventArgs) Handles tx_301_Vorname.TextChanged
-        If Len(tx_301_Name.Text) = 100 Then
+        If Len(tx_301_Vorname.Text) = 100 Then
             tx_301_Geschl.Focus()
         End If
 
