@@ -82,6 +82,22 @@ Public Class Test_04_Person_Read
         Assert.That(Haupt.tx_10_Vorname.Text, [Is].EqualTo("Hans"))
     End Sub
 
+    ' The delete column of the church witnesses removes the clicked witness, whatever was chosen before.
+    <Test>
+    Public Sub TrauzeugeKirche_Loeschen_NimmtDenGeklickten()
+        Familie()
+        Person(8, "Zeuge", "Zacharias", "M")
+        Sql("insert into t05_Rolle values (3, 3, 9, 7)")
+        Sql("insert into t05_Rolle values (4, 3, 9, 8)")
+        dbl_ID = 3
+        Cls_02_DB_Person_Read.Person_Read_01()
+        ' the godparent Otto's delete column, answered No
+        Dialoge(Sub() Zeile_Klicken(Haupt.dgv_11_Paten, 0, 6), DialogResult.No)
+        Dim z As Integer = Haupt.dgv_13_TZ2.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(3).Value) = "Zacharias").Index
+        Dialoge(Sub() Zeile_Klicken(Haupt.dgv_13_TZ2, z, 6), DialogResult.Yes)
+        Assert.That(Wert("select group_concat(t05_FK_Rolle) from t05_Rolle where t05_FK_t01 = 3 and t05_Typ = 9"), [Is].EqualTo("7"))
+    End Sub
+
     <Test>
     Public Sub ZweiteEhe_WaehltIhreEhedaten()
         Familie()

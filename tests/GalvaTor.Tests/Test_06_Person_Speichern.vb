@@ -94,6 +94,17 @@ Public Class Test_06_Person_Speichern
         Assert.That(int_Merk_vgl, [Is].EqualTo(0))
     End Sub
 
+    ' An unknown day ("00") of a death date in a 30-day month is stored as the month's last day.
+    <Test>
+    Public Sub Sterbedatum_Ohne_Tag_Im_April()
+        Person_Mit_Allen_Reitern()
+        Haupt.tx_10_SDat_TT.Text = "00"
+        Haupt.tx_10_SDat_MM.Text = "04"
+        Haupt.tx_10_SDat_JJ.Text = "1920"
+        Ja(0)
+        Assert.That(Wert("select t01_SDat from t01_Person where t01_ID = 1"), [Is].EqualTo("30.04.1920"))
+    End Sub
+
     <Test>
     Public Sub Nein_Zeigt_Die_Gespeicherten_Werte()
         Person_Mit_Allen_Reitern()
@@ -131,6 +142,11 @@ Public Class Test_06_Person_Speichern
             .tx_13_Dat1_TT.Text = "24"
             .rtx_13_Bemerk.Text = "Aufgebot"
             Ja(3)
+            ' the kind of the second marriage date alone is a change
+            .cbx_13_EDat2_Art.SelectedIndex = 2
+            Cls_50_Daten_13.Change_Pruef_Tab13()
+            Assert.That(int_Merk_vgl, [Is].EqualTo(1))
+            .cbx_13_EDat2_Art.SelectedIndex = 0
             int_Adr_Akt = 1
             Cls_02_DB_Person_Read.Person_Adresse_Zeigen()
             .tx_14_Strasse.Text = "Domplatz 2"

@@ -60,6 +60,12 @@ Public Class Test_08_Suche
         Assert.That(Zeilen(), [Is].EquivalentTo({"5", "9"}))
         Suchen(jahr:="1850")
         Assert.That(Zeilen(), [Is].EquivalentTo({"1", "5"}))
+        ' months typed without a leading zero, in one year
+        Suche.tx_91_GDat_MM_von.Text = "3"
+        Suche.tx_91_GDat_MM_bis.Text = "12"
+        Suche.tx_91_GDat_JJ_bis.Text = "1850"
+        Suchen(jahr:="1850")
+        Assert.That(Zeilen(), [Is].EqualTo({"5"}))
         Waehle(5)
         Assert.That(Haupt.tx_10_Vorname.Text, [Is].EqualTo("Marcel"))
     End Sub

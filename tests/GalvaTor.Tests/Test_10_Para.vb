@@ -128,6 +128,17 @@ Public Class Test_10_Para
         Assert.That(Spalte(Fenster(4).dgv_Name, 1), [Is].EqualTo({"Muster", "Schmitz", "Wever"}))
     End Sub
 
+    ' One person whose name, birth name and call name differ: more names than twice the persons.
+    <Test>
+    Public Sub Namen_Neuaufbau_DreiNamenEinerPerson()
+        NeueDB("Namen")
+        Person(1, "Muster", "Karl", "M")
+        Sql("update t01_Person set t01_GebName = 'Weber', t01_Rufname = 'Kalle' where t01_ID = 1")
+        Dim f = Fenster(4)
+        f.bt_201_kpl.PerformClick()
+        Assert.That(Spalte(f.dgv_Name, 1), [Is].EquivalentTo({"Muster", "Weber", "Kalle"}))
+    End Sub
+
     <Test>
     Public Sub Vornamen_NeuaufbauNeuUndAendern()
         NeueDB("Vornamen")

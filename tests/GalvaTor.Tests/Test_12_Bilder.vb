@@ -56,6 +56,17 @@ Public Class Test_12_Bilder
         Assert.That(Haupt.dgv_Pictures.Rows.Count, [Is].EqualTo(2))
     End Sub
 
+    ' A folder with more files than the 25 slots that no database entry gives.
+    <Test>
+    Public Sub Bilder_DreissigNeueDateien()
+        Dim str_Pers As String = Bilder()
+        For i As Integer = 1 To 30
+            File.Copy(Path.Combine(str_Pers, "a.png"), Path.Combine(str_Pers, "c" & i & ".png"))
+        Next
+        Cls_03_DB_Bilder.Tab_Bilder()
+        Assert.That(Haupt.dgv_Pictures.Rows.Count, [Is].EqualTo(32))
+    End Sub
+
     <Test>
     Public Sub Zeile_ZeigtDasBild_DrehenDrehtEs()
         Bilder()
