@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6: a person's tabs edited and saved with history. The prompt "Änderungen speichern ?"
+''' A person's tabs edited and saved with history. The prompt "Änderungen speichern ?"
 ''' (Wechselabfrage) can't open here, so Ja/Nein run what Tab_Reiter_Change_1x runs below it.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
@@ -214,7 +214,7 @@ Public Class Test_06_Person_Speichern
         Nein()
     End Sub
 
-    ' Issue 26: tab int_Tab chosen as the user does; a question is answered with the button str_Knopf.
+    ' Tab int_Tab chosen as the user does; a question is answered with the button str_Knopf.
     Private Function Reiter(int_Tab As Integer, Optional str_Knopf As String = "") As Integer
         Dim int_Fragen As Integer = 0
         Dim t As New Timer With {.Interval = 300}

@@ -1,4 +1,4 @@
-''' <summary>Issue 9: the place index (GalvaTor_Orte): rebuild, list by place and event, open a person.</summary>
+''' <summary>The place index (GalvaTor_Orte): rebuild, list by place and event, open a person.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class Test_09_Orte
 

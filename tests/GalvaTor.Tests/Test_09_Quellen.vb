@@ -1,4 +1,4 @@
-''' <summary>Issue 9: sources (GalvaTor_Quelle): catalogue, source of an event, persons by source, rebuild.</summary>
+''' <summary>Sources (GalvaTor_Quelle): catalogue, source of an event, persons by source, rebuild.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class Test_09_Quellen
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 10, the parameters window: on each tab add an entry and change one (or rebuild), then the
+''' The parameters window: on each tab add an entry and change one (or rebuild), then the
 ''' lists after a restart. Driven through the window's buttons and grid clicks.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 11: the to-do list, the history window and the comments behind the info buttons.
+''' The to-do list, the history window and the comments behind the info buttons.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class Test_11_Aufgaben_Historie_Kommentar

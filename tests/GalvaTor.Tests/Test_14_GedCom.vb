@@ -1,4 +1,4 @@
-''' <summary>Issue 14: GEDCOM import (Datei > Import > GedCom) and export (Datei > Export > GedCom).</summary>
+''' <summary>GEDCOM import (Datei > Import > GedCom) and export (Datei > Export > GedCom).</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class Test_14_GedCom
 
