@@ -597,7 +597,7 @@ Public Class Cls_04_Util
         GalvaTor_Komm.Show()
     End Sub
     '---------------------------------------------------------------------------
-    Public Shared Sub Maskenwechel_Orte()
+    Public Shared Sub Maskenwechsel_Orte()
         GalvaTor_Orte.Show()
     End Sub
     '---------------------------------------------------------------------------

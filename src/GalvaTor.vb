@@ -135,7 +135,7 @@ Partial Public Class GalvaTor
         Call Maskenwechsel_His()
     End Sub
     Private Sub Bt_00_Orte_Click(sender As Object, e As EventArgs) Handles bt_00_Orte.Click
-        Call Maskenwechel_Orte()
+        Call Maskenwechsel_Orte()
     End Sub
     Private Sub Bt_00_Quelle_Click(sender As Object, e As EventArgs) Handles bt_00_Quelle.Click
         int_QVersion = 0
