@@ -122,7 +122,6 @@ Partial Public Class GalvaTor
         dbl_Sel_ID = dgv_13_TZ2.CurrentRow.Cells(0).Value
         If int_SelCol < 6 Then
             '
-            dbl_Sel_ID = dgv_13_TZ2.CurrentRow.Cells(0).Value
             dbl_ID = dbl_Sel_ID
             Person_Read_01()
             '
