@@ -1,4 +1,0 @@
-Partial Class GalvaTor
-    Inherits System.Windows.Forms.Form
-
-End Class
