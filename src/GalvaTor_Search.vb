@@ -445,7 +445,7 @@ Public Class GalvaTor_Search
         End If
     End Sub
 
-    Private Sub Ttx_91_SDat_TT_von_TextChanged(sender As Object, e As EventArgs) Handles tx_91_SDat_TT_von.TextChanged
+    Private Sub Tx_91_SDat_TT_von_TextChanged(sender As Object, e As EventArgs) Handles tx_91_SDat_TT_von.TextChanged
         If Len(tx_91_SDat_TT_von.Text) = 2 Then
             tx_91_SDat_MM_von.Focus()
         End If

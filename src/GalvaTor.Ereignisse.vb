@@ -484,7 +484,7 @@ Partial Public Class GalvaTor
         End If
     End Sub
     '
-    Private Sub Ttx_11_FDat_MM_TextChanged(sender As Object, e As EventArgs) Handles tx_11_FDat_MM.TextChanged
+    Private Sub Tx_11_FDat_MM_TextChanged(sender As Object, e As EventArgs) Handles tx_11_FDat_MM.TextChanged
         ' Bei Eingabe 2 Stellen, goto JJ     
         If Len(tx_11_FDat_MM.Text) = 2 Then
             tx_11_FDat_JJ.Focus()
