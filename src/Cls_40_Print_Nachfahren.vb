@@ -172,7 +172,7 @@ LoM10:
             End If
             sqlQ.Close()
         Catch ex As Exception
-            If sqlQ IsNot Nothing AndAlso Not sqlQ.IsClosed Then sqlQ.Close()
+            If sqlQ IsNot Nothing Then sqlQ.Close()
             MsgBox(ex.Message)
         End Try
 

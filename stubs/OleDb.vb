@@ -135,12 +135,6 @@ Namespace Global.System.Data.OleDb
             reader.Close()
         End Sub
 
-        Public ReadOnly Property IsClosed As Boolean
-            Get
-                Return reader.IsClosed
-            End Get
-        End Property
-
         Default Public ReadOnly Property Item(ordinal As Integer) As Object
             Get
                 Return reader.GetValue(ordinal)
