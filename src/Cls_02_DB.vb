@@ -627,7 +627,8 @@ Class Cls_02_DB
 
     Public Shared Sub Tab_Felder()
         ' Every row with a00_int1 equal to int_Sprache is read, so the first index is always
-        ' int_Sprache; it must be 0 to 8 and a00_int2 0 to 20. Tab_Para must run first to set
+        ' int_Sprache; it must be 0 to 8. Rows of other kinds (age limits, window position) can
+        ' match as well; only an a00_int2 of 0 to 20 is kept. Tab_Para must run first to set
         ' int_Sprache.
         int_AnzOrte = GetNumberOfRecordsTyp(con, "a00_Para", " where a00_SubTyp = 2 and a00_int1 = " + int_Sprache.ToString)
         ReDim str_FeldBez(8, 20)
@@ -665,7 +666,7 @@ Class Cls_02_DB
 
             Akt_A1 = int_P1
             Akt_A2 = int_P2
-            str_FeldBez(Akt_A1, Akt_A2) = str_t1
+            If Akt_A2 >= 0 And Akt_A2 <= 20 Then str_FeldBez(Akt_A1, Akt_A2) = str_t1
 
         Loop
         myReader13.Close()

@@ -44,7 +44,7 @@ Public Class Cls_91_DB_Para
 
         With GalvaTor_Para
             ' This needs a selected row, because CurrentRow is Nothing when the grid is empty.
-            .tx_201_Z1.Text = CStr(.dgv_Datum.CurrentRow.Cells(1).Value)
+            .tx_201_Z1.Text = CStr(.dgv_Datum.CurrentRow.Cells(2).Value)
             Cls_00_Def.int_SubTyp = CInt(.dgv_Datum.CurrentRow.Cells(0).Value)
         End With
 
@@ -76,7 +76,7 @@ Public Class Cls_91_DB_Para
     Public Shared Sub Para_Konf_Update()
 
         With GalvaTor_Para
-            Cls_00_Def.int_SubTyp = CInt(.dgv_Datum.CurrentRow.Cells(0).Value)
+            Cls_00_Def.int_SubTyp = CInt(.dgv_Konf.CurrentRow.Cells(0).Value)
             Cls_00_Def.str_t1 = CStr(.dgv_Konf.CurrentRow.Cells(2).Value)
             Cls_00_Def.str_t2 = CStr(.dgv_Konf.CurrentRow.Cells(3).Value)
             ' Both texts are set before the two calls, and each call gets its field number through

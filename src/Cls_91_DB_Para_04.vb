@@ -78,7 +78,7 @@ Public Class Cls_91_DB_Para_04
 			.tx_201_Z3.Text = .dgv_Ort.CurrentRow.Cells(3).Value
 		End With
 		For i1 = 0 To int_AnzOrte
-			If GalvaTor_Para.tx_201_Z1.Text = str_Para_Ort1_Bez(i1) Then
+			If i1 = Val(GalvaTor_Para.lbl_201_Lfdnr1.Text) Then   ' the row's own number, as places can share a name
 				dbl_x = int_Para_Ort_Nr(i1)
 				Exit For
 			End If

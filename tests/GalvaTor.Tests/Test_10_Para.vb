@@ -78,6 +78,7 @@ Public Class Test_10_Para
         ' each pair in its own category (a new database: mother 15-55, marriage 18-85, witness 20-85)
         Assert.That(f.tx_202_Mutter_Max.Text & " " & f.tx_202_Ehe_Min.Text & " " & f.tx_202_Zeuge_Min.Text, [Is].EqualTo("55 18 20"))
         f.tx_202_Vater_Min.Text = "10"
+        f.tx_202_Pate_Min.Text = "1"      ' the number of the language, as the labels are read
         f.bt_201_OK.PerformClick()
         ' the search links the father, 12 years older than the child: too young at 15, right at 10
         For Each neu As Boolean In {False, True}
@@ -88,7 +89,7 @@ Public Class Test_10_Para
             Plausi_Vater()
             Assert.That(int_Merk_Plausi_Search, [Is].EqualTo(0))
         Next
-        Assert.That(Fenster(2).tx_202_Vater_Min.Text, [Is].EqualTo("10"))
+        Assert.That(Fenster(2).tx_202_Vater_Min.Text & " " & Fenster(2).tx_202_Pate_Min.Text, [Is].EqualTo("10 1"))
     End Sub
 
     <Test>
@@ -186,6 +187,8 @@ Public Class Test_10_Para
         Person(1, "Muster", "Karl", "M", gort:="Köln")
         Person(2, "Muster", "Anna", "F", gort:="Bonn")
         Person(3, "Weber", "Eva", "F", gort:="Köln")
+        Person(4, "Weber", "Udo", "M", gort:="Neustadt")
+        Person(5, "Weber", "Ute", "F", gort:="Neustadt")
         Dim f = Fenster(7)
         f.bt_201_kpl.PerformClick()
         Assert.That(f.dgv_Ort.Rows(0).Cells(1).Value & f.dgv_Ort.Rows(0).Cells(4).Value, [Is].EqualTo("Köln2"))
@@ -196,10 +199,17 @@ Public Class Test_10_Para
         Assert.That(f.tx_201_Z2.Visible And f.bt_201_OK.Visible)
         f.tx_201_Z2.Text = "Beuel"
         f.bt_201_OK.PerformClick()
+        ' the second of two places with the same name
+        f.bt_201_Neu.PerformClick()
+        f.tx_201_Z1.Text = "Neustadt"
+        f.bt_201_OK.PerformClick()
+        Zeile_Klicken(f.dgv_Ort, 4)
+        f.tx_201_Z2.Text = "Holstein"
+        f.bt_201_OK.PerformClick()
         Neustart()
         Dim g = Fenster(7).dgv_Ort
-        Assert.That(Spalte(g, 1), [Is].EqualTo({"Köln", "Bonn", "Aachen"}))
-        Assert.That(Spalte(g, 2)(1), [Is].EqualTo("Beuel"))
+        Assert.That(Spalte(g, 1), [Is].EqualTo({"Köln", "Bonn", "Neustadt", "Aachen", "Neustadt"}))
+        Assert.That(Spalte(g, 2), [Is].EqualTo({"", "Beuel", "", "", "Holstein"}))
         Assert.That(scA_Orte, Has.Member("Aachen"))
     End Sub
 
