@@ -45,7 +45,6 @@ Public Class Cls_03_DB_Person_Neu
         Mask14_Clear()
         Mask15_Clear()
         If int_Sel_Tab > 0 Then p_int_ID = int_PicZaehl  ' 1.00.00 
-        int_Sel_Tab = 0                    ' Person-Neu ist in Tab10 
         int_Sel_TabX = 6                   ' Tabs starten mit Tab10 
         int_Sel_TabY = 0                   ' no paging: the cleared mask is not checked for changes
         GalvaTor.tb1.SelectTab(int_Sel_Tab)
@@ -95,10 +94,11 @@ Public Class Cls_03_DB_Person_Neu
             dbl_Pers_ID = dbl_Max_ID            ' für Funktion verwendet   0.92.11
             p_int_ID = dbl_Max_ID
         End If
-        ' For a further entry the person's own t01 data is reread, because the mask was cleared
-        ' above.
+        ' For a further entry the person's own t01 data is reread and shown on Basis again,
+        ' because the mask was cleared above (an empty Basis would be taken as a change).
         If int_Sel_Tab > 0 Then
             Person_Read_t01_Basis()                  ' 1.00.01  eigene Person aus t01_Person 
+            Mask_Out_10()
         End If
 
         Mask_Out_Header()                       ' Personen ID lesen
@@ -461,6 +461,7 @@ Public Class Cls_03_DB_Person_Neu
         ' int_BerufN must be set before the insert: either the ID of an existing occupation name
         ' or that of a newly created one.
         Find_Beruf()                               ' überprüfe int_Beruf => int_BerufN 
+        If int_BerufN < 0 Then Exit Sub            ' new occupation name cancelled: nothing stored
         mySelect.Connection = con                                                          ' DB-Connector = con
         str_Where = " where t07_FK_t01 = " + p_int_ID.ToString
         ' The record count is the starting value, and a higher t07_Lfd raises it. The result is
@@ -520,8 +521,8 @@ Public Class Cls_03_DB_Person_Neu
                 End If
             End With
         Next lauf
-        ' When no name matches, Beruf_Insert runs in both branches. The question is only shown
-        ' outside import.
+        ' When no name matches, Beruf_Insert runs on import, and outside import after OK to the
+        ' question; Cancel leaves int_BerufN at -1.
         If int_Merk_Import = 0 Then
             Dim myResponse10 As DialogResult
             If int_BerufN < 0 Then
@@ -531,7 +532,7 @@ Public Class Cls_03_DB_Person_Neu
                                          MessageBoxIcon.Question,
                                          MessageBoxDefaultButton.Button1))
             End If
-            Beruf_Insert()                            ' insert in Tab a06_Beruf 
+            If myResponse10 = DialogResult.OK Then Beruf_Insert()     ' insert in Tab a06_Beruf 
         Else
             Beruf_Insert()                            ' insert in Tab a06_Beruf 
         End If

@@ -22,7 +22,6 @@ Public Class Test_07_Person_Neu
         int_Adr_Akt = 0 : Cls_02_DB_Person_Read.Person_Adresse_Zeigen()     ' as picking them in the grids
         int_Adr_Akt = 1 : Cls_02_DB_Person_Read.Person_Beruf_Zeigen()
         With Haupt
-            .tb1.SelectTab(5)       ' Neu pressed on another tab than Basis asks nothing
             .bt_00_Neu.PerformClick()
             Assert.That(p_int_ID, [Is].EqualTo(3))
             ' the previous person's addresses and occupations are gone from the mask
@@ -75,6 +74,34 @@ Public Class Test_07_Person_Neu
         dbl_ID = 2
         Cls_02_DB_Person_Read.Person_Read_01()
         Assert.That(Haupt.dgv_Ehen.Rows(0).Cells(0).Value, [Is].EqualTo("3"))
+    End Sub
+
+    ' Neu on a tab above Basis adds one more entry to the person shown: a second occupation. An
+    ' unknown occupation whose creation is cancelled stores nothing.
+    <Test>
+    Public Sub Neu_AufDemBerufsreiter_ZweiterBerufDerPerson()
+        NeueDB("NeuBeruf")
+        Vorgaben()
+        dbl_ID = 1
+        Cls_02_DB_Person_Read.Person_Read_01()
+        With Haupt
+            .tb1.SelectTab(5)
+            .bt_00_Neu.PerformClick()
+            Assert.That(p_int_ID, [Is].EqualTo(1))
+            ' Basis keeps the person: going there and on asks nothing
+            Assert.That(Dialoge(Sub()
+                                    .tb1.SelectTab(0)
+                                    .tb1.SelectTab(5)
+                                End Sub), [Is].Empty)
+            .tx_15_Beruf.Text = "Bäcker" : .tx_15_Dat1_JJ.Text = "1910"
+            .bt_xx_OK.PerformClick()
+            .bt_00_Neu.PerformClick()
+            .tx_15_Beruf.Text = "Küfer"
+            Assert.That(Dialoge(AddressOf .bt_xx_OK.PerformClick, DialogResult.Cancel).Count, [Is].EqualTo(1))
+            .tb1.SelectTab(0)
+        End With
+        Assert.That(Wert("select group_concat(t07_Beruf_t77 || '/' || ifnull(t07_Dat_von, ''), '|') from t07_Beruf where t07_FK_t01 = 1"), [Is].EqualTo("1/|1/..1910"))
+        Assert.That(Wert("select count(*) from t01_Person") & " " & Wert("select count(*) from a06_Beruf"), [Is].EqualTo("2 1"))
     End Sub
 
     ' A new person with an apostrophe, stored by leaving tab 0 with Ja (one question) and by OK;
