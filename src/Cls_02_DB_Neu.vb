@@ -115,7 +115,7 @@ Friend Class Cls_02_DB_Neu
     Dim fs4 As New FileStream(str_ini, FileMode.Open)
     Dim sr4 As New StreamReader(fs4)
 
-    ' Lines are stored from index 1, so at most 100 lines fit; index 0 stays unused.
+    ' Lines are stored from index 1 and the array grows with them; index 0 stays unused.
     ReDim str_IN1(100)
 
     Try
@@ -143,6 +143,7 @@ Friend Class Cls_02_DB_Neu
           End If
         End If
 
+        ReDim Preserve str_IN1(zaehler1)
         str_IN1(zaehler1) = Mid(Line, 1, Len(Line))
         zaehler1 = zaehler1 + 1
       Loop

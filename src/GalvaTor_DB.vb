@@ -116,6 +116,7 @@ Public Class GalvaTor_DB
                     buffer = buffer_kz + "=" + str_DBName
                 End If
 
+                ReDim Preserve str_IN1(i)
                 str_IN1(i) = Mid(buffer, 1, Len(buffer))
                 i = i + 1
 

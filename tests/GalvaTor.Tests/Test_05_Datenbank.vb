@@ -25,10 +25,13 @@ Public Class Test_05_Datenbank
         Auswahl.Show()
         Assert.That(Dialoge(AddressOf Auswahl.bt_DBC_OK.PerformClick), [Is].Empty)
         Assert.That(Haupt.Stat1_DB.Text, [Is].EqualTo("Zweite"))
+        ' an ini of more than 100 lines keeps every line
+        File.AppendAllLines("GalvaTor.ini", Enumerable.Range(1, 100).Select(Function(n) "; " & n))
         Auswahl.Show()
         Auswahl.lbx_DBC.SelectedItem = "Erste"
         Assert.That(Dialoge(AddressOf Auswahl.bt_DBC_OK.PerformClick), [Is].Empty)
         Assert.That(File.ReadAllText("GalvaTor.ini"), [Does].Contain("[NM02]=Erste"))
+        Assert.That(File.ReadAllLines("GalvaTor.ini").Last(), [Is].EqualTo("; 100"))
         Assert.That(Haupt.Stat1_DB.Text, [Is].EqualTo("Erste"))
         Assert.That(Haupt.tx_10_Name.Text, [Is].EqualTo("Erstmann"))
         Assert.That(str_Para_DA.Length, [Is].GreaterThan(2))
