@@ -168,7 +168,7 @@ Public Class GalvaTor_Sort
         str_Sort_Folge = "Sortierfolge: "
         ' Example: Name=1, Vorname=2 gives int_Sort_ID(1)=2, int_Sort_ID(2)=5, a count of 3 and
         ' the text " order by " + field 2 + ", " + field 5.
-        For int_Zaehl As Integer = 1 To int_Count_Sortiert
+        For int_Zaehl As Integer = 1 To 9
             If int_Sort_ID(int_Zaehl) > 0 Then
                 If int_Count_Feld > 0 Then
                     str_Order = str_Order + ", "

@@ -168,6 +168,13 @@ Public Class Test_08_Suche
         s.Tx_Sort_Vorname.Text = "1"
         Assert.That(Dialoge(Sub() Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         Assert.That(Zeilen(), [Is].EqualTo({"3", "1", "5", "9", "6"}))
+        ' ranks with a gap: name, then first name
+        s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
+        s.Show()
+        s.Tx_Sort_Name.Text = "1"
+        s.Tx_Sort_Vorname.Text = "5"
+        Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)
+        Assert.That(Zeilen(), [Is].EqualTo({"3", "1", "6", "9", "5"}))
         ' OK without any rank keeps the list
         s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
         s.Show()
