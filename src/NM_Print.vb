@@ -91,10 +91,10 @@ Public Class NM_Print
         PrintPrev1.WindowState = FormWindowState.Maximized
         PrintPrev1.Document = PrintDoc
         response = PrintPrev1.ShowDialog
-        If response = True Then
+        If response = MsgBoxResult.Ok Then
             PrintDoc.Print()
         End If
-        If response = False Then
+        If response <> MsgBoxResult.Ok Then
             Me.Close()
             My.Forms.GalvaTor.Visible = True
         End If

@@ -88,6 +88,11 @@ Public Class Test_13_Listen
         Assert.That(Drucken(), [Is].EqualTo(2))
         Assert.That(Gen_Merk_Zeile, [Is].EqualTo(41))
         Assert.That(Drucken(), [Is].EqualTo(2))
+        ' closing the preview closes the dialog too
+        Dim d As NM_Print = Druck
+        d.Show()
+        Dialoge(Sub() Handler(d, "Bt_P_Vorschau_Click", Nothing, EventArgs.Empty))
+        Assert.That(d.IsDisposed, [Is].True)
     End Sub
 
     <Test>
