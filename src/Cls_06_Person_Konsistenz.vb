@@ -77,9 +77,10 @@ Friend Class Cls_06_Person_Konsistenz
         Dim myReader_98_01 As OleDbDataReader
         ' Personendaten'
         Dim IDZ As Integer = 0
-        ' Each pass overwrites dbl_ID, so only the value in slot int_GM1 is left for the query
-        ' below. Person_Read_98_t02 and Person_Read_98_t03 read this dbl_ID as well.
-        For IDZ = 0 To int_GM1
+        ' Each pass overwrites dbl_ID, so only the value in slot int_GM1 - 1, the last one
+        ' filled, is left for the query below. Person_Read_98_t02 and Person_Read_98_t03 read
+        ' this dbl_ID as well.
+        For IDZ = 0 To int_GM1 - 1
             dbl_ID = Val(GM_str_NR(IDZ))
         Next IDZ
         ' The ID is appended as text. A value of 42 gives " where t01_ID = 42".
