@@ -166,8 +166,8 @@ Public Class GalvaTor_Sort
 
         str_Order = " order by "
         str_Sort_Folge = "Sortierfolge: "
-        ' Example: Name=1, Vorname=2 gives int_Sort_ID(1)=2, int_Sort_ID(2)=5, a count of 3 and
-        ' the text " order by " + field 2 + ", " + field 5.
+        ' Example: Name=1, Vorname=5 gives int_Sort_ID(1)=2, int_Sort_ID(5)=5 and the text
+        ' " order by " + field 2 + ", " + field 5; the empty ranks between are skipped.
         For int_Zaehl As Integer = 1 To 9
             If int_Sort_ID(int_Zaehl) > 0 Then
                 If int_Count_Feld > 0 Then
