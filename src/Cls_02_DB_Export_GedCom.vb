@@ -513,7 +513,8 @@ Friend Class Cls_02_DB_Export_GedCom
 
         ' Splits long data into chunks. For a 250-character value, the first 100 go on the tag
         ' line, characters 101–200 on one CONC line, and 201–250 on a second CONC line. Everything
-        ' past character 200 goes into a single CONC line, however long it is.
+        ' past character 200 goes into a single CONC line, however long it is. CONC lines are one
+        ' level below the tag line: "3 CONC" under "2 NOTE".
         If len1 > 200 Then
             Ged_Dat3 = Mid(str_Ged_Daten, 201, len1 - 200)
             str_Ged_Daten = Mid(str_Ged_Daten, 1, 200)
@@ -536,7 +537,7 @@ Friend Class Cls_02_DB_Export_GedCom
         End Using
 
         If Ged_Dat2 <> "" Then
-            str_Ged_Satz = "2 CONC " + Ged_Dat2
+            str_Ged_Satz = (Val(str_Ged_TAG) + 1).ToString + " CONC " + Ged_Dat2
 
             Using logfile As System.IO.TextWriter = IO.File.AppendText(str_LogFile)
                 logfile.WriteLine(str_Ged_Satz)
@@ -545,7 +546,7 @@ Friend Class Cls_02_DB_Export_GedCom
         End If
 
         If Ged_Dat3 <> "" Then
-            str_Ged_Satz = "2 CONC " + Ged_Dat3
+            str_Ged_Satz = (Val(str_Ged_TAG) + 1).ToString + " CONC " + Ged_Dat3
 
             Using logfile As System.IO.TextWriter = IO.File.AppendText(str_LogFile)
                 logfile.WriteLine(str_Ged_Satz)
@@ -563,12 +564,13 @@ Friend Class Cls_02_DB_Export_GedCom
         Dim str_Mon As String = ""
         If Val(Ged_MM) >= 1 And Val(Ged_MM) <= 12 Then str_Mon = Mid("JANFEBMARAPRMAYJUNJULAUGSEPOCTNOVDEC", Val(Ged_MM) * 3 - 2, 3)
         ' The day is compared as text, so it has to be two digits: "07" passes, "7" does not. The
-        ' result looks like "07 MAR 1850"; without a day "MAR 1850", without a month "1850".
-        If (Ged_TT > "00" And Ged_TT < "32") Or Ged_TT = "" Then
+        ' result looks like "07 MAR 1850"; without a day (empty or "00") "MAR 1850", without a
+        ' month "1850".
+        If (Ged_TT >= "00" And Ged_TT < "32") Or Ged_TT = "" Then
             str_Ged_TAG = "2 DATE"
             str_Ged_Daten = Ged_JJ
             If str_Mon <> "" Then str_Ged_Daten = str_Mon + " " + Ged_JJ
-            If str_Mon <> "" And Ged_TT <> "" Then str_Ged_Daten = Ged_TT + " " + str_Mon + " " + Ged_JJ
+            If str_Mon <> "" And Ged_TT > "00" Then str_Ged_Daten = Ged_TT + " " + str_Mon + " " + Ged_JJ
             Call Ged_Write()
             GoTo Ex_Dat
         End If

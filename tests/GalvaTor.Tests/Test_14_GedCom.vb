@@ -108,7 +108,9 @@ Public Class Test_14_GedCom
         Person(2, "Schulze", "Anna", "F", 0, 0, "", "", "1852")
         Person(3, "Meier", "Heinrich", "M", 1, 2, "02", "02", "1876", "Ahlen")
         Sql("update t01_Person set t01_SDat_JJ = '1920', t01_SOrt = 'Beckum' where t01_ID = 1")
-        Sql("insert into t03_Beerd (t03_ID, t03_BDat_TT, t03_BDat_MM, t03_BDat_JJ, t03_BOrt) values (1, '05', '01', '1921', 'Beckum')")
+        ' a cause of 120 characters: its last 20 on a continuation one level below CAUS
+        Dim str_U As String = String.Concat(Enumerable.Repeat("Lungenentzündung nach langer Krankheit. ", 3))
+        Sql("insert into t03_Beerd (t03_ID, t03_BDat_TT, t03_BDat_MM, t03_BDat_JJ, t03_BOrt, t03_Tod_Ursache) values (1, '05', '01', '1921', 'Beckum', ?)", str_U)
         Sql("insert into t041_EheDaten (t041_ID, t041_Dat1_TT, t041_Dat1_MM, t041_Dat1_JJ, t041_Ort1) values (7, '03', '05', '1875', 'Ahlen')")
         Sql("insert into t04_Ehe values (1, 1, 2, 7), (2, 2, 1, 7)")
         dbl_ID = 1
@@ -125,6 +127,7 @@ Public Class Test_14_GedCom
         Assert.That(Satz(z, "0 @S1@ SUBM"), [Is].EqualTo({"1 NAME Export"}))
         Assert.That(z.Where(Function(x) x.StartsWith("0 @")).ToArray(), [Is].EqualTo({"0 @S1@ SUBM", "0 @I1@ INDI", "0 @I2@ INDI", "0 @I3@ INDI", "0 @F7@ FAM"}))
         Assert.That(Satz(z, "0 @I1@ INDI"), [Is].SupersetOf({"1 NAME Johann /Meier/", "2 DATE 12 MAR 1850", "2 DATE 1920", "1 BURI", "2 DATE 05 JAN 1921", "1 FAMS @F7@"}))
+        Assert.That(Satz(z, "0 @I1@ INDI"), [Is].SupersetOf({"2 CAUS " & Left(str_U, 100), "3 CONC " & Mid(str_U, 101).TrimEnd()}))
         Assert.That(Satz(z, "0 @I2@ INDI"), [Is].SupersetOf({"1 NAME Anna /Schulze/", "2 DATE 1852", "1 FAMS @F7@"}))
         Assert.That(Satz(z, "0 @I3@ INDI"), [Has].Member("1 FAMC @F7@").And.No.Member("1 FAMS @F7@"))
         Assert.That(Satz(z, "0 @F7@ FAM"), [Is].EqualTo({"1 HUSB @I1@", "1 WIFE @I2@", "1 CHIL @I3@", "1 MARR", "2 DATE 03 MAY 1875", "2 PLAC Ahlen,59227,Kreis Warendorf,NORDRHEIN-WESTFALEN,DEUTSCHLAND,", "3 MAP", "4 LATI N51.763380", "4 LONG E7.888700"}))
@@ -216,10 +219,10 @@ Public Class Test_14_GedCom
         str_LogFile = Path.Combine(str_Dir, "Datum.txt")
         File.WriteAllText(str_LogFile, "")
         str_Ged_Fil = " "
-        For Each d As String() In {({"12", "03", "1850"}), ({"", "", "1852"}), ({"", "03", "1850"}), ({"<>", "", "1850"}), ({"<", "", "1850"}), ({">", "", "1850"})}
+        For Each d As String() In {({"12", "03", "1850"}), ({"", "", "1852"}), ({"", "03", "1850"}), ({"<>", "", "1850"}), ({"<", "", "1850"}), ({">", "", "1850"}), ({"00", "04", "1920"})}
             Cls_02_DB_Export_GedCom.Gedcom_Datum(d(0), d(1), d(2))
         Next
-        Assert.That(File.ReadAllLines(str_LogFile), [Is].EqualTo({"2 DATE 12 MAR 1850", "2 DATE 1852", "2 DATE MAR 1850", "2 DATE ABT 1850", "2 DATE BEF 1850", "2 DATE AFT 1850"}))
+        Assert.That(File.ReadAllLines(str_LogFile), [Is].EqualTo({"2 DATE 12 MAR 1850", "2 DATE 1852", "2 DATE MAR 1850", "2 DATE ABT 1850", "2 DATE BEF 1850", "2 DATE AFT 1850", "2 DATE APR 1920"}))
     End Sub
 
 End Class
