@@ -1068,6 +1068,8 @@ Class Cls_02_DB_Import_GM
             If GM5_Text > "" Then
 
                 dbl_Partner2 = Val(str_Partner2)
+                ' No marriage found: the witness text goes to no marriage row.
+                dbl_Partner1 = 0
 
                 ' The marriage is looked up in the target table t04_Ehe by both partner numbers.
                 ' That table is filled by GM_famehe, which is why Trans_Personen calls

@@ -155,10 +155,12 @@ Public Class Test_15_Import_GM
     End Sub
 
     ' The witness that 2 names for her marriage with 1 goes to that marriage, not to the one
-    ' imported last (3 and 4), and the task to 2.
+    ' imported last (3 and 4), and the task to 2; a witness of 4 for a marriage that isn't there
+    ' goes to no marriage.
     <Test>
     Public Sub Trauzeuge_AnDerRichtigenEhe()
         Quelle()
+        GM("famdat", "NUMMER, ART, PARTNER, INHALT", "4", "4", "9", "Otto Zeuge")
         Import()
         Assert.That(Wert("select t041_Bemerkung from t041_EheDaten d join t04_Ehe e on e.t04_FK_ID = d.t041_ID where e.t04_Partner1 = 1"), [Is].EqualTo("Fritz Zeuge"))
         Assert.That(Wert("select t041_Bemerkung from t041_EheDaten d join t04_Ehe e on e.t04_FK_ID = d.t041_ID where e.t04_Partner1 = 3"), [Is].EqualTo("zweite Ehe"))
