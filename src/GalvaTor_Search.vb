@@ -325,13 +325,13 @@ Public Class GalvaTor_Search
         Do
             For Spalte As Integer = 0 To int_SPZ - 1
 
-                ZellInhalt = CStr(dgv_91_Tab.Rows(DruckZeile + DGVZeilenIndex).Cells(Spalte).Value)
+                ZellInhalt = Convert.ToString(dgv_91_Tab.Rows(DruckZeile + DGVZeilenIndex).Cells(Spalte).Value)
 
                 ZellBoxZ = New Rectangle(PosX, PosY, SpaltenBreiten(Spalte), TextHöhe)  ' Geometrie DEFINIEREN
                 Dim Format = dgv_91_Tab.Columns(Spalte).DefaultCellStyle.Format.ToString
                 ' Cells of a column with a DefaultCellStyle.Format are parsed with CDbl, so such a
-                ' column must hold numeric text.
-                If Format <> String.Empty Then ZellInhalt = CDbl(ZellInhalt).ToString(dgv_91_Tab.Columns(Spalte).DefaultCellStyle.Format.ToString())
+                ' column must hold numeric text; an empty cell stays empty.
+                If Format <> String.Empty And ZellInhalt <> "" Then ZellInhalt = CDbl(ZellInhalt).ToString(dgv_91_Tab.Columns(Spalte).DefaultCellStyle.Format.ToString())
 
                 e.Graphics.FillRectangle(New SolidBrush(RowColor), ZellBoxZ)               ' Füllt den Hintergrund der Zelle für den Zeileninhalt aus ( Auch bei weißem Hintergrund
                 If DruckeGitternetzlinien = True Then

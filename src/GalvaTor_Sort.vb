@@ -14,8 +14,8 @@ Public Class GalvaTor_Sort
 
     Private Sub Tx_Sort_ID_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_ID.TextChanged
         ' This compares text, not numbers: empty text sorts below "0" and is ignored, so clearing
-        ' a box does not change int_Sort_Wert.
-        If Tx_Sort_ID.Text < "0" Or Tx_Sort_ID.Text > "9" Then
+        ' a box does not change int_Sort_Wert. "12" passes the text test; Val keeps it out.
+        If Tx_Sort_ID.Text < "0" Or Tx_Sort_ID.Text > "9" Or Val(Tx_Sort_ID.Text) > 9 Then
             Exit Sub
         End If
         ' Slots 1 to 9 follow the box order ID, Name, NameZusatz, Geburtsname, Vorname,
@@ -25,56 +25,56 @@ Public Class GalvaTor_Sort
     End Sub
 
     Private Sub Tx_Sort_Name_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_Name.TextChanged
-        If Tx_Sort_Name.Text < "0" Or Tx_Sort_Name.Text > "9" Then
+        If Tx_Sort_Name.Text < "0" Or Tx_Sort_Name.Text > "9" Or Val(Tx_Sort_Name.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(2) = Val(Tx_Sort_Name.Text)
     End Sub
 
     Private Sub Tx_Sort_NameZ_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_NameZ.TextChanged
-        If Tx_Sort_NameZ.Text < "0" Or Tx_Sort_NameZ.Text > "9" Then
+        If Tx_Sort_NameZ.Text < "0" Or Tx_Sort_NameZ.Text > "9" Or Val(Tx_Sort_NameZ.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(3) = Val(Tx_Sort_NameZ.Text)
     End Sub
 
     Private Sub Tx_Sort_GebName_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_GebName.TextChanged
-        If Tx_Sort_GebName.Text < "0" Or Tx_Sort_GebName.Text > "9" Then
+        If Tx_Sort_GebName.Text < "0" Or Tx_Sort_GebName.Text > "9" Or Val(Tx_Sort_GebName.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(4) = Val(Tx_Sort_GebName.Text)
     End Sub
 
     Private Sub Tx_Sort_Vorname_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_Vorname.TextChanged
-        If Tx_Sort_Vorname.Text < "0" Or Tx_Sort_Vorname.Text > "9" Then
+        If Tx_Sort_Vorname.Text < "0" Or Tx_Sort_Vorname.Text > "9" Or Val(Tx_Sort_Vorname.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(5) = Val(Tx_Sort_Vorname.Text)
     End Sub
 
     Private Sub Tx_Sort_GebDat_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_GebDat.TextChanged
-        If Tx_Sort_GebDat.Text < "0" Or Tx_Sort_GebDat.Text > "9" Then
+        If Tx_Sort_GebDat.Text < "0" Or Tx_Sort_GebDat.Text > "9" Or Val(Tx_Sort_GebDat.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(6) = Val(Tx_Sort_GebDat.Text)
     End Sub
 
     Private Sub Tx_Sort_GebOrt_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_GebOrt.TextChanged
-        If Tx_Sort_GebOrt.Text < "0" Or Tx_Sort_GebOrt.Text > "9" Then
+        If Tx_Sort_GebOrt.Text < "0" Or Tx_Sort_GebOrt.Text > "9" Or Val(Tx_Sort_GebOrt.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(7) = Val(Tx_Sort_GebOrt.Text)
     End Sub
 
     Private Sub Tx_Sort_StDat_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_StDat.TextChanged
-        If Tx_Sort_StDat.Text < "0" Or Tx_Sort_StDat.Text > "9" Then
+        If Tx_Sort_StDat.Text < "0" Or Tx_Sort_StDat.Text > "9" Or Val(Tx_Sort_StDat.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(8) = Val(Tx_Sort_StDat.Text)
     End Sub
 
     Private Sub Tx_Sort_StOrt_TextChanged(sender As Object, e As EventArgs) Handles Tx_Sort_StOrt.TextChanged
-        If Tx_Sort_StOrt.Text < "0" Or Tx_Sort_StOrt.Text > "9" Then
+        If Tx_Sort_StOrt.Text < "0" Or Tx_Sort_StOrt.Text > "9" Or Val(Tx_Sort_StOrt.Text) > 9 Then
             Exit Sub
         End If
         int_Sort_Wert(9) = Val(Tx_Sort_StOrt.Text)

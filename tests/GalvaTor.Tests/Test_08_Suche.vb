@@ -175,6 +175,11 @@ Public Class Test_08_Suche
         s.Tx_Sort_Vorname.Text = "5"
         Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)
         Assert.That(Zeilen(), [Is].EqualTo({"3", "1", "6", "9", "5"}))
+        ' a rank of two digits is not taken
+        s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
+        s.Show()
+        s.Tx_Sort_Name.Text = "12"
+        Assert.That(Dialoge(Sub() Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)), [Is].Empty)
         ' OK without any rank keeps the list
         s = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
         s.Show()
@@ -204,6 +209,14 @@ Public Class Test_08_Suche
             pd.Print()
             Assert.That(SpaltenBreiten.Take(int_SPZ + 1).Sum(), [Is].EqualTo(PageWidth).Within(int_SPZ + 1))
         Next
+        ' a sorted list with an empty field prints too
+        Sql("update t01_Person set t01_SOrt = NULL where t01_ID = 3")
+        Suchen("Muster", "Weber")
+        Dim s As Global.GalvaTor.GalvaTor_Sort = Global.GalvaTor.My.MyProject.Forms.GalvaTor_Sort
+        s.Show()
+        s.Tx_Sort_Name.Text = "1"
+        Handler(s, "Bt_Sort_OK_Click", Nothing, EventArgs.Empty)
+        pd.Print()
     End Sub
 
     <Test>
