@@ -573,7 +573,7 @@ Public Class GalvaTor_Quelle
             ' The count is taken first to size the arrays. ReDim with int_Anz gives int_Anz + 1
             ' slots, 0 to int_Anz.
             int_Anz = GetNumberOfRecordsTyp(con, "t13_Quelle", str_Where)
-            Me.Text = Me.Text + " - selektiert: " + int_Anz.ToString
+            Me.Text = Split(Me.Text, " - selektiert: ")(0) + " - selektiert: " + int_Anz.ToString
             ReDim int_EVI(int_Anz)
             ReDim int_EV(int_Anz)
             ReDim str_EV(int_Anz)

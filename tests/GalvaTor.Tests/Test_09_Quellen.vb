@@ -152,6 +152,7 @@ Public Class Test_09_Quellen
         Assert.That(Q.cbx_t33_Detail.Items.Cast(Of String).ToArray(), [Is].EqualTo({"Taufen"}))
         Q.bt_QGo.PerformClick()
         Q.bt_QGo.PerformClick()
+        Assert.That(Q.Text, [Is].EqualTo("GalvaTor_Quelle - selektiert: 1"))
         Assert.That(Q.dgv_OrtName.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value).ToArray(), [Is].EqualTo({"2 Anna Geburt Kirche"}))
         ' the shown person is still the one a save writes to
         Assert.That(dbl_ID & " " & p_int_ID & " " & p_str_Vorname, [Is].EqualTo("1 1 Karl"))
