@@ -723,10 +723,11 @@ Class Cls_02_DB
                         lfd2 += 1
                     End If
                 Loop
-                myReader5a.Close()
             End If
+            myReader5a.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            If myReader5a IsNot Nothing Then myReader5a.Close()
         End Try
 
 
@@ -765,10 +766,11 @@ Class Cls_02_DB
                     myNull = IsDBNull(myReader1.Item("t13_Bemerkung"))
                     If myNull = False Then p_str_Bem = CStr(myReader1.Item("t13_Bemerkung"))
                 Loop
-                myReader1.Close()
             End If
+            myReader1.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            If myReader1 IsNot Nothing Then myReader1.Close()
         End Try
     End Sub
 

@@ -126,6 +126,9 @@ Public Class GalvaTor_DB
 
         Catch exa As Exception
             MsgBox(exa.Message)
+            ' The ini stays as it was rather than being written back in part.
+            sr.Close()
+            Exit Sub
         End Try
 
         ' Create truncates the ini, then the collected lines are written back in their read order.
