@@ -22,6 +22,8 @@ Friend Class Cls_02_DB_Neu
     con.Close()
 
     str_DBName = InputBox("Name der Datenbank eingeben!")
+    ' Abbruch oder kein Name: nichts anlegen, die bisherige Datenbank ([NM02]) wieder öffnen
+    If str_DBName = "" Then str_DBName = str_DBPfad2 : Open_DB() : Exit Sub
     str_Directory = str_DBPfad1 + "\" + str_DBName
 
     str_PicDirectory = str_Directory + "\" + "Pic"
@@ -150,6 +152,7 @@ Friend Class Cls_02_DB_Neu
       sr4.Close()
     Catch ex As Exception
       MsgBox(ex.Message)
+      sr4.Close()
     End Try
 
 
