@@ -9,8 +9,8 @@ Class Cls_02_DB
         Try
             ' The name has no folder, so it is looked up in the current working directory.
             ' FileNotFoundException and DirectoryNotFoundException derive from IOException and are
-            ' caught here.
-            fs = New System.IO.FileStream(str_ini, System.IO.FileMode.Open)
+            ' caught here. The file is opened for reading only, so a read-only ini opens too.
+            fs = New System.IO.FileStream(str_ini, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         Catch ex As System.IO.IOException
             MsgBox(ex.Message) ' Fehler ausgeben
             int_Total_Error = 1
@@ -1029,6 +1029,7 @@ Class Cls_02_DB
             myNull = IsDBNull(myReader.Item("t01_Vorname"))
             If myNull = False Then x_str_VName(Zeile01) = CStr(myReader.Item("t01_Vorname"))
 
+            str_Gtt = "" : str_Gmm = "" : str_Gjj = ""
             myNull = IsDBNull(myReader.Item("t01_GDat_TT"))
             If myNull = False Then str_Gtt = CStr(myReader.Item("t01_GDat_TT"))
 
@@ -1038,14 +1039,14 @@ Class Cls_02_DB
             myNull = IsDBNull(myReader.Item("t01_GDat_JJ"))
             If myNull = False Then str_Gjj = CStr(myReader.Item("t01_GDat_JJ"))
 
-            ' str_Gtt, str_Gmm and str_Gjj are not cleared per field or row, so a NULL part
-            ' repeats the last value read. Example: GDat 3, 4, 1850 with all SDat parts NULL shows
-            ' "3.4.1850" in both columns; before any value is read an all-NULL date shows "..".
+            ' str_Gtt, str_Gmm and str_Gjj are cleared before each date, so a NULL part stays
+            ' empty: an all-NULL date shows "..".
             x_str_GDat(Zeile01) = str_Gtt & "." & str_Gmm & "." & str_Gjj
 
             myNull = IsDBNull(myReader.Item("t01_GOrt"))
             If myNull = False Then x_str_GOrt(Zeile01) = CStr(myReader.Item("t01_GOrt"))
 
+            str_Gtt = "" : str_Gmm = "" : str_Gjj = ""
             myNull = IsDBNull(myReader.Item("t01_SDat_TT"))
             If myNull = False Then str_Gtt = CStr(myReader.Item("t01_SDat_TT"))
 

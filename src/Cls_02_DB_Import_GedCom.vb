@@ -58,7 +58,7 @@ Friend Class Cls_02_DB_Import_GedCom
         Dim str_GedTest1 As String
         Dim srx As StreamReader
         Try
-            fs = New FileStream(str_PfadGed, FileMode.Open)
+            fs = New FileStream(str_PfadGed, FileMode.Open, FileAccess.Read)
         Catch ex As IOException
             MsgBox(ex.Message)
             int_Total_Error = 1
@@ -111,7 +111,7 @@ Friend Class Cls_02_DB_Import_GedCom
         ReDim Ged_KindFam(0)
         '   lese Ged Datei 2. Durchgang - distribute info
         Try
-            fx = New FileStream(str_PfadGed, FileMode.Open)
+            fx = New FileStream(str_PfadGed, FileMode.Open, FileAccess.Read)
         Catch ex As IOException
             MsgBox(ex.Message)
             int_Total_Error = 1

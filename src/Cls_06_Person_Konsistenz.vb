@@ -467,8 +467,8 @@ Friend Class Cls_06_Person_Konsistenz
     Public Shared Sub Person_Read_T98()
         Dim myReader_T99 As OleDbDataReader
         Dim msgText As String = ""
-        ' The a_ fields are reset once, not per row. A NULL column therefore repeats the previous
-        ' row's value, and before any value is read a_str_TI starts as "1".
+        ' The a_ fields are reset for each row, so a NULL column shows empty (a_str_TI "1"), not
+        ' the previous row's value.
         a_dbl_t99 = 0
         a_int_Lfd = 0
         a_str_Name = ""
@@ -486,6 +486,7 @@ Friend Class Cls_06_Person_Konsistenz
         Try
             myReader_T99 = mySelect.ExecuteReader
             While myReader_T99.Read
+                a_dbl_t99 = 0 : a_int_Lfd = 0 : a_str_Name = "" : a_str_GebName = "" : a_str_Vorname = "" : a_str_TI = "1" : a_str_Aktion = ""
                 myNull = IsDBNull(myReader_T99.Item("t98_FK_t01"))
                 If myNull = False Then a_dbl_t99 = CDbl(myReader_T99.Item("t98_FK_t01"))
                 myNull = IsDBNull(myReader_T99.Item("t98_LFD"))

@@ -50,7 +50,7 @@ Public Class GalvaTor_DB
 
         str_ini = "GalvaTor.ini"
 
-        Dim objStreamReader As New FileStream(str_ini, FileMode.Open)
+        Dim objStreamReader As New FileStream(str_ini, FileMode.Open, FileAccess.Read)
         Dim sr As New StreamReader(objStreamReader)
         Dim anz1 As Integer
 

@@ -76,6 +76,10 @@ Public Class Test_08_Suche
         Handler(Haupt, "Bt_00_Search_Click", Nothing, EventArgs.Empty)
         Suchen(name_bis:="M")
         Assert.That(Zeilen().Count, [Is].EqualTo(8))
+        ' a death date stored as NULL parts shows empty, not the birth date or another row's
+        Sql("update t01_Person set t01_SDat_TT = NULL, t01_SDat_MM = NULL, t01_SDat_JJ = NULL")
+        Suchen(name_bis:="M")
+        Assert.That(Suche.dgv_91_Tab.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(6).Value)).Distinct(), [Is].EqualTo({".."}))
     End Sub
 
     <Test>
